@@ -1,0 +1,510 @@
+Imports System.IO
+Imports System.IO.Ports
+Imports System.String
+Imports System.Threading
+Imports System.Text.Encoding
+Imports System.Net.Sockets
+Imports System.Drawing.Drawing2D
+Imports System.ComponentModel
+Imports System.Drawing.Printing
+Imports System.Drawing.Text
+Imports System.Drawing.Imaging
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+#Region "42Vt_Google_MSPaint_設計"
+    'Move_MP_42 Paint
+
+    ' google draw_MS-paint 
+
+    'ADD_Paint_PictureBox4
+
+    Private Sub LabelPic_42()
+        Try
+            ' Old handles are removed first, otherwise every call would add another set of eight.
+            LabelPicX_42() '先清空label
+
+            Dim Size_PaBo() As Point = LabelXY_Pic42(PictureBox42)
+
+            Dim counter As Integer = 8
+            Dim counter2 As Integer = 8
+            Dim sLabName() As String = {"LU42", "LD42", "RU42", "RD42", "U42", "D42", "L42", "R42"}
+            Dim x As Integer
+            ' UBound is 7, so exactly eight handles; the index picks both the point and the name,
+            ' which PictureBox42_SizeEdit_42 matches on.
+            For x = 0 To UBound(Size_PaBo) '該元素+1
+                Dim PicT As Label = New Label()
+                With PicT
+                    .Location = Size_PaBo(x)
+                    .Name = sLabName(x)
+                    .Width = counter
+                    .Height = counter2
+                    .BackColor = Color.LimeGreen
+                    If x = 0 Then .Cursor = Cursors.NoMove2D
+                    If x = 1 Then .Cursor = Cursors.NoMove2D
+                    If x = 2 Then .Cursor = Cursors.NoMove2D
+                    If x = 3 Then .Cursor = Cursors.NoMove2D
+                    If x = 4 Then .Cursor = Cursors.HSplit
+                    If x = 5 Then .Cursor = Cursors.HSplit
+                    If x = 6 Then .Cursor = Cursors.VSplit
+                    If x = 7 Then .Cursor = Cursors.VSplit
+                End With
+                Me.Controls.Add(PicT)
+                PicT.BringToFront()
+                list_Label_42.Add(PicT)
+                AddHandler PicT.MouseDown, AddressOf MouseDown_Pic42
+                AddHandler PicT.MouseMove, AddressOf MouseMove_PictureBox42_Edit_42
+                AddHandler PicT.MouseUp, AddressOf MouseUp_Pic42
+            Next
+            ' Looked up by name, so it must match an entry of sLabName.
+            Me.Controls("RD42").BringToFront() '所選到的放在最前面
+        Catch ex As Exception
+            MessageBox.Show("LabelPic_42()" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub LabelPicX_42() '清空labelpic
+        Try
+            ' An empty list returns at once; otherwise every handle leaves the form and the list
+            ' is emptied, so the list always mirrors the handles on screen.
+            If list_Label_42.Count = 0 Then
+                Exit Sub
+            Else
+                For i As Integer = 0 To list_Label_42.Count - 1
+                    Me.Controls.Remove(list_Label_42.Item(i))
+                Next
+            End If
+            list_Label_42.Clear() '清除集合
+        Catch ex As Exception
+            MessageBox.Show("LabelPicX_42()" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox42_SizeEdit_42(ByVal L42 As Label)
+        Try
+            'PictureBox42_SizeEdit_42
+            Dim X As Integer = mp_IdouK_42.X '變大變小****
+            Dim Y As Integer = mp_IdouK_42.Y
+            Dim sPoint1 As New Point(0, 0)
+            Dim sPoint2 As New Point(0, 0)
+            Dim Psize As New Point(0, 0)
+            Dim Ppoint As New Point(0, 0)
+            Psize = PictureBox42.Size 'PictureBox42.Size
+            Ppoint = New Point(PictureBox42.Location.X, PictureBox42.Location.Y)
+            PictureBox42.SizeMode = PictureBoxSizeMode.StretchImage
+            ' A name not listed leaves both offsets at zero, so the box does not change.
+            Select Case L42.Name
+                Case "U42"
+                    sPoint1 = New Point(0, 0 - Y) 'Size
+                    sPoint2 = New Point(0, Y) 'Location
+                Case "D42"
+                    sPoint1 = New Point(0, Y) 'Size
+                    sPoint2 = New Point(0, 0) 'Location
+                Case "L42"
+                    ' Left and top handles shrink the size by the drag and move the location by
+                    ' the same amount, so the opposite edge stays put: width 100 at X 50, drag 10
+                    ' → width 90 at X 60, right edge still 150.
+                    sPoint1 = New Point(0 - X, 0) 'Size
+                    sPoint2 = New Point(X, 0) 'Location
+                Case "R42"
+                    sPoint1 = New Point(X, 0) 'Size
+                    sPoint2 = New Point(0, 0) 'Location
+                Case "LU42"
+                    sPoint1 = New Point(0 - X, 0 - Y) 'Size
+                    sPoint2 = New Point(X, Y) 'Location
+                Case "RU42"
+                    sPoint1 = New Point(X, 0 - Y) 'Size
+                    sPoint2 = New Point(0, Y) 'Location
+                Case "RD42"
+                    sPoint1 = New Point(X, Y) 'Size
+                    sPoint2 = New Point(0, 0) 'Location
+                Case "LD42"
+                    sPoint1 = New Point(0 - X, Y) 'Size
+                    sPoint2 = New Point(X, 0) 'Location
+            End Select
+            ' If the step would make width or height below 1, both size and location offsets are
+            ' dropped together, so a left or top edge never moves without its size change.
+            If (Psize.X + sPoint1.X < 1) Or (Psize.Y + sPoint1.Y < 1) Then '<PictureBox42EmptySize
+                sPoint1 = New Point(0, 0)
+                sPoint2 = New Point(0, 0)
+            End If
+            Psize.Offset(sPoint1) 'PictureBox42的size,加(加減x,y)的值
+            Ppoint.Offset(sPoint2) 'PictureBox42的location,加(加減x,y)的值
+            PictureBox42.Size = Psize
+            PictureBox42.Location = Ppoint
+        Catch ex As Exception
+            MessageBox.Show("PictureBox42_SizeEdit_42(L42 As Label)" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Order must match sLabName in LabelPic_42: top-left, bottom-left, top-right, bottom-right,
+    ''' top-middle, bottom-middle, left-middle, right-middle.
+    ''' </summary>
+    Private Function LabelXY_Pic42(ByVal pb42 As PictureBox) As Point()
+        '******************PictureBox42 Label Size_EDIT VB.Net =select.size_=pb.size---pb See Select_Case
+        Dim Pleft As Integer = pb42.Left
+        Dim Ptop As Integer = pb42.Top
+        Dim Pwidth As Integer = pb42.Width 'PictureBox42.Size.Width
+        Dim PHeight As Integer = pb42.Height 'PictureBox42.Size.Height
+        Dim Pcenter As New Point(0, 0)
+        Pcenter = New Point(PictureBox42.Location.X, PictureBox42.Location.Y)
+        Dim s0 As New Point(Pleft, Ptop + PHeight)
+        Dim s1 As New Point(Pleft + Pwidth, Ptop)
+        Dim s2 As New Point(Pleft + Pwidth, Ptop + PHeight)
+        ' Pwidth / 2 is floating division rounded to even on conversion, so Pleft 10 and width 101
+        ' give 60.5 → 60.
+        Dim s3 As New Point(Pleft + Pwidth / 2, Ptop)
+        Dim s4 As New Point(Pleft + Pwidth / 2, Ptop + PHeight)
+        Dim s5 As New Point(Pleft, Ptop + PHeight / 2)
+        Dim s6 As New Point(Pleft + Pwidth, Ptop + PHeight / 2)
+        Dim Size_Point() As Point = {Pcenter, s0, s1, s2, s3, s4, s5, s6}
+        Return Size_Point
+    End Function
+    Private Sub PictureBox42_Paint(sender As Object, e As PaintEventArgs)
+        Try
+            Dim drawFont As New Font("Arial", 9.75, FontStyle.Regular)
+            Dim drawBrush As New SolidBrush(Color.FromName("Black"))
+            e.Graphics.DrawString("O-2", drawFont, drawBrush, 1, 1)
+            PictureBox52.BringToFront() 'google draw_MS_paint
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox42.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox52_Paint(sender As Object, e As PaintEventArgs)
+        Try
+            Dim drawFont As New Font("Arial", 9.75, FontStyle.Regular)
+            Dim drawBrush As New SolidBrush(Color.FromName("Black"))
+            e.Graphics.DrawString("O-2", drawFont, drawBrush, 1, 1)
+            PictureBox52.BringToFront() 'google draw_MS_paint
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox52.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox52_MouseDown(sender As Object, e As MouseEventArgs)
+        Try
+            If e.Button = MouseButtons.Left Then
+                ' Holds the grab offset inside the box plus 3 px, not a size; MouseMove subtracts
+                ' it from the cursor so the box keeps its place under the pointer.
+                PictureBox52_NewSize = New Size(e.X + 3, e.Y + 3)
+            End If
+            ContextMenuStrip1.Items.Clear() '清除右鍵捷徑
+            If e.Button = MouseButtons.Right Then
+            End If
+            LabelPicX_42()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox52.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox42_MouseDown(sender As Object, e As MouseEventArgs)
+        Try
+            If e.Button = MouseButtons.Left Then
+            End If
+            ' ContextMenuStrip1 is shared with PictureBox4, so it is cleared on every click before
+            ' this box adds its own items.
+            ContextMenuStrip1.Items.Clear() '清除右鍵捷徑
+            If e.Button = MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Obi2_Load, Obi2_Pest}) '先清除再加入
+                PictureBox42.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox42.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox52_MouseUp(sender As Object, e As MouseEventArgs)
+        Try
+            Pic52X = PictureBox52.Location.X
+            Pic52Y = PictureBox52.Location.Y
+            PictureBox52.Location = New Point(Pic52X, Pic52Y)
+            If Obi2_CheckBox1.Checked Then
+                LabelPic_42()
+            Else
+                ' When hidden, the checkbox sits THW_ALL (15) px above the box so it follows the
+                ' drag.
+                Obi2_CheckBox1.Location = New Point(Pic52X, Pic52Y - THW_ALL)
+                LabelPicX_42()
+            End If
+            PictureBox1.Invalidate()
+            Timer5.Interval = 500
+            Timer5.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show("PictureBox52.MouseUp" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox52_MouseMove(sender As Object, e As MouseEventArgs)
+        Try
+            If e.Button = MouseButtons.Left Then
+                CType(sender, Windows.Forms.PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox52_NewSize
+                Pic52X = PictureBox52.Location.X
+                Pic52Y = PictureBox52.Location.Y
+                ' PictureBox42 follows to the same top-left, so PictureBox52 acts as the drag
+                ' surface over it.
+                PictureBox42.Location = New Point(Pic52X, Pic52Y)
+                ' Handles are dropped while dragging because their positions would be stale;
+                ' MouseUp rebuilds them if Obi2_CheckBox1 is checked.
+                LabelPicX_42() 'MouseMove
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox52.MouseMove" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' ***on2_picturebox42-load
+    ''' </summary>
+    Private Sub Obi2_Load_Click(sender As Object, e As EventArgs)
+        Try
+            If File.Exists(Pic42_Jpg) Then
+                Pic42_AD = Directory.GetParent(Pic42_Jpg).ToString()
+            Else
+                Pic42_AD = Application.StartupPath & "\1010p_DataColor\"
+                Pic42_Jpg = Application.StartupPath & "\" & "1010pD42.bmp"
+            End If
+            OpenFileDialog1.InitialDirectory = Pic42_AD
+            OpenFileDialog1.FileName = Pic42_Jpg
+            OpenFileDialog1.Filter = "Picture Files (*.jpg; *.bmp;*png)|*.jpg;*.bmp;*png"
+            OpenFileDialog1.Multiselect = False
+            Dim result As DialogResult = OpenFileDialog1.ShowDialog() '開始運行
+            If (result = DialogResult.OK) Then
+                Dim name As String = OpenFileDialog1.FileName
+                Pic42_Jpg = name
+                Pic42_AD = Directory.GetParent(name).ToString() 'save for next time---pic.bmp use ---Keep_Sign
+                ' The old image is disposed before loading so its bitmap resources are released.
+                If PictureBox42.Image IsNot Nothing Then '絕對要加呀***
+                    PictureBox42.Image.Dispose()
+                    PictureBox42.Image = Nothing
+                End If
+                PictureBox42.LoadAsync(Pic42_Jpg)
+                Thread.Sleep(500)
+                ' The picked file is copied byte for byte under a .bmp name; Image.FromFile
+                ' detects the real format from content, so a JPEG or PNG still loads.
+                My.Computer.FileSystem.CopyFile(name, MyPath_exe & "\" & "1010pD42.bmp", True)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Obi2_Load_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Obi2_Pest_Click(sender As Object, e As EventArgs)
+        Try
+            ' The old image is cleared before the clipboard is read, so a paste with no bitmap on
+            ' the clipboard leaves the box empty.
+            If PictureBox42.Image IsNot Nothing Then '絕對要加呀,先清空圖片否則Err**
+                PictureBox42.Image.Dispose()
+                PictureBox42.Image = Nothing
+            End If
+            Dim dataClip As IDataObject = Clipboard.GetDataObject() '物件-貼上
+            ' GetData gives Nothing when the clipboard holds no bitmap, and then nothing is shown
+            ' or saved.
+            Dim imgClip As Image = CType(dataClip.GetData(DataFormats.Bitmap), Image)
+            If imgClip IsNot Nothing Then
+                PictureBox42.Image = imgClip
+                Clipboard.SetDataObject(New DataObject()) '*****一定要清空貼上,否則有二位圖片***
+                Thread.Sleep(500)
+                PictureBox42.Image.Save(MyPath_exe & "\" & "1010pD42.bmp", Imaging.ImageFormat.Bmp) 'Pest_貼上 Paste_Move_貼上 Backup_Save
+            End If
+        Catch ex As Exception
+            MessageBox.Show(" Private Sub Obi2_Pest_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Obi2_CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+        Try
+            If Obi2_CheckBox1.Checked = True Then '*********看見
+                Obi2_NumericUpDown1.Visible = True
+                PictureBox42.Visible = True
+                ' Size is clamped to 40..550 wide and 30..350 high before the handles are built
+                ' around it, e.g. width 20 becomes 40.
+                If PictureBox42.Width < 40 Then PictureBox42.Width = 40
+                If PictureBox42.Height < 30 Then PictureBox42.Height = 30
+                If PictureBox42.Width > 550 Then PictureBox42.Width = 550
+                If PictureBox42.Height > 350 Then PictureBox42.Height = 350
+                Pic42X = PictureBox42.Location.X
+                Pic42Y = PictureBox42.Location.Y
+                PictureBox52.Location = New Point(Pic42X, Pic42Y)
+                LabelPic_42() '產生 LabelPic
+                Thread.Sleep(500) '此句是暫停 500毫徑(0.5秒)
+                Pic42T2_Scroll() '開啟並執行 1010pD42
+            Else
+                Pic42X = PictureBox42.Location.X 'PictureBox42
+                Pic42Y = PictureBox42.Location.Y 'PictureBox42
+                PictureBox52.Location = New Point(Pic42X, Pic42Y)
+                ' Checked is already False here, so this assignment raises no second
+                ' CheckedChanged.
+                Obi2_CheckBox1.Checked = False
+                Obi2_NumericUpDown1.Visible = False
+                PictureBox42.Visible = False
+                LabelPicX_42() '刪除 LabelPic
+            End If
+            PictureBox42.Invalidate()
+            PictureBox1.Invalidate()
+            PictureBox52.BringToFront() 'google draw_MS_paint
+        Catch ex As Exception
+            MessageBox.Show(" Private Sub Obi2_ONOFF_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Obi2_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+        Pic42T2_Scroll()
+    End Sub
+    Private Sub Pic42T2_Scroll()
+        Try
+            Dim Tb As Single = Convert.ToSingle(Obi2_NumericUpDown1.Value)
+            ' CInt rounds half to even, so Value 5 gives 0.5 → 0 and Value 15 gives 1.5 → 2; Value
+            ' 0 to 5 gives Tb 0, Value 6 to 14 gives Tb 1.
+            Tb = CInt(Tb / 10)
+
+            ' A new Bitmap is 32bppArgb and starts fully transparent, so any part of the box the
+            ' picture does not cover stays see-through.
+            Dim bmp1 As Bitmap = New Bitmap(PictureBox42.Width, PictureBox42.Height)
+            Dim g1 As Graphics = Graphics.FromImage(bmp1)
+
+            Dim path01_T As String = Application.StartupPath
+            ' This reads 1010pD42.bmp from Application.StartupPath, while load and paste write it
+            ' under MyPath_exe; both paths must name the same folder for a new picture to show
+            ' here.
+            Dim theImage1 As Image = Image.FromFile(path01_T & "\1010pD42.bmp")
+            Dim cm1 As New ColorMatrix
+            ' Matrix33 scales alpha, so Tb 0 keeps the picture opaque and Tb 1 makes every pixel
+            ' fully transparent; the rest of the matrix stays identity.
+            cm1.Matrix33 = 1 - Tb
+            Dim ia1 As New ImageAttributes
+            ia1.SetColorMatrix(cm1)
+
+            ' The picture is drawn at its own pixel size at 0,0, not stretched; anything wider or
+            ' taller than the box is cut off.
+            g1.DrawImage(theImage1, New Rectangle(0, 0, theImage1.Width, theImage1.Height), 0, 0, theImage1.Width, theImage1.Height, GraphicsUnit.Pixel, ia1)
+            ' Image.FromFile keeps the file locked until disposed, and Obi2_Load_Click and
+            ' Obi2_Pest_Click overwrite this same file, so dispose right after drawing.
+            theImage1.Dispose()
+            g1.Dispose()
+            PictureBox42.Image = bmp1
+            PictureBox1.Invalidate()
+            Obi2_CheckBox1.Refresh()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic42T2_Scroll()" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    'Obi2_CheckBox1*
+    Private Sub PictureBox4_Paint(sender As Object, e As PaintEventArgs)
+        Try
+            Pic4X = PictureBox4.Location.X
+            Pic4Y = PictureBox4.Location.Y
+            Dim EDFontStyle As FontStyle = FontStyle.Regular
+            ' Only the exact text "True" turns a style on; any other text, including empty, leaves
+            ' it off.
+            If Conf_TextBox4.Text = "True" Then EDFontStyle = EDFontStyle Or FontStyle.Bold Else EDFontStyle = EDFontStyle And Not FontStyle.Bold '粗體
+            If Conf_TextBox5.Text = "True" Then EDFontStyle = EDFontStyle Or FontStyle.Italic Else EDFontStyle = EDFontStyle And Not FontStyle.Italic '斜體
+            If Conf_TextBox6.Text = "True" Then EDFontStyle = EDFontStyle Or FontStyle.Underline Else EDFontStyle = EDFontStyle And Not FontStyle.Underline '底限 Or+Not -Delete
+
+            Dim ED_FontName As String = Conf_TextBox1.Text '字型名稱
+            ' Empty or non-numeric size text throws, and the catch shows a message on every
+            ' repaint.
+            Dim ED_FontSize As Single = Convert.ToSingle(Conf_TextBox2.Text) '字型大小() 導入值-Conf_TextBox2
+            Dim drawFont As New Font(ED_FontName, ED_FontSize, EDFontStyle)
+            ' An unknown colour name yields a colour with all ARGB zero, so that text layer draws
+            ' nothing.
+            Dim drawBrush As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox3.Text)) '內文顏色
+            Dim drawBrush2 As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox8.Text)) '打底顏色
+            '          Google textbox 新增-字型/大小/顏色
+            If Conf_CheckBox2.Checked = False Then
+                Dim X4 As Integer = Convert.ToInt32(Conf_NumericUpDown1.Value)
+                Dim Y4 As Integer = Convert.ToInt32(Conf_NumericUpDown2.Value)
+                e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias '有效
+                ' The background colour is drawn at 0,0 and the main text at X4,Y4 on top, giving
+                ' a shifted shadow.
+                e.Graphics.DrawString(TextBox1.Text, drawFont, drawBrush2, 0, 0) 'Google Drawing/Paint 文字//(文字型式,"字型名稱","大小",StringFormat.)
+                e.Graphics.DrawString(TextBox1.Text, drawFont, drawBrush, X4, Y4) 'Google Drawing/Paint 文字//(文字型式,"字型名稱","大小",StringFormat.)
+            Else 'Pic4_ADD_MS_Paint()
+                Dim ADD_X4 As Integer = 2
+                Dim ADD_Y4 As Integer = 2
+                Dim ADD_DrawBrush As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox9.Text)) '內文顏色
+                Dim X4 = Convert.ToInt32(Conf_NumericUpDown3.Value)  '四周-字型加粗++++++***
+                Dim Y4 = Convert.ToInt32(Conf_NumericUpDown4.Value)
+                e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias '有效
+                Using drawFont2 As Font = New Font(ED_FontName, ED_FontSize, EDFontStyle)
+                    ' The outline draws the text (2*X4+1)^2 times, e.g. X4 2 → 25 draws, each
+                    ' shifted up to X4 px in both axes; a negative X4 draws no outline.
+                    For j As Integer = -X4 To X4
+                        For j2 As Integer = -X4 To X4
+                            e.Graphics.DrawString(TextBox1.Text, drawFont2, ADD_DrawBrush, ADD_X4 + j, ADD_Y4 + j2)
+                        Next
+                    Next
+                    ' Drawn last so it lies over the outline; Y4 is used as both the x and the y
+                    ' offset.
+                    e.Graphics.DrawString(TextBox1.Text, drawFont2, drawBrush, ADD_X4 + Y4, ADD_Y4 + Y4) '打字最工要,所以放在最尾面打印
+                End Using
+            End If
+            'LIN-CONTINUVS="01"  START
+            Dim cardsFont As New Font(ED_FontName, ED_FontSize)
+            Dim strFormat As New StringFormat()
+            Dim textWidth As Integer = 580 '設定圖片寬度
+            Dim textHeight As Integer = 580 '設定圖片長度
+            Dim barcodeBitmap As New Bitmap(textWidth, textHeight) '先用一張空白圖片作拉都
+            Dim gp As Graphics = Graphics.FromImage(barcodeBitmap) '由剛剛新增的空白圖片來製作畫布
+            gp.DrawString(TextBox1.Text, cardsFont, Brushes.Black, 0, 0, strFormat) '對畫布進行0,0畫入資料
+            Dim strSize As SizeF = gp.MeasureString(TextBox1.Text, cardsFont, textWidth, strFormat) '依資料大小重新對SIZE產生
+            ' Sizing the box inside its own Paint repaints it again until the measured size stops
+            ' changing; the +15 and +3 margins are all the room the offset and outline get.
+            PictureBox4.Width = strSize.Width + 15
+            PictureBox4.Height = strSize.Height + 3
+            '顯示字串資料大小
+            'LIN-CONTINUVS="01"  END
+            PictureBox4.BringToFront() 'google draw_MS_paint
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox4.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox4_MouseDown(sender As Object, e As MouseEventArgs)
+        Try
+            If e.Button = MouseButtons.Left Then
+                ' Same grab offset rule as PictureBox52_MouseDown.
+                PictureBox4_NewSize = New Size(e.X + 3, e.Y + 3)
+            End If
+            ContextMenuStrip1.Items.Clear() '清除右鍵捷徑
+            If e.Button = MouseButtons.Right Then 'Pic4_ADD_MS-Paint()
+                If Conf_CheckBox2.Checked = False Then
+                    ' The fourth item depends on Conf_CheckBox2: Pic4c without outline, Pic4d with
+                    ' it.
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic4a, Pic4_Lain1A, Pic4b, Pic4c}) '先清除再增加
+                    PictureBox4.ContextMenuStrip = ContextMenuStrip1
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic4a, Pic4_Lain1A, Pic4b, Pic4d}) '先清除再增加
+                    PictureBox4.ContextMenuStrip = ContextMenuStrip1
+                End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox4.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox4_MouseMove(sender As Object, e As MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            Try
+                CType(sender, Windows.Forms.PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox4_NewSize
+                Pic4X = PictureBox4.Location.X
+                Pic4Y = PictureBox4.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox4.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+    Private Sub Conf_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs)
+        Try
+            Dim CBox1 As String = Conf_CheckBox1.Checked
+            Dim CBox1_ As String = ""
+            '檢查該變量是否含有內容//如果該變量等于 CBox1_ ---檢查“該變量是否為空” VB6
+            If CBox1 = CBox1_ Then Conf_CheckBox1.Checked = True
+            If Conf_CheckBox1.Checked = True Then '**************
+                PictureBox4.Visible = True
+                Conf_CheckBox1.Text = "ON"
+                Conf_CheckBox1.ForeColor = System.Drawing.Color.Red
+            Else
+                PictureBox4.Visible = False
+                Conf_CheckBox1.Text = "OFF"
+                Conf_CheckBox1.ForeColor = System.Drawing.Color.Black
+            End If
+            PictureBox4.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Handles Conf_CheckBox1.MouseClick" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Windows Form Designer generated code "
+#End Region
+End Class
