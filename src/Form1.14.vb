@@ -457,13 +457,13 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub FilesystemWatcher1_Created(sender As Object, e As IO.FileSystemEventArgs)
+    Private Sub FilesystemWatcher1_Created(sender As Object, e As IO.FileSystemEventArgs) Handles FileSystemWatcher1.Created
         ' Every creation event adds an entry without checking for duplicates, so a file
         ' created again appears twice.
         ListBox1.Items.Add(e.Name)
     End Sub
 
-    Private Sub ListBox1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub ListBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles ListBox1.MouseClick
         Dim item As String = ""
         TextBox222.Text = ""
         Try
@@ -487,7 +487,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button1_MouseClick(sender As Object, e As MouseEventArgs) Handles Button1.MouseClick
         HamlogwEXE()
     End Sub
 
@@ -557,7 +557,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button2_MouseClick(sender As Object, e As MouseEventArgs) Handles Button2.MouseClick
 
         '=========================
         'QSLpSave_FolderDelete
@@ -591,7 +591,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button5_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button5_MouseClick(sender As Object, e As MouseEventArgs) Handles Button5.MouseClick
 
         Try
 
@@ -654,7 +654,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button6_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button6_MouseClick(sender As Object, e As MouseEventArgs) Handles Button6.MouseClick
 
         Try
 
@@ -710,7 +710,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button21_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button21_MouseClick(sender As Object, e As MouseEventArgs) Handles Button21.MouseClick
 
         Try
 
@@ -777,7 +777,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button7_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button7_MouseClick(sender As Object, e As MouseEventArgs) Handles Button7.MouseClick
 
         Try
             '指定初期フォルダ
@@ -806,7 +806,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button3_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button3_MouseClick(sender As Object, e As MouseEventArgs) Handles Button3.MouseClick
         Try
             '指定初期フォルダ
 
@@ -833,23 +833,23 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button10_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button10_MouseClick(sender As Object, e As MouseEventArgs) Handles Button10.MouseClick
         TextBox45.Text = ""
     End Sub
 
-    Private Sub Button11_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button11_MouseClick(sender As Object, e As MouseEventArgs) Handles Button11.MouseClick
         TextBox46.Text = ""
     End Sub
 
-    Private Sub Button19_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button19_MouseClick(sender As Object, e As MouseEventArgs) Handles Button19.MouseClick
         TextBox47.Text = ""
     End Sub
 
-    Private Sub Button20_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button20_MouseClick(sender As Object, e As MouseEventArgs) Handles Button20.MouseClick
         TextBox48.Text = ""
     End Sub
 
-    Private Sub Button12_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button12_MouseClick(sender As Object, e As MouseEventArgs) Handles Button12.MouseClick
 
         Try
 
@@ -880,7 +880,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button13_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button13_MouseClick(sender As Object, e As MouseEventArgs) Handles Button13.MouseClick
 
         Try
 
@@ -987,7 +987,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button22_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button22_MouseClick(sender As Object, e As MouseEventArgs) Handles Button22.MouseClick
         TextBox16.Text = ""
     End Sub
 

@@ -19,7 +19,7 @@ Imports Microsoft.Win32.TaskScheduler
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button23_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button23_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button23.MouseClick
         Try
             Button23.BackColor = System.Drawing.Color.LightGray
             ' The button disables itself so the import cannot run twice. Button37 is the only
@@ -86,7 +86,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub Button25_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button25_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button25.MouseClick
 
 
         Try
@@ -179,7 +179,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub Button33_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button33_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button33.MouseClick
         ' CheckBox6 is cleared before the paste, so TextBox16 receives the clipboard text in the
         ' unchecked state.
         CheckBox6.Checked = False
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub Button36_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button36_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button36.MouseClick
 
         TextBox6.Text = TextBox166.Text
         Dim chktxt As String
@@ -264,7 +264,7 @@ LineJump:
             MessageBox.Show("Error:Button36.MouseClick" & ex.Message)
         End Try
     End Sub
-    Private Sub Button37_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button37_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button37.MouseClick
 
 
         Try
@@ -304,7 +304,7 @@ LineJump:
             MessageBox.Show("Error:Button37.MouseClick" & ex.Message)
         End Try
     End Sub
-    Private Sub Button42_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button42_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button42.MouseClick
 
 
         Try
@@ -356,7 +356,7 @@ LineJump:
             MessageBox.Show("Error:Button42.MouseClick" & ex.Message)
         End Try
     End Sub
-    Private Sub Button43_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button43_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button43.MouseClick
 
 
         Try
@@ -403,7 +403,7 @@ LineJump:
             MessageBox.Show("Error:Button43.MouseClick" & ex.Message)
         End Try
     End Sub
-    Private Sub Button50_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button50_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button50.MouseClick
 
 
         'MAIL TX   H30/04/19 email CH
@@ -578,7 +578,7 @@ LineJump:
 
 
     End Sub
-    Private Sub Button51_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button51_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button51.MouseClick
 
         'TX FTP H30/04/23
 
@@ -664,7 +664,7 @@ LineJump:
                             "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Button24_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button24_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button24.MouseClick
 
 
         Try
@@ -700,7 +700,7 @@ LineJump:
             MessageBox.Show("Error:Button24.MouseClick" & ex.Message)
         End Try
     End Sub
-    Private Sub Button53_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button53_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button53.MouseClick
 
 
         Try
@@ -715,7 +715,7 @@ LineJump:
     ''' After each click exactly one of CheckBox28 and CheckBox29 is checked. If neither was
     ''' checked, the choice lands on JPG.
     ''' </summary>
-    Private Sub Button54_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button54_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button54.MouseClick
         Try
             If CheckBox28.Checked = True Then
                 CheckBox28.Checked = False

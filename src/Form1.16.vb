@@ -8,7 +8,7 @@ Partial Public Class Form1
 
 
     'Button64 Backcolor SET
-    Private Sub Button64_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button64_MouseClick(sender As Object, e As MouseEventArgs) Handles Button64.MouseClick
 
         Try
 
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
 
     'EMAIL ADDRESS SAVE
-    Private Sub Button66_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button66_MouseClick(sender As Object, e As MouseEventArgs) Handles Button66.MouseClick
 
         ' The address file sits in this folder, which must already exist. Otherwise the writer
         ' below throws and the error box is shown.
@@ -234,7 +234,7 @@ Partial Public Class Form1
 
 
     '31ぷれす　CheckBox1_CheckedChanged
-    Private Sub CheckBox1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox1.MouseClick
 
         Try
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
 
     'Show pswd
-    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
         Try
             Dim a As String = CheckBox5.Checked
             If a = "" Then
@@ -289,7 +289,7 @@ Partial Public Class Form1
 
 
     '&H1 PICT5    27 SE ON AIR API
-    Private Sub CheckBox6_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox6_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox6.MouseClick
         CH6ch()
     End Sub
 
@@ -324,7 +324,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CheckBox7_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CheckBox7_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CheckBox7.MouseClick
 
         Try
 

@@ -14,7 +14,7 @@ Partial Public Class Form1
 
     'Me設定
 
-    Private Sub CheckBox11_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox11_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox11.MouseClick
         Try
             Dim checkText As String = CheckBox11.Checked
             If checkText = "" Then
@@ -46,7 +46,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox13_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox13_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox13.MouseClick
         Try
             ' CheckBox13 and CheckBox14 form an exclusive pair. The clicked one is forced on and
             ' the other off, whatever the click itself did to Checked.
@@ -75,7 +75,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox14_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox14_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox14.MouseClick
         Try
             CheckBox14.Checked = True
             CheckBox13.Checked = False
@@ -98,7 +98,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox24_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox24_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox24.MouseClick
         Try
             If CheckBox24.Checked = True Then
                 ' TabControl3 is enabled and shown together, and the Catch falls back to OFF.
@@ -121,7 +121,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox25_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox25_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox25.MouseClick
         Try
             If CheckBox25.Checked = True Then
                 TabControl2.Enabled = True
@@ -147,7 +147,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox31_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox31_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox31.MouseClick
         Try
             Dim checkText As String = CheckBox31.Checked
             If checkText = "" Then
@@ -171,7 +171,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox48_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox48_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox48.MouseClick
         Try
             If CheckBox48.Checked = True Then
                 ' The color only shows the state, red when checked and blue otherwise, and the
@@ -185,7 +185,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox60_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox60_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox60.MouseClick
         Try
             ' CheckBox60 to CheckBox62 behave as one choice. The clicked box turns red and the
             ' other two are unchecked and turned black. The clicked box keeps the Checked state
@@ -200,7 +200,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox61_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox61_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox61.MouseClick
         Try
             CheckBox61.ForeColor = Color.Red
             CheckBox60.Checked = False
@@ -212,7 +212,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox62_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox62_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox62.MouseClick
         Try
             CheckBox62.ForeColor = Color.Red
             CheckBox61.Checked = False
@@ -229,14 +229,14 @@ Partial Public Class Form1
     ''' into that slot. SelectedIndex is -1 when nothing in the list is selected, and no slot is
     ''' written for -1 or any index above 4.
     ''' </summary>
-    Private Sub ComboBox1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ComboBox1_MouseUp(sender As Object, e As MouseEventArgs) Handles ComboBox1.MouseUp
         HamlogQSL = ComboBox1.SelectedIndex
     End Sub
 
     ''' <summary>
     ''' Typing without a mouse pick first writes into the slot of whatever index was recorded last.
     ''' </summary>
-    Private Sub ComboBox1_KeyUp(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_KeyUp(sender As Object, e As EventArgs) Handles ComboBox1.KeyUp
         Try
             If Me.HamlogQSL = 0 Then Me.HamlogQSL_0 = ComboBox1.Text
             If Me.HamlogQSL = 1 Then Me.HamlogQSL_1 = ComboBox1.Text
@@ -249,14 +249,14 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ComboBox2_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ComboBox2_MouseUp(sender As Object, e As MouseEventArgs) Handles ComboBox2.MouseUp
         SmtpPortNo = ComboBox2.SelectedIndex
     End Sub
     ''' <summary>
     ''' This works the same way as ComboBox1: the text goes to SmtpPortNo_0 through _4, chosen by
     ''' the index recorded on MouseUp.
     ''' </summary>
-    Private Sub ComboBox2_KeyUp(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_KeyUp(sender As Object, e As EventArgs) Handles ComboBox2.KeyUp
         Try
             If Me.SmtpPortNo = 0 Then Me.SmtpPortNo_0 = ComboBox2.Text
             If Me.SmtpPortNo = 1 Then Me.SmtpPortNo_1 = ComboBox2.Text
@@ -268,19 +268,19 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ComboBox3_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ComboBox3_MouseUp(sender As Object, e As MouseEventArgs) Handles ComboBox3.MouseUp
         Timer4.Interval = 2000
         Timer4.Enabled = True
     End Sub
 
-    Private Sub ComboBox9_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ComboBox9_MouseUp(sender As Object, e As MouseEventArgs) Handles ComboBox9.MouseUp
         Pop3PortNo = ComboBox9.SelectedIndex
     End Sub
 
     ''' <summary>
     ''' This works the same way for the POP3 port slots Pop3PortNo_0 through _4.
     ''' </summary>
-    Private Sub ComboBox9_KeyUp(sender As Object, e As EventArgs)
+    Private Sub ComboBox9_KeyUp(sender As Object, e As EventArgs) Handles ComboBox9.KeyUp
         Try
             If Me.Pop3PortNo = 0 Then Me.Pop3PortNo_0 = ComboBox9.Text
             If Me.Pop3PortNo = 1 Then Me.Pop3PortNo_1 = ComboBox9.Text
@@ -292,7 +292,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub NumericUpDown11_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub NumericUpDown11_MouseUp(sender As Object, e As MouseEventArgs) Handles NumericUpDown11.MouseUp
         Try
             ' The Decimal value is converted to text, so 12 shows as "12". The thread then sleeps
             ' 100 ms before PictureBox31 is queued for repaint.
@@ -310,7 +310,7 @@ Partial Public Class Form1
     ''' button is checked, nothing opens. A browser that cannot be found throws, and the error is
     ''' shown by the Catch.
     ''' </summary>
-    Private Sub Button35_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button35_MouseClick(sender As Object, e As MouseEventArgs) Handles Button35.MouseClick
         Try
             Dim verok As String = "https://www.jarl.com/Page/Email/EmailSearch.aspx"
             If RadioButton4.Checked = True Then
@@ -330,7 +330,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button38_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button38_MouseClick(sender As Object, e As MouseEventArgs) Handles Button38.MouseClick
         Try
             Dim http As String = "http://qrz.com"
             If RadioButton4.Checked = True Then
@@ -350,7 +350,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button40_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button40_MouseClick(sender As Object, e As MouseEventArgs) Handles Button40.MouseClick
         Try
             ' The call sign is escaped for a URL path, then each "%2F" is turned back into "/" so
             ' a suffix after a slash stays a path segment. For example, "A B/1" becomes "A%20B/1".
@@ -373,7 +373,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button41_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button41_MouseClick(sender As Object, e As MouseEventArgs) Handles Button41.MouseClick
         Try
             CheckBox15.Checked = True
             If CheckBox13.Checked = True Then
@@ -423,7 +423,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' This opens the same page as Button35.
     ''' </summary>
-    Private Sub Button44_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button44_MouseClick(sender As Object, e As MouseEventArgs) Handles Button44.MouseClick
         Try
             Dim verok As String = "https://www.jarl.com/Page/Email/EmailSearch.aspx"
             If RadioButton4.Checked = True Then
@@ -443,7 +443,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button45_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button45_MouseClick(sender As Object, e As MouseEventArgs) Handles Button45.MouseClick
         Try
             Dim verok As String = "http://www.tele.soumu.go.jp/musen/SearchServlet?SK=2&DC=100&SC=1&pageID=3&CONFIRM=0&SelectID=1&SelectOW=01#result"
             If RadioButton4.Checked = True Then
@@ -464,7 +464,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button31_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button31_MouseClick(sender As Object, e As MouseEventArgs) Handles Button31.MouseClick
         Try
             Dim verok As String = "http://www.qslsoft.example/"
             If RadioButton4.Checked = True Then
@@ -484,7 +484,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button32_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button32_MouseClick(sender As Object, e As MouseEventArgs) Handles Button32.MouseClick
         Try
             Dim verok As String = "http://www.qslsoft.example/MySoft.html"
             If RadioButton4.Checked = True Then
@@ -504,7 +504,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button39_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button39_MouseClick(sender As Object, e As MouseEventArgs) Handles Button39.MouseClick
         Try
             Dim verok As String = "http://www.hamchat.example/digichat/digichat.cgi"
             If RadioButton4.Checked = True Then

@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' Each frame style has its own Try, so an error in one style is reported without skipping the
     ''' outlines drawn after it.
     ''' </summary>
-    Private Sub PictureBox1_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox1_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox1.Paint
         Try
             ' Only the style whose name equals ComboBox3.Text exactly is drawn. Any other text
             ' draws no style frame, but the border and logo outlines below still run.
@@ -267,7 +267,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
                 ' A left click records a size 3 pixels past the pointer, so the size includes the

@@ -51,7 +51,7 @@ Partial Public Class Form1
 
                 ' The picture goes down before its frame, so the frame lines lie on top of the
                 ' picture's edge.
-                g.DrawImage(PictureBox2.Image, Pic2X, Pic2Y, PictureBox2.Width * 1.8600, PictureBox2.Height * 1.8600)   'Pic 202
+                g.DrawImage(PictureBox2.Image, Pic2X, Pic2Y, PictureBox2.Width * 1.8600F, PictureBox2.Height * 1.8600F)   'Pic 202
                 ' Color.FromName does not throw for a name it does not know. It returns a fully
                 ' transparent color, so a mistyped color name makes the frame invisible instead of
                 ' raising an error.
@@ -70,19 +70,19 @@ Partial Public Class Form1
                 ' trim 4 × 2. Widths 3 and 4 use inset 1 and trim 6 × 4. Width 5 uses inset 2 and
                 ' trims 8 × 6. A width above 5 matches no branch here and no frame is drawn.
                 If aaq1 = 1 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen1, Pic2X + 0, Pic2Y + 0, PictureBox2.Width * 1.8600 - 4, PictureBox2.Height * 1.8600 - 2)
+                    g.DrawRectangle(pen1, Pic2X + 0, Pic2Y + 0, PictureBox2.Width * 1.8600F - 4, PictureBox2.Height * 1.8600F - 2)
                 End If
                 If aaq1 = 2 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen1, Pic2X + 0, Pic2Y + 0, PictureBox2.Width * 1.8600 - 4, PictureBox2.Height * 1.8600 - 2)
+                    g.DrawRectangle(pen1, Pic2X + 0, Pic2Y + 0, PictureBox2.Width * 1.8600F - 4, PictureBox2.Height * 1.8600F - 2)
                 End If
                 If aaq1 = 3 Then                                       ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen1, Pic2X + 1, Pic2Y + 1, PictureBox2.Width * 1.8600 - 6, PictureBox2.Height * 1.8600 - 4)
+                    g.DrawRectangle(pen1, Pic2X + 1, Pic2Y + 1, PictureBox2.Width * 1.8600F - 6, PictureBox2.Height * 1.8600F - 4)
                 End If
                 If aaq1 = 4 Then                                      ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen1, Pic2X + 1, Pic2Y + 1, PictureBox2.Width * 1.8600 - 6, PictureBox2.Height * 1.8600 - 4)
+                    g.DrawRectangle(pen1, Pic2X + 1, Pic2Y + 1, PictureBox2.Width * 1.8600F - 6, PictureBox2.Height * 1.8600F - 4)
                 End If
                 If aaq1 = 5 Then                                     ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen1, Pic2X + 2, Pic2Y + 2, PictureBox2.Width * 1.8600 - 8, PictureBox2.Height * 1.8600 - 6)
+                    g.DrawRectangle(pen1, Pic2X + 2, Pic2Y + 2, PictureBox2.Width * 1.8600F - 8, PictureBox2.Height * 1.8600F - 6)
                 End If
                 pen1.Dispose()
             End If
@@ -104,7 +104,7 @@ Partial Public Class Form1
 
                 ' Picture 3 is drawn after picture 2, so where the two overlap, picture 3 and its
                 ' frame are on top.
-                g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, PictureBox3.Width * 1.8600, PictureBox3.Height * 1.8600)   'Pic 203
+                g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, PictureBox3.Width * 1.8600F, PictureBox3.Height * 1.8600F)   'Pic 203
                 Dim kaz2 As New SolidBrush(Color.FromName(TextBox212.Text))         '数字Popsect waku　色
                 Dim aaq2 As Integer = Convert.ToInt32(P3_NumericUpDown1.Value)         '数字Popsect waku 太さ
                 Dim pen2 As New Pen(kaz2, aaq2)
@@ -114,19 +114,19 @@ Partial Public Class Form1
                 If aaq2 = 1 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
                     ' The inset and trim steps match the picture 2 frame exactly, so both number
                     ' frames look alike at the same width setting.
-                    g.DrawRectangle(pen2, Pic3X + 0, Pic3Y + 0, PictureBox3.Width * 1.8600 - 4, PictureBox3.Height * 1.8600 - 2)
+                    g.DrawRectangle(pen2, Pic3X + 0, Pic3Y + 0, PictureBox3.Width * 1.8600F - 4, PictureBox3.Height * 1.8600F - 2)
                 End If
                 If aaq2 = 2 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen2, Pic3X + 0, Pic3Y + 0, PictureBox3.Width * 1.8600 - 4, PictureBox3.Height * 1.8600 - 2)
+                    g.DrawRectangle(pen2, Pic3X + 0, Pic3Y + 0, PictureBox3.Width * 1.8600F - 4, PictureBox3.Height * 1.8600F - 2)
                 End If
                 If aaq2 = 3 Then                                       ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen2, Pic3X + 1, Pic3Y + 1, PictureBox3.Width * 1.8600 - 6, PictureBox3.Height * 1.8600 - 4)
+                    g.DrawRectangle(pen2, Pic3X + 1, Pic3Y + 1, PictureBox3.Width * 1.8600F - 6, PictureBox3.Height * 1.8600F - 4)
                 End If
                 If aaq2 = 4 Then                                      ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen2, Pic3X + 1, Pic3Y + 1, PictureBox3.Width * 1.8600 - 6, PictureBox3.Height * 1.8600 - 4)
+                    g.DrawRectangle(pen2, Pic3X + 1, Pic3Y + 1, PictureBox3.Width * 1.8600F - 6, PictureBox3.Height * 1.8600F - 4)
                 End If
                 If aaq2 = 5 Then                                     ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                    g.DrawRectangle(pen2, Pic3X + 2, Pic3Y + 2, PictureBox3.Width * 1.8600 - 8, PictureBox3.Height * 1.8600 - 6)
+                    g.DrawRectangle(pen2, Pic3X + 2, Pic3Y + 2, PictureBox3.Width * 1.8600F - 8, PictureBox3.Height * 1.8600F - 6)
                 End If
                 pen2.Dispose()
             End If
@@ -159,49 +159,49 @@ Partial Public Class Form1
                 ' gives inset 1 and height minus 23. Width 9 gives inset 5 and height minus 31.
                 ' Even the thinnest frame is 22 or more pixels shorter than the scaled picture
                 ' height.
-                g.DrawRectangle(pen1, Pic1X + 1, Pic1Y + 1, PictureBox1.Width * 1.8600 + 3, PictureBox1.Height * 1.8600 - 23)
+                g.DrawRectangle(pen1, Pic1X + 1, Pic1Y + 1, PictureBox1.Width * 1.8600F + 3, PictureBox1.Height * 1.8600F - 23)
             End If
             If aaq1 = 2 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 1, Pic1Y + 1, PictureBox1.Width * 1.8600 + 2, PictureBox1.Height * 1.8600 - 24)
+                g.DrawRectangle(pen1, Pic1X + 1, Pic1Y + 1, PictureBox1.Width * 1.8600F + 2, PictureBox1.Height * 1.8600F - 24)
             End If
             If aaq1 = 3 Then                                       ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 2, Pic1Y + 2, PictureBox1.Width * 1.8600 - 1, PictureBox1.Height * 1.8600 - 25)
+                g.DrawRectangle(pen1, Pic1X + 2, Pic1Y + 2, PictureBox1.Width * 1.8600F - 1, PictureBox1.Height * 1.8600F - 25)
             End If
             If aaq1 = 4 Then                                      ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 2, Pic1Y + 2, PictureBox1.Width * 1.8600 - 0, PictureBox1.Height * 1.8600 - 26)
+                g.DrawRectangle(pen1, Pic1X + 2, Pic1Y + 2, PictureBox1.Width * 1.8600F - 0, PictureBox1.Height * 1.8600F - 26)
             End If
             If aaq1 = 5 Then                                     ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 3, Pic1Y + 3, PictureBox1.Width * 1.8600 - 1, PictureBox1.Height * 1.8600 - 27)
+                g.DrawRectangle(pen1, Pic1X + 3, Pic1Y + 3, PictureBox1.Width * 1.8600F - 1, PictureBox1.Height * 1.8600F - 27)
             End If
             If aaq1 = 6 Then                                     ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 3, Pic1Y + 3, PictureBox1.Width * 1.8600 - 2, PictureBox1.Height * 1.8600 - 28)
+                g.DrawRectangle(pen1, Pic1X + 3, Pic1Y + 3, PictureBox1.Width * 1.8600F - 2, PictureBox1.Height * 1.8600F - 28)
             End If
             If aaq1 = 7 Then                                    ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 4, Pic1Y + 4, PictureBox1.Width * 1.8600 - 3, PictureBox1.Height * 1.8600 - 29)
+                g.DrawRectangle(pen1, Pic1X + 4, Pic1Y + 4, PictureBox1.Width * 1.8600F - 3, PictureBox1.Height * 1.8600F - 29)
             End If
             If aaq1 = 8 Then                                    ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 4, Pic1Y + 4, PictureBox1.Width * 1.8600 - 4, PictureBox1.Height * 1.8600 - 30)
+                g.DrawRectangle(pen1, Pic1X + 4, Pic1Y + 4, PictureBox1.Width * 1.8600F - 4, PictureBox1.Height * 1.8600F - 30)
             End If
             If aaq1 = 9 Then                                   ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 5, Pic1Y + 5, PictureBox1.Width * 1.8600 - 5, PictureBox1.Height * 1.8600 - 31)
+                g.DrawRectangle(pen1, Pic1X + 5, Pic1Y + 5, PictureBox1.Width * 1.8600F - 5, PictureBox1.Height * 1.8600F - 31)
             End If
             If aaq1 = THW_QSL Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 5, Pic1Y + 5, PictureBox1.Width * 1.8600 - 6, PictureBox1.Height * 1.8600 - 32)
+                g.DrawRectangle(pen1, Pic1X + 5, Pic1Y + 5, PictureBox1.Width * 1.8600F - 6, PictureBox1.Height * 1.8600F - 32)
             End If
             If aaq1 = THW_NAME Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 6, Pic1Y + 6, PictureBox1.Width * 1.8600 - 6, PictureBox1.Height * 1.8600 - 33)
+                g.DrawRectangle(pen1, Pic1X + 6, Pic1Y + 6, PictureBox1.Width * 1.8600F - 6, PictureBox1.Height * 1.8600F - 33)
             End If
             If aaq1 = THW_QTH Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 6, Pic1Y + 6, PictureBox1.Width * 1.8600 - 7, PictureBox1.Height * 1.8600 - 34)
+                g.DrawRectangle(pen1, Pic1X + 6, Pic1Y + 6, PictureBox1.Width * 1.8600F - 7, PictureBox1.Height * 1.8600F - 34)
             End If
             If aaq1 = THW_REMARKS1 Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 7, Pic1Y + 7, PictureBox1.Width * 1.8600 - 8, PictureBox1.Height * 1.8600 - 36)
+                g.DrawRectangle(pen1, Pic1X + 7, Pic1Y + 7, PictureBox1.Width * 1.8600F - 8, PictureBox1.Height * 1.8600F - 36)
             End If
             If aaq1 = THW_REMARKS2 Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 7, Pic1Y + 7, PictureBox1.Width * 1.8600 - 9, PictureBox1.Height * 1.8600 - 36)
+                g.DrawRectangle(pen1, Pic1X + 7, Pic1Y + 7, PictureBox1.Width * 1.8600F - 9, PictureBox1.Height * 1.8600F - 36)
             End If
             If aaq1 = THW_ALL Then                                 ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
-                g.DrawRectangle(pen1, Pic1X + 8, Pic1Y + 8, PictureBox1.Width * 1.8600 - 10, PictureBox1.Height * 1.8600 - 36)
+                g.DrawRectangle(pen1, Pic1X + 8, Pic1Y + 8, PictureBox1.Width * 1.8600F - 10, PictureBox1.Height * 1.8600F - 36)
             End If
             pen1.Dispose()
         End If
@@ -2576,17 +2576,17 @@ Partial Public Class Form1
                 ' All offsets in these tables are exact multiples of the 1.86 scale: 55.8 = 30 ×
                 ' 1.86, 111.6 = 60 × 1.86, 930 = 500 × 1.86.
                 g.DrawRectangle(pen47, Pic47X, Pic47Y + 0, 930, 167)                     '外枠
-                g.DrawLine(pen47, Pic47X, Pic47Y + 55.8, Pic47X + 930, Pic47Y + 55.8)      '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 111.6, Pic47X + 930, Pic47Y + 111.6)   '内枠_08    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 55.8F, Pic47X + 930, Pic47Y + 55.8F)      '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 111.6F, Pic47X + 930, Pic47Y + 111.6F)   '内枠_08    横線
 
                 ' The column dividers at 195.3, 372, 530.1 and 762.6 equal 105, 200, 285 and 410
                 ' times 1.86. They run from the first row line down to the bottom, so the header
                 ' row has no dividers.
-                g.DrawLine(pen47, Pic47X + 195.3, Pic47Y + 55.8, Pic47X + 195.3, Pic47Y + 167.4)      '内枠_01    縦線
-                g.DrawLine(pen47, Pic47X + 372, Pic47Y + 55.8, Pic47X + 372, Pic47Y + 167.4)          '内枠_02    縦線
+                g.DrawLine(pen47, Pic47X + 195.3F, Pic47Y + 55.8F, Pic47X + 195.3F, Pic47Y + 167.4F)      '内枠_01    縦線
+                g.DrawLine(pen47, Pic47X + 372, Pic47Y + 55.8F, Pic47X + 372, Pic47Y + 167.4F)          '内枠_02    縦線
 
-                g.DrawLine(pen47, Pic47X + 530.1, Pic47Y + 55.8, Pic47X + 530.1, Pic47Y + 167.4)      '内枠_03    縦線
-                g.DrawLine(pen47, Pic47X + 762.6, Pic47Y + 55.8, Pic47X + 762.6, Pic47Y + 167.4)      '内枠_04    縦線
+                g.DrawLine(pen47, Pic47X + 530.1F, Pic47Y + 55.8F, Pic47X + 530.1F, Pic47Y + 167.4F)      '内枠_03    縦線
+                g.DrawLine(pen47, Pic47X + 762.6F, Pic47Y + 55.8F, Pic47X + 762.6F, Pic47Y + 167.4F)      '内枠_04    縦線
 
                 pen47.Dispose()
             End If
@@ -2612,18 +2612,18 @@ Partial Public Class Form1
                 ' of the table.
                 g.DrawLine(pen47, Pic47X, Pic47Y, Pic47X + 372, Pic47Y)                            '外枠
 
-                g.DrawRectangle(pen47, Pic47X, Pic47Y + 18.6, 930, THW_Get_QTH)                            '内枠_14    横線
+                g.DrawRectangle(pen47, Pic47X, Pic47Y + 18.6F, 930, THW_Get_QTH)                            '内枠_14    横線
                 ' The row line at 74.4 sits 55.8 below the table top at 18.6, the same row height
                 ' as Type A.
-                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4, Pic47X + 930, Pic47Y + 74.4)             '内枠_08    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4F, Pic47X + 930, Pic47Y + 74.4F)             '内枠_08    横線
 
                 ' Type B's dividers sit at the same x positions as Type A's, but run from 18.6 to
                 ' 130.2.
-                g.DrawLine(pen47, Pic47X + 195.3, Pic47Y + 18.6, Pic47X + 195.3, Pic47Y + 130.2)   '内枠_01    縦線
-                g.DrawLine(pen47, Pic47X + 372, Pic47Y + 18.6, Pic47X + 372, Pic47Y + 130.2)       '内枠_02    縦線
+                g.DrawLine(pen47, Pic47X + 195.3F, Pic47Y + 18.6F, Pic47X + 195.3F, Pic47Y + 130.2F)   '内枠_01    縦線
+                g.DrawLine(pen47, Pic47X + 372, Pic47Y + 18.6F, Pic47X + 372, Pic47Y + 130.2F)       '内枠_02    縦線
 
-                g.DrawLine(pen47, Pic47X + 530.1, Pic47Y + 18.6, Pic47X + 530.1, Pic47Y + 130.2)   '内枠_03    縦線
-                g.DrawLine(pen47, Pic47X + 762.6, Pic47Y + 18.6, Pic47X + 762.6, Pic47Y + 130.2)   '内枠_04    縦線
+                g.DrawLine(pen47, Pic47X + 530.1F, Pic47Y + 18.6F, Pic47X + 530.1F, Pic47Y + 130.2F)   '内枠_03    縦線
+                g.DrawLine(pen47, Pic47X + 762.6F, Pic47Y + 18.6F, Pic47X + 762.6F, Pic47Y + 130.2F)   '内枠_04    縦線
 
                 pen47.Dispose()
             End If
@@ -2647,11 +2647,11 @@ Partial Public Class Form1
                 ' Type C is a single column 372 wide (200 × 1.86). A header of 74.4 is followed by
                 ' rows every 55.8: 130.2, 186, 241.8 and 297.6.
                 g.DrawRectangle(pen47, Pic47X, Pic47Y + 0, 372, 353)                           '外枠
-                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4, Pic47X + 372, Pic47Y + 74.4)            '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 130.2, Pic47X + 372, Pic47Y + 130.2)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4F, Pic47X + 372, Pic47Y + 74.4F)            '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 130.2F, Pic47X + 372, Pic47Y + 130.2F)         '内枠_14    横線
                 g.DrawLine(pen47, Pic47X, Pic47Y + 186, Pic47X + 372, Pic47Y + 186)             '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 241.8, Pic47X + 372, Pic47Y + 241.8)         '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 297.6, Pic47X + 372, Pic47Y + 297.6)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 241.8F, Pic47X + 372, Pic47Y + 241.8F)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 297.6F, Pic47X + 372, Pic47Y + 297.6F)         '内枠_14    横線
 
                 pen47.Dispose()
             End If
@@ -2672,15 +2672,15 @@ Partial Public Class Form1
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
                 g.DrawRectangle(pen47, Pic47X, Pic47Y + 0, 372, 353)                           '外枠
-                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4, Pic47X + 372, Pic47Y + 74.4)           '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 130.2, Pic47X + 372, Pic47Y + 130.2)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 74.4F, Pic47X + 372, Pic47Y + 74.4F)           '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 130.2F, Pic47X + 372, Pic47Y + 130.2F)         '内枠_14    横線
                 g.DrawLine(pen47, Pic47X, Pic47Y + 186, Pic47X + 372, Pic47Y + 186)             '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 241.8, Pic47X + 372, Pic47Y + 241.8)         '内枠_14    横線
-                g.DrawLine(pen47, Pic47X, Pic47Y + 297.6, Pic47X + 372, Pic47Y + 297.6)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 241.8F, Pic47X + 372, Pic47Y + 241.8F)         '内枠_14    横線
+                g.DrawLine(pen47, Pic47X, Pic47Y + 297.6F, Pic47X + 372, Pic47Y + 297.6F)         '内枠_14    横線
 
                 ' Type D is Type C plus one vertical divider at 154.38 (83 × 1.86), running below
                 ' the header.
-                g.DrawLine(pen47, Pic47X + 154.38, Pic47Y + 74.4, Pic47X + 154.38, Pic47Y + 353.4)             '内枠_15    縦線     New_2015/06/22
+                g.DrawLine(pen47, Pic47X + 154.38F, Pic47Y + 74.4F, Pic47X + 154.38F, Pic47Y + 353.4F)             '内枠_15    縦線     New_2015/06/22
 
                 pen47.Dispose()
             End If
@@ -2706,20 +2706,20 @@ Partial Public Class Form1
                 ' Each column gets two underlines, at 65.1 and 120.9 (35 and 65 times 1.86), 55.8
                 ' apart. The five column segments leave gaps between them, so the underlines do
                 ' not join into one rule.
-                g.DrawLine(pen47, Pic47X + 18.6, Pic47Y + 65.1, Pic47X + 186, Pic47Y + 65.1)    '内枠_13     縦線->横線
-                g.DrawLine(pen47, Pic47X + 18.6, Pic47Y + 120.9, Pic47X + 186, Pic47Y + 120.9)  '内枠_13     縦線->横線
+                g.DrawLine(pen47, Pic47X + 18.6F, Pic47Y + 65.1F, Pic47X + 186, Pic47Y + 65.1F)    '内枠_13     縦線->横線
+                g.DrawLine(pen47, Pic47X + 18.6F, Pic47Y + 120.9F, Pic47X + 186, Pic47Y + 120.9F)  '内枠_13     縦線->横線
 
-                g.DrawLine(pen47, Pic47X + 213.9, Pic47Y + 65.1, Pic47X + 368.28, Pic47Y + 65.1)    '内枠_13     縦線2->横線2
-                g.DrawLine(pen47, Pic47X + 213.9, Pic47Y + 120.9, Pic47X + 368.28, Pic47Y + 120.9)  '内枠_13     縦線2->横線2
+                g.DrawLine(pen47, Pic47X + 213.9F, Pic47Y + 65.1F, Pic47X + 368.28F, Pic47Y + 65.1F)    '内枠_13     縦線2->横線2
+                g.DrawLine(pen47, Pic47X + 213.9F, Pic47Y + 120.9F, Pic47X + 368.28F, Pic47Y + 120.9F)  '内枠_13     縦線2->横線2
 
-                g.DrawLine(pen47, Pic47X + 386.88, Pic47Y + 65.1, Pic47X + 507.78, Pic47Y + 65.1)        '内枠_13     縦線3->横線3
-                g.DrawLine(pen47, Pic47X + 386.88, Pic47Y + 120.9, Pic47X + 507.78, Pic47Y + 120.9)      '内枠_13     縦線3->横線3
+                g.DrawLine(pen47, Pic47X + 386.88F, Pic47Y + 65.1F, Pic47X + 507.78F, Pic47Y + 65.1F)        '内枠_13     縦線3->横線3
+                g.DrawLine(pen47, Pic47X + 386.88F, Pic47Y + 120.9F, Pic47X + 507.78F, Pic47Y + 120.9F)      '内枠_13     縦線3->横線3
 
-                g.DrawLine(pen47, Pic47X + 530.1, Pic47Y + 65.1, Pic47X + 706.8, Pic47Y + 65.1)          '内枠_13     縦線4->横線4
-                g.DrawLine(pen47, Pic47X + 530.1, Pic47Y + 120.9, Pic47X + 706.8, Pic47Y + 120.9)        '内枠_13     縦線4->横線4
+                g.DrawLine(pen47, Pic47X + 530.1F, Pic47Y + 65.1F, Pic47X + 706.8F, Pic47Y + 65.1F)          '内枠_13     縦線4->横線4
+                g.DrawLine(pen47, Pic47X + 530.1F, Pic47Y + 120.9F, Pic47X + 706.8F, Pic47Y + 120.9F)        '内枠_13     縦線4->横線4
 
-                g.DrawLine(pen47, Pic47X + 725.4, Pic47Y + 65.1, Pic47X + 855.6, Pic47Y + 65.1)       '内枠_13     縦線5->横線5
-                g.DrawLine(pen47, Pic47X + 725.4, Pic47Y + 120.9, Pic47X + 855.6, Pic47Y + 120.9)     '内枠_13     縦線5->横線5
+                g.DrawLine(pen47, Pic47X + 725.4F, Pic47Y + 65.1F, Pic47X + 855.6F, Pic47Y + 65.1F)       '内枠_13     縦線5->横線5
+                g.DrawLine(pen47, Pic47X + 725.4F, Pic47Y + 120.9F, Pic47X + 855.6F, Pic47Y + 120.9F)     '内枠_13     縦線5->横線5
 
                 pen47.Dispose()
             End If
@@ -2739,15 +2739,15 @@ Partial Public Class Form1
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
                 g.DrawEllipse(pen47, Pic47X + 0, Pic47Y + 0, 372, WM_COPYDATA)                'タイトル
-                g.DrawEllipse(pen47, Pic47X + 0, Pic47Y + 74.4, 223, THW_Get_QTH)                 '内枠_Date         楕円
+                g.DrawEllipse(pen47, Pic47X + 0, Pic47Y + 74.4F, 223, THW_Get_QTH)                 '内枠_Date         楕円
                 ' The ellipses step 186 pixels apart across the table. Each is 223 wide, so
                 ' neighbours overlap by 37 pixels.
-                g.DrawEllipse(pen47, Pic47X + 186, Pic47Y + 74.4, 223, THW_Get_QTH)               '内枠_Time         楕円
-                g.DrawEllipse(pen47, Pic47X + 372, Pic47Y + 74.4, 223, THW_Get_QTH)               '内枠_Freq         楕円
-                g.DrawEllipse(pen47, Pic47X + 558, Pic47Y + 74.4, 223, THW_Get_QTH)               '内枠_Mode         楕円
+                g.DrawEllipse(pen47, Pic47X + 186, Pic47Y + 74.4F, 223, THW_Get_QTH)               '内枠_Time         楕円
+                g.DrawEllipse(pen47, Pic47X + 372, Pic47Y + 74.4F, 223, THW_Get_QTH)               '内枠_Freq         楕円
+                g.DrawEllipse(pen47, Pic47X + 558, Pic47Y + 74.4F, 223, THW_Get_QTH)               '内枠_Mode         楕円
                 ' 374 + 370 = 744 = 4 × 186, which keeps this ellipse on the same 186-pixel step
                 ' as the others.
-                g.DrawEllipse(pen47, Pic47X + 374 + 370, Pic47Y + 74.4, 223, THW_Get_QTH)         '内枠_Browse       楕円
+                g.DrawEllipse(pen47, Pic47X + 374 + 370, Pic47Y + 74.4F, 223, THW_Get_QTH)         '内枠_Browse       楕円
 
                 pen47.Dispose()
             End If

@@ -75,7 +75,7 @@ Partial Public Class Form1
                 ' sized 200x120 is drawn at (90, 45) sized 180x108.
                 Pic2X = PictureBox2.Location.X * 0.9
                 Pic2Y = PictureBox2.Location.Y * 0.9
-                g.DrawImage(PictureBox2.Image, Pic2X, Pic2Y, (PictureBox2.Width * 0.9), (PictureBox2.Height * 0.9))
+                g.DrawImage(PictureBox2.Image, Pic2X, Pic2Y, (PictureBox2.Width * 0.9F), (PictureBox2.Height * 0.9F))
 
                 Dim myBrush As New SolidBrush(Color.FromName(TextBox211.Text))
                 Dim PenW As Integer = P2_NumericUpDown1.Value
@@ -85,11 +85,11 @@ Partial Public Class Form1
                 ' 3 and 4, and 3 px for 5. GDI+ centres the pen on the rectangle edge, so this
                 ' shift keeps the frame mostly outside the picture. Widths above 5 draw no frame
                 ' here.
-                If PenW = 1 Then g.DrawRectangle(myPen, Pic2X - 1, Pic2Y - 1, (PictureBox2.Width * 0.9) + 1, (PictureBox2.Height * 0.9) + 1)
-                If PenW = 2 Then g.DrawRectangle(myPen, Pic2X - 1, Pic2Y - 1, (PictureBox2.Width * 0.9) + 2, (PictureBox2.Height * 0.9) + 2)
-                If PenW = 3 Then g.DrawRectangle(myPen, Pic2X - 2, Pic2Y - 2, (PictureBox2.Width * 0.9) + 3, (PictureBox2.Height * 0.9) + 3)
-                If PenW = 4 Then g.DrawRectangle(myPen, Pic2X - 2, Pic2Y - 2, (PictureBox2.Width * 0.9) + 4, (PictureBox2.Height * 0.9) + 4)
-                If PenW = 5 Then g.DrawRectangle(myPen, Pic2X - 3, Pic2Y - 3, (PictureBox2.Width * 0.9) + 5, (PictureBox2.Height * 0.9) + 5)
+                If PenW = 1 Then g.DrawRectangle(myPen, Pic2X - 1, Pic2Y - 1, (PictureBox2.Width * 0.9F) + 1, (PictureBox2.Height * 0.9F) + 1)
+                If PenW = 2 Then g.DrawRectangle(myPen, Pic2X - 1, Pic2Y - 1, (PictureBox2.Width * 0.9F) + 2, (PictureBox2.Height * 0.9F) + 2)
+                If PenW = 3 Then g.DrawRectangle(myPen, Pic2X - 2, Pic2Y - 2, (PictureBox2.Width * 0.9F) + 3, (PictureBox2.Height * 0.9F) + 3)
+                If PenW = 4 Then g.DrawRectangle(myPen, Pic2X - 2, Pic2Y - 2, (PictureBox2.Width * 0.9F) + 4, (PictureBox2.Height * 0.9F) + 4)
+                If PenW = 5 Then g.DrawRectangle(myPen, Pic2X - 3, Pic2Y - 3, (PictureBox2.Width * 0.9F) + 5, (PictureBox2.Height * 0.9F) + 5)
                 myPen.Dispose()
             End If
 
@@ -103,17 +103,17 @@ Partial Public Class Form1
 
                 Pic3X = PictureBox3.Location.X * 0.9
                 Pic3Y = PictureBox3.Location.Y * 0.9
-                g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, (PictureBox3.Width * 0.9), (PictureBox3.Height * 0.9))
+                g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, (PictureBox3.Width * 0.9F), (PictureBox3.Height * 0.9F))
 
                 Dim myBrush As New SolidBrush(Color.FromName(TextBox212.Text))
                 Dim PenW As Integer = P3_NumericUpDown1.Value
                 Dim myPen = New Pen(myBrush, PenW)
                 If PenW = 0 Then g.DrawRectangle(myPen, 0, 0, 0, 0)
-                If PenW = 1 Then g.DrawRectangle(myPen, Pic3X - 1, Pic3Y - 1, (PictureBox3.Width * 0.9) + 1, (PictureBox3.Height * 0.9) + 1)
-                If PenW = 2 Then g.DrawRectangle(myPen, Pic3X - 1, Pic3Y - 1, (PictureBox3.Width * 0.9) + 2, (PictureBox3.Height * 0.9) + 2)
-                If PenW = 3 Then g.DrawRectangle(myPen, Pic3X - 2, Pic3Y - 2, (PictureBox3.Width * 0.9) + 3, (PictureBox3.Height * 0.9) + 3)
-                If PenW = 4 Then g.DrawRectangle(myPen, Pic3X - 2, Pic3Y - 2, (PictureBox3.Width * 0.9) + 4, (PictureBox3.Height * 0.9) + 4)
-                If PenW = 5 Then g.DrawRectangle(myPen, Pic3X - 3, Pic3Y - 3, (PictureBox3.Width * 0.9) + 5, (PictureBox3.Height * 0.9) + 5)
+                If PenW = 1 Then g.DrawRectangle(myPen, Pic3X - 1, Pic3Y - 1, (PictureBox3.Width * 0.9F) + 1, (PictureBox3.Height * 0.9F) + 1)
+                If PenW = 2 Then g.DrawRectangle(myPen, Pic3X - 1, Pic3Y - 1, (PictureBox3.Width * 0.9F) + 2, (PictureBox3.Height * 0.9F) + 2)
+                If PenW = 3 Then g.DrawRectangle(myPen, Pic3X - 2, Pic3Y - 2, (PictureBox3.Width * 0.9F) + 3, (PictureBox3.Height * 0.9F) + 3)
+                If PenW = 4 Then g.DrawRectangle(myPen, Pic3X - 2, Pic3Y - 2, (PictureBox3.Width * 0.9F) + 4, (PictureBox3.Height * 0.9F) + 4)
+                If PenW = 5 Then g.DrawRectangle(myPen, Pic3X - 3, Pic3Y - 3, (PictureBox3.Width * 0.9F) + 5, (PictureBox3.Height * 0.9F) + 5)
                 myPen.Dispose()
 
             Else
@@ -141,63 +141,63 @@ Partial Public Class Form1
             End If
 
             If PenW = 1 Then
-                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9) + 2, (PictureBox1.Height * 0.9) + 2)
+                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9F) + 2, (PictureBox1.Height * 0.9F) + 2)
             End If
 
             If PenW = 2 Then
-                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9) + 2, (PictureBox1.Height * 0.9) + 2)
+                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9F) + 2, (PictureBox1.Height * 0.9F) + 2)
             End If
 
             If PenW = 3 Then
-                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9) - 0, (PictureBox1.Height * 0.9) - 0)
+                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9F) - 0, (PictureBox1.Height * 0.9F) - 0)
             End If
 
             If PenW = 4 Then
-                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9) - 0, (PictureBox1.Height * 0.9) - 0)
+                g.DrawRectangle(myPen, Pic1X + 0, Pic1Y + 0, (PictureBox1.Width * 0.9F) - 0, (PictureBox1.Height * 0.9F) - 0)
             End If
 
             If PenW = 5 Then
-                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9) - 2, (PictureBox1.Height * 0.9) - 2)
+                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9F) - 2, (PictureBox1.Height * 0.9F) - 2)
             End If
 
             If PenW = 6 Then
-                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9) - 2, (PictureBox1.Height * 0.9) - 2)
+                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9F) - 2, (PictureBox1.Height * 0.9F) - 2)
             End If
 
             If PenW = 7 Then
-                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9) - 4, (PictureBox1.Height * 0.9) - 4)
+                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9F) - 4, (PictureBox1.Height * 0.9F) - 4)
             End If
 
             If PenW = 8 Then
-                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9) - 4, (PictureBox1.Height * 0.9) - 4)
+                g.DrawRectangle(myPen, Pic1X + 1, Pic1Y + 1, (PictureBox1.Width * 0.9F) - 4, (PictureBox1.Height * 0.9F) - 4)
             End If
 
             If PenW = 9 Then
-                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9) - 4, (PictureBox1.Height * 0.9) - 4)
+                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9F) - 4, (PictureBox1.Height * 0.9F) - 4)
             End If
 
             If PenW = THW_QSL Then
-                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9) - 6, (PictureBox1.Height * 0.9) - 6)
+                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9F) - 6, (PictureBox1.Height * 0.9F) - 6)
             End If
 
             If PenW = THW_NAME Then
-                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9) - 6, (PictureBox1.Height * 0.9) - 6)
+                g.DrawRectangle(myPen, Pic1X + 2, Pic1Y + 2, (PictureBox1.Width * 0.9F) - 6, (PictureBox1.Height * 0.9F) - 6)
             End If
 
             If PenW = THW_QTH Then
-                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9) - 6, (PictureBox1.Height * 0.9) - 6)
+                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9F) - 6, (PictureBox1.Height * 0.9F) - 6)
             End If
 
             If PenW = THW_REMARKS1 Then
-                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9) - 8, (PictureBox1.Height * 0.9) - 8)
+                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9F) - 8, (PictureBox1.Height * 0.9F) - 8)
             End If
 
             If PenW = THW_REMARKS2 Then
-                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9) - 8, (PictureBox1.Height * 0.9) - 8)
+                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9F) - 8, (PictureBox1.Height * 0.9F) - 8)
             End If
 
             If PenW = THW_ALL Then
-                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9) - 8, (PictureBox1.Height * 0.9) - 8)
+                g.DrawRectangle(myPen, Pic1X + 3, Pic1Y + 3, (PictureBox1.Width * 0.9F) - 8, (PictureBox1.Height * 0.9F) - 8)
             End If
 
             myPen.Dispose()

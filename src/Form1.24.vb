@@ -53,7 +53,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button4_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button4_MouseClick(sender As Object, e As MouseEventArgs) Handles Button4.MouseClick
 
         Try
             Dim result As DialogResult = ColorDialog1.ShowDialog()
@@ -113,7 +113,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles NumericUpDown1.MouseUp
 
         Try
             ' The UI thread is blocked for 500 ms, so no input or painting is handled until the
@@ -128,7 +128,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CheckBox18_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox18_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox18.MouseClick
 
         Try
             Threading.Thread.Sleep(500)
@@ -357,7 +357,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub PictureBox2_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox2_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox2.Paint
 
         Try
             Dim txtStyle As FontStyle
@@ -374,7 +374,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox48_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox48_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox48.Paint
 
         Try
             Dim txtStyle As FontStyle
@@ -389,7 +389,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox48_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox48_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox48.MouseDown
 
         Try
             If (e.Button = MouseButtons.Left) Then
@@ -408,7 +408,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox2_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox2_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseDown
 
         Try
             If (e.Button = MouseButtons.Left) Then
@@ -429,7 +429,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureBox48_MouseUP(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox48_MouseUP(sender As Object, e As MouseEventArgs) Handles PictureBox48.MouseUp
 
         Try
             Pic48X = PictureBox48.Location.X
@@ -449,7 +449,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub PictureBox48_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox48_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox48.MouseMove
 
         Try
             If (e.Button = MouseButtons.Left) Then
@@ -541,7 +541,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub P2_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub P2_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles P2_CheckBox1.MouseClick
 
         Try
             If P2_CheckBox1.Checked = True Then
@@ -569,7 +569,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub P2_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub P2_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles P2_NumericUpDown1.MouseUp
 
         Try
             PictureBox1.Invalidate()

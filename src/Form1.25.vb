@@ -292,7 +292,7 @@ Partial Public Class Form1
 
     End Function
 
-    Private Sub PictureBox3_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox3_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox3.Paint
         Try
             With e.Graphics
                 Dim myFontStyle As FontStyle = FontStyle.Regular
@@ -308,7 +308,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub PictureBox49_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox49_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox49.Paint
 
 
         Try
@@ -327,7 +327,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox49_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox49_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
                 ' Left button: store the grab offset within the overlay, so dragging keeps that
@@ -347,7 +347,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub PictureBox3_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox3_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox3.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
             End If
@@ -365,7 +365,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox49_MouseUP(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox49_MouseUP(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseUp
 
         Try
             Pic49X = PictureBox49.Location.X
@@ -390,7 +390,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox49_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox49_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseMove
         Try
             If e.Button = MouseButtons.Left Then
                 ' Cursor in form client coordinates minus the grab offset, e.g. grabbed at (15,10)
@@ -457,7 +457,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub P3_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub P3_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles P3_NumericUpDown1.MouseUp
         Try
             ' Repaint PictureBox1 after the value changes.
             PictureBox1.Invalidate()

@@ -15,11 +15,6 @@ Partial Public Class Form1
 #Region " 42番 "
 #End Region
     Dim MyPath_exe$
-    Dim Pic3_AD$, Pic3_Jpg$      '影响里面数值。
-    Dim Pic40_AD$, Pic40_Jpg$             '影响里面数值。
-    Dim Pic40X%, Pic40Y%
-    Dim Pic50X%, Pic50Y%
-    Dim Pic52X%, Pic52Y%
 
 #Region " Pictur 3 " '凸黑圖。
     Private Sub Pic3_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -81,7 +76,7 @@ Partial Public Class Form1
             MessageBox.Show("Pic3_Past_Click" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub P3_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub P3_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P3_CheckBox1.MouseClick
         Try
             If P3_CheckBox1.Checked = True Then
                 P3_NumericUpDown1.Visible = True
@@ -328,7 +323,7 @@ Partial Public Class Form1
     End Function
 #End Region
 
-    Private Sub PictureBox40_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox40_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox40.Paint
         Try
             Dim fs As FontStyle = FontStyle.Regular
             Dim f As Font = New Font("Arial", 9.75, fs)
@@ -342,7 +337,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox40.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox50_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox50.Paint
         Try
             Dim fs As FontStyle = FontStyle.Regular
             Dim f As Font = New Font("Arial", 9.75, fs)
@@ -354,7 +349,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox50.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox50_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
                 ' This is the grab offset inside PictureBox50 plus 3 px. A press at (20, 10) gives
@@ -372,7 +367,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox50.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox40_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox40_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox40.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
             End If
@@ -388,7 +383,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox40.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox50_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseUp
         Try
             Pic50X = PictureBox50.Location.X
             Pic50Y = PictureBox50.Location.Y
@@ -407,7 +402,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseMove
         Try
             If e.Button = MouseButtons.Left Then
                 Dim pic As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
@@ -491,7 +486,7 @@ Partial Public Class Form1
             MessageBox.Show(" Private Sub Obi1_Pest_Click" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Obi1_CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Obi1_CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles Obi1_CheckBox1.CheckedChanged
         Try
             If Obi1_CheckBox1.Checked = True Then
                 Obi1_NumericUpDown1.Visible = True
@@ -525,7 +520,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Obi1_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Obi1_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles Obi1_NumericUpDown1.MouseUp
         Pic40T1_Scroll()
     End Sub
     ''' <summary>

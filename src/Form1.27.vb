@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.IO.Ports
 Imports System.String
 Imports System.Threading
-Imports System.Text.Encoding
 Imports System.Net.Sockets
 Imports System.Drawing.Drawing2D
 Imports System.ComponentModel
@@ -159,7 +158,7 @@ Partial Public Class Form1
         Dim Size_Point() As Point = {Pcenter, s0, s1, s2, s3, s4, s5, s6}
         Return Size_Point
     End Function
-    Private Sub PictureBox42_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox42_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox42.Paint
         Try
             Dim drawFont As New Font("Arial", 9.75, FontStyle.Regular)
             Dim drawBrush As New SolidBrush(Color.FromName("Black"))
@@ -169,7 +168,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox42.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox52_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox52_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox52.Paint
         Try
             Dim drawFont As New Font("Arial", 9.75, FontStyle.Regular)
             Dim drawBrush As New SolidBrush(Color.FromName("Black"))
@@ -179,7 +178,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox52.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox52_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox52_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox52.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
                 ' Holds the grab offset inside the box plus 3 px, not a size; MouseMove subtracts
@@ -194,7 +193,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox52.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox42_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox42_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox42.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
             End If
@@ -209,7 +208,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox42.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox52_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox52_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox52.MouseUp
         Try
             Pic52X = PictureBox52.Location.X
             Pic52Y = PictureBox52.Location.Y
@@ -229,7 +228,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox52.MouseUp" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox52_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox52_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox52.MouseMove
         Try
             If e.Button = MouseButtons.Left Then
                 CType(sender, Windows.Forms.PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox52_NewSize
@@ -303,7 +302,7 @@ Partial Public Class Form1
             MessageBox.Show(" Private Sub Obi2_Pest_Click" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Obi2_CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Obi2_CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles Obi2_CheckBox1.CheckedChanged
         Try
             If Obi2_CheckBox1.Checked = True Then '*********看見
                 Obi2_NumericUpDown1.Visible = True
@@ -338,7 +337,7 @@ Partial Public Class Form1
             MessageBox.Show(" Private Sub Obi2_ONOFF_Click" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Obi2_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Obi2_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles Obi2_NumericUpDown1.MouseUp
         Pic42T2_Scroll()
     End Sub
     Private Sub Pic42T2_Scroll()
@@ -380,7 +379,7 @@ Partial Public Class Form1
         End Try
     End Sub
     'Obi2_CheckBox1*
-    Private Sub PictureBox4_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox4_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox4.Paint
         Try
             Pic4X = PictureBox4.Location.X
             Pic4Y = PictureBox4.Location.Y
@@ -449,7 +448,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox4.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox4_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox4_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox4.MouseDown
         Try
             If e.Button = MouseButtons.Left Then
                 ' Same grab offset rule as PictureBox52_MouseDown.
@@ -471,7 +470,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox4.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox4_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox4_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox4.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 CType(sender, Windows.Forms.PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox4_NewSize
@@ -482,7 +481,7 @@ Partial Public Class Form1
             End Try
         End If
     End Sub
-    Private Sub Conf_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Conf_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles Conf_CheckBox1.MouseClick
         Try
             Dim CBox1 As String = Conf_CheckBox1.Checked
             Dim CBox1_ As String = ""

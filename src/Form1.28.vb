@@ -6,7 +6,7 @@ Imports System.Drawing.Printing
 Partial Public Class Form1
     Inherits Form
 
-    Private Sub PictureBox10_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox10_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox10.Paint
         Try
             Dim aa As FontStyle = FontStyle.Regular
             ' Only the exact text "True" sets a style flag. Any other text, including "true" or an
@@ -81,7 +81,7 @@ Partial Public Class Form1
     ''' This is the same drawing as PictureBox10_Paint, but for TextBox5's text into PictureBox11.
     ''' Both read the same ALL_ settings, so a change to one handler must also be made to the other.
     ''' </summary>
-    Private Sub PictureBox11_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox11_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox11.Paint
         Try
             Dim aa As FontStyle = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then aa = aa Or FontStyle.Bold Else aa = aa And Not (FontStyle.Bold)
@@ -134,7 +134,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureBox10_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox10_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox10.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' A left click stores the click point plus 3 pixels in PictureBox10_NewSize, so a
@@ -158,7 +158,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox10.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox11_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox11_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox11.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 PictureBox11_NewSize = New Size(e.X + 3, e.Y + 3)

@@ -5,7 +5,7 @@ Imports System.Drawing.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button65_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button65_MouseClick(sender As Object, e As MouseEventArgs) Handles Button65.MouseClick
         Try
             Dim drrr As DialogResult = ColorDialog1.ShowDialog()
             If drrr = DialogResult.OK Then
@@ -85,7 +85,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles Button65.MouseClick" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub ALL_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ALL_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles ALL_NumericUpDown1.MouseUp
         Try
             ' The offset and outline values are read only while painting. Each caption box is
             ' invalidated so it picks up the new value once the mouse is released.
@@ -113,7 +113,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles ALL_NumericUpDown1.MouseUp" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub ALL_NumericUpDown2_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ALL_NumericUpDown2_MouseUp(sender As Object, e As MouseEventArgs) Handles ALL_NumericUpDown2.MouseUp
         Try
             PictureBox10.Invalidate()
             PictureBox11.Invalidate()
@@ -139,7 +139,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles ALL_NumericUpDown2.MouseUp" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub ALL_NumericUpDown3_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ALL_NumericUpDown3_MouseUp(sender As Object, e As MouseEventArgs) Handles ALL_NumericUpDown3.MouseUp
         Try
             PictureBox10.Invalidate()
             PictureBox11.Invalidate()
@@ -165,7 +165,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles ALL_NumericUpDown3.MouseUp" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub ALL_NumericUpDown4_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ALL_NumericUpDown4_MouseUp(sender As Object, e As MouseEventArgs) Handles ALL_NumericUpDown4.MouseUp
         Try
             PictureBox10.Invalidate()
             PictureBox11.Invalidate()
@@ -191,49 +191,49 @@ Partial Public Class Form1
             MessageBox.Show("Handles ALL_NumericUpDown4.MouseUp" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub TextBox6_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox6_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox6.KeyUp
         ' The preview is repainted after each key so it follows the typed value.
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox6_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox6_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox6.MouseClick
         ' The whole value is selected on click so typing replaces it.
         TextBox6.SelectAll()
     End Sub
 
-    Private Sub TextBox7_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox7_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox7.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox7_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox7_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox7.MouseClick
         TextBox7.SelectAll()
     End Sub
 
-    Private Sub TextBox8_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox8_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox8_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox8_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox8.MouseClick
         TextBox8.SelectAll()
     End Sub
 
-    Private Sub TextBox4_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox4_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox4.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox4_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox4_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox4.MouseClick
         TextBox4.SelectAll()
     End Sub
 
-    Private Sub TextBox11_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox11_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox11.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox11_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox11_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox11.MouseClick
         TextBox11.SelectAll()
     End Sub
 
-    Private Sub PictureBox12_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox12_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox12.Paint
         Try
             Dim FS = FontStyle.Regular
             ' Only the exact text "True" sets a style; any other text, including empty, clears it.
@@ -318,7 +318,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox12.Paint" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub PictureBox13_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox13_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox13.Paint
         Try
             Dim FS = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then FS = FS Or FontStyle.Bold Else FS = FS And Not FontStyle.Bold
@@ -381,7 +381,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox13.Paint" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub PictureBox12_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox12_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox12.MouseDown
         Try
             ' The grab offset is the click point inside the box plus 3, so while dragging the box
             ' sits 3 pixels up and left of where it was grabbed. For example, a click at 10,5
@@ -411,7 +411,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox12.MouseDown" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub PictureBox13_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox13_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox13.MouseDown
         Try
             ' This is the same grab offset as for PictureBox12: the click point plus 3.
             If e.Button = MouseButtons.Left Then PictureBox13_NewSize = New Size(e.X + 3, e.Y + 3)
@@ -434,7 +434,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox13.MouseDown" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Sub PictureBox12_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox12_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox12.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 ' PointToClient gives form coordinates while Location is relative to the parent.
@@ -449,7 +449,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox13_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox13_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox13.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 DirectCast(sender, PictureBox).Location = PointToClient(MousePosition) - PictureBox13_NewSize
@@ -460,7 +460,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox14_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox14_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox14.Paint
         Try
             Dim FS = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then FS = FS Or FontStyle.Bold Else FS = FS And Not FontStyle.Bold

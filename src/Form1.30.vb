@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' Paints the caption from TextBox7 with the shared style settings, then resizes the box to the
     ''' measured text. ALL_CheckBox2 chooses between a shadow pass and an outline pass.
     ''' </summary>
-    Private Sub PictureBox15_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox15_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox15.Paint
         Try
             Dim Font_Style As FontStyle = FontStyle.Regular
             ' Only the exact text "True" turns a style on. "true", blank or anything else leaves
@@ -102,7 +102,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Prepares a drag on a left press and rebuilds the shared context menu on a right press.
     ''' </summary>
-    Private Sub PictureBox14_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox14_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox14.MouseDown
         Try
             ' A left press records where inside the label it was grabbed, plus 3 px on each axis.
             ' MouseMove subtracts this from the cursor position, so the label follows the cursor
@@ -133,7 +133,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same grab offset and menu rebuild as PictureBox14_MouseDown, applied to PictureBox15.
     ''' </summary>
-    Private Sub PictureBox15_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox15_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox15.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox15_NewSize = New Drawing.Size(e.X + 3, e.Y + 3)
             ContextMenuStrip1.Items.Clear()
@@ -154,7 +154,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Drags the label while the left button is held, keeping the grab offset stored on MouseDown.
     ''' </summary>
-    Private Sub PictureBox14_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox14_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox14.MouseMove
         ' Moving the mouse without the left button held does nothing.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
@@ -174,7 +174,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drag as PictureBox14_MouseMove, using the offset stored in PictureBox15_NewSize.
     ''' </summary>
-    Private Sub PictureBox15_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox15_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox15.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 Dim PicturePB As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
@@ -190,7 +190,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drawing and sizing as PictureBox15_Paint, using the caption from TextBox106.
     ''' </summary>
-    Private Sub PictureBox16_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox16_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox16.Paint
         Try
             Dim Font_Style As FontStyle = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then
@@ -253,7 +253,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drawing and sizing as PictureBox15_Paint, using the caption from TextBox8.
     ''' </summary>
-    Private Sub PictureBox17_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox17_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox17.Paint
         Try
             Dim Font_Style As FontStyle = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then
@@ -316,7 +316,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same grab offset and menu rebuild as PictureBox14_MouseDown, applied to PictureBox16.
     ''' </summary>
-    Private Sub PictureBox16_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox16_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox16.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox16_NewSize = New Drawing.Size(e.X + 3, e.Y + 3)
             ContextMenuStrip1.Items.Clear()
@@ -337,7 +337,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same grab offset and menu rebuild as PictureBox14_MouseDown, applied to PictureBox17.
     ''' </summary>
-    Private Sub PictureBox17_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox17_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox17.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox17_NewSize = New Drawing.Size(e.X + 3, e.Y + 3)
             ContextMenuStrip1.Items.Clear()
@@ -358,7 +358,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drag as PictureBox14_MouseMove, using the offset stored in PictureBox16_NewSize.
     ''' </summary>
-    Private Sub PictureBox16_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox16_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox16.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 Dim PicturePB As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
@@ -374,7 +374,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drag as PictureBox14_MouseMove, using the offset stored in PictureBox17_NewSize.
     ''' </summary>
-    Private Sub PictureBox17_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox17_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox17.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 Dim PicturePB As System.Windows.Forms.PictureBox = CType(sender, PictureBox)
@@ -390,7 +390,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same drawing and sizing as PictureBox15_Paint, using the caption from TextBox110.
     ''' </summary>
-    Private Sub PictureBox20_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox20_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox20.Paint
         Try
             Dim Font_Style As FontStyle = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then
@@ -454,7 +454,7 @@ Partial Public Class Form1
     ''' Same drawing as PictureBox15_Paint, using the caption from TextBox4, but with a wider width
     ''' margin.
     ''' </summary>
-    Private Sub PictureBox21_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox21_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox21.Paint
         Try
             Dim Font_Style As FontStyle = FontStyle.Regular
             If ALL_TextBox4.Text = "True" Then
@@ -519,7 +519,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same grab offset and menu rebuild as PictureBox14_MouseDown, applied to PictureBox20.
     ''' </summary>
-    Private Sub PictureBox20_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox20_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox20.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox20_NewSize = New Drawing.Size(e.X + 3, e.Y + 3)
             ContextMenuStrip1.Items.Clear()

@@ -279,24 +279,24 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub TextBox100_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox100_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox100.KeyUp
         ' Only PictureBox1 is marked for repaint here. The repaint runs later on the message loop,
         ' not inside the key handler.
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox102_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox102_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox102.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox104_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox104_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox104.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox106_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox106_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox106.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox110_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox110_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox110.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox112_KeyUp(sender As [Object], e As KeyEventArgs)
+    Private Sub TextBox112_KeyUp(sender As [Object], e As KeyEventArgs) Handles TextBox112.KeyUp
         PictureBox1.Invalidate()
     End Sub
 

@@ -383,7 +383,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox24_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox24_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox24.MouseMove
         ' The box moves only while the left button alone is held, because the Button value must
         ' equal Left exactly; Left plus Right does not match.
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -400,7 +400,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox25_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox25_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox25.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 'サイズ変更時の問題の回避、マウス位置と画面サイズ処理 2018-09-29
@@ -417,7 +417,7 @@ Partial Public Class Form1
     ''' This follows the same steps as Pic24b_Click, so a change to one should be matched in the
     ''' other.
     ''' </summary>
-    Private Sub Button56_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button56_MouseClick(sender As Object, e As MouseEventArgs) Handles Button56.MouseClick
 
         Try
             'https://ja.stackoverflow.com/questions/44138/picturebox%E3%81%AE%E7%A7%BB%E5%8B%95%E6%99%82%E3%81%AE%E6%B1%BA%E3%81%BE%E3%82%8A%E6%96%87%E5%8F%A5-drag%E6%96%B9%E6%B3%95
@@ -528,7 +528,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' This matches Pic24c_Click; both write the shadow colour into Rem_TextBox8.
     ''' </summary>
-    Private Sub Button55_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button55_MouseClick(sender As Object, e As MouseEventArgs) Handles Button55.MouseClick
 
         Try
             Dim result As DialogResult = ColorDialog1.ShowDialog()

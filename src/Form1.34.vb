@@ -40,7 +40,7 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox2.MouseClick
         '======== Rig Check Box2 ==============
         Try
             Dim s As String
@@ -77,7 +77,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Rig_CheckBox2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles Rig_CheckBox2.MouseClick
         '======== Rig Check Box2 ==============
         Try
             ' Exactly one spinner pair and one of Button59 or Button69 is visible after this,
@@ -106,7 +106,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles Rig_CheckBox2.MouseClick" & vbNewLine & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Rig_CheckBox3_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_CheckBox3_MouseClick(sender As Object, e As MouseEventArgs) Handles Rig_CheckBox3.MouseClick
         '======== Rig Check Box3 ==============
         Dim s As String
         s = Rig_CheckBox3.Checked()
@@ -143,22 +143,22 @@ Partial Public Class Form1
     ''' The overlays are repainted when the spinner is released, so the new value shows after each
     ''' click.
     ''' </summary>
-    Private Sub Rig_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_NumericUpDown1_MouseUp(sender As Object, e As MouseEventArgs) Handles Rig_NumericUpDown1.MouseUp
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub Rig_NumericUpDown2_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_NumericUpDown2_MouseUp(sender As Object, e As MouseEventArgs) Handles Rig_NumericUpDown2.MouseUp
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub Rig_NumericUpDown3_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_NumericUpDown3_MouseUp(sender As Object, e As MouseEventArgs) Handles Rig_NumericUpDown3.MouseUp
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub Rig_NumericUpDown4_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_NumericUpDown4_MouseUp(sender As Object, e As MouseEventArgs) Handles Rig_NumericUpDown4.MouseUp
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class Form1
     ''' Clicking a tab redoes the colouring and text box choice of Rig_CheckBox3_MouseClick for the
     ''' new index, whatever state Rig_CheckBox3 is in.
     ''' </summary>
-    Private Sub TabControl4_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TabControl4_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl4.MouseClick
         Try
             If Rig_CheckBox3.Checked = True Then
                 Rig_CheckBox3.ForeColor = Color.Red
@@ -198,31 +198,31 @@ Partial Public Class Form1
     ''' TextBox114 only feeds PictureBox26, and the TextBoxRig boxes only feed PictureBox27, so each
     ''' repaints only its own overlay.
     ''' </summary>
-    Private Sub TextBox114_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBox114_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox114.KeyUp
         PictureBox26.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig1_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig1_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig1.KeyUp
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig2_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig2_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig2.KeyUp
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig3_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig3_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig3.KeyUp
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig4_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig4_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig4.KeyUp
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig5_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig5_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig5.KeyUp
         PictureBox27.Invalidate()
     End Sub
 
-    Private Sub TextBoxRig6_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig6_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig6.KeyUp
         PictureBox27.Invalidate()
     End Sub
     '=====================================================================================================================================================================================
@@ -238,7 +238,7 @@ Partial Public Class Form1
 
     '============================= bild 28 Paint ====================================================================================================================================================================================================================================================================================================================================================================================================================================================
 
-    Private Sub PictureBox28_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox28_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox28.Paint
         ' When Qth_CheckBox1 is unchecked, nothing is drawn and the stored position and size are
         ' left as they were.
         If Qth_CheckBox1.Checked = True Then
@@ -360,7 +360,7 @@ Partial Public Class Form1
 #End Region
 
 
-    Private Sub PictureBox29_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox29_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox29.Paint
         If Qth_CheckBox1.Checked = True Then
             Pic29X = PictureBox29.Location.X
             Pic29Y = PictureBox29.Location.Y
@@ -467,7 +467,7 @@ Partial Public Class Form1
     ''' width and height. Example: with PictureBox1 800 wide, X = 812 becomes 795. A negative
     ''' coordinate is reset to THW_QSL instead.
     ''' </summary>
-    Private Sub PictureBox53_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox53_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox53.Paint
         Try
             Pic53X = PictureBox53.Location.X
             Pic53Y = PictureBox53.Location.Y
@@ -492,7 +492,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureBox28_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox28_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox28.MouseDown
         Try
 
             ' This remembers where inside the box the left button went down, so a drag keeps that
@@ -522,7 +522,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox29_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox29_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox29.MouseDown
         Try
 
             If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox29_NewSize = New Size(e.X + 0, e.Y + 0)
@@ -546,7 +546,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox53_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox53_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox53.MouseDown
         Try
 
             ' Unlike PictureBox28 and PictureBox29, this grab offset is shifted by 3 px on each
@@ -576,7 +576,7 @@ Partial Public Class Form1
     ''' The box only moves while the left button is held. Other buttons and plain hovering leave it
     ''' where it is.
     ''' </summary>
-    Private Sub PictureBox28_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox28_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox28.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 ' The new position is the cursor in the form's client coordinates minus the grab
@@ -592,7 +592,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox29_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox29_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox29.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 CType(sender, PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox29_NewSize
@@ -604,7 +604,7 @@ Partial Public Class Form1
         End If
     End Sub
     '----------------------------------------------------------------------------
-    Private Sub PictureBox53_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox53_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox53.MouseMove
         If e.Button = MouseButtons.Left Then
             Try
                 CType(sender, PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox53_NewSize
@@ -619,7 +619,7 @@ Partial Public Class Form1
 
 
     '================================ Picture 28 moves Picture 53, 29 and CheckBox3 ============================================
-    Private Sub PictureBox28_MouseUp(sender As Object, e As EventArgs)
+    Private Sub PictureBox28_MouseUp(sender As Object, e As EventArgs) Handles PictureBox28.MouseUp
         ' Releasing the drag on PictureBox28 realigns the whole group around it. PictureBox53 goes
         ' THW_ALL to its left on the same top edge, PictureBox29 goes 5 px past its right edge,
         ' and CheckBox3 goes THW_ALL above PictureBox53.

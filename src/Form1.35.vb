@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub PictureBox31_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox31_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox31.MouseDown
 
         Try
 
@@ -34,7 +34,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox30_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox30_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox30.MouseMove
 
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -50,7 +50,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox31_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox31_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox31.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
 
@@ -63,7 +63,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Qsl_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Qsl_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Qsl_CheckBox1.MouseClick
         Try
             Dim Qsl_CheckBox1_Test As String = Qsl_CheckBox1.Checked
 
@@ -97,7 +97,7 @@ Partial Public Class Form1
     ''' Paint also resizes this box to fit its text. Changing Width or Height inside Paint can queue
     ''' another paint, which settles once the measured size stops changing.
     ''' </summary>
-    Private Sub PictureBox34_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox34_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox34.Paint
 
         If Jcc_CheckBox1.Checked = True Then
             Try
@@ -206,7 +206,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox35_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox35_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox35.Paint
         If Jcc_CheckBox1.Checked = True Then
             Try
                 Pic35X = PictureBox35.Location.X
@@ -297,7 +297,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox34_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox34_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox34.MouseDown
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 PictureBox34_NewSize = New Size(e.X + 3, e.Y + 3)
@@ -321,7 +321,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox35_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox35_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox35.MouseDown
 
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -345,7 +345,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PictureBox34_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox34_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox34.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
 
@@ -358,7 +358,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox35_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox35_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox35.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
             Try
@@ -423,7 +423,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Jcc_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Jcc_CheckBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Jcc_CheckBox1.MouseClick
         Try
             Dim Jcc_CheckBox1_Test As String = Jcc_CheckBox1.Checked
 
@@ -451,22 +451,22 @@ Partial Public Class Form1
     ''' <summary>
     ''' The KeyUp repaints PictureBox1.
     ''' </summary>
-    Private Sub TextBox26_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox26_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox26.KeyUp
         ' 文字変更時にピクチャボックス再描画させる
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox26_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox26_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox26.MouseClick
         ' Selecting all the text on click means typing replaces the whole value.
         TextBox26.SelectAll()
     End Sub
 
-    Private Sub TextBox33_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox33_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox33.KeyUp
         ' 文字変更時にピクチャボックス再描画させる
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox33_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox33_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox33.MouseClick
         TextBox33.SelectAll()
     End Sub
 
@@ -474,7 +474,7 @@ Partial Public Class Form1
     ''' This label draws HQ1_TextBox1's text using the H1_ font and colour boxes and the HQ1_ mode
     ''' and offset controls.
     ''' </summary>
-    Private Sub PictureBox33_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox33_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox33.Paint
 
         If HQ1_CheckBox1.Checked = True Then
             Try
@@ -561,7 +561,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox33_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox33_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox33.MouseDown
 
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -585,7 +585,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox33_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox33_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox33.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
 

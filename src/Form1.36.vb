@@ -15,7 +15,7 @@ Partial Public Class Form1
     '-- Pic_47a er Plot ( BVA-PLOT )
 
     '/// 20200928.. mark2
-    Private Sub PictureBox47_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox47_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox47.MouseUp
 
         Try
             Pic47X = PictureBox47.Location.X
@@ -117,7 +117,7 @@ Partial Public Class Form1
     End Sub
 
     '/// 20200916 Update
-    Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TabControl1_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl1.MouseClick
 
         ' The three Try blocks are separate, so a failure while resetting colours still lets the
         ' e-mail and rig settings run.
@@ -257,7 +257,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button14_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button14_MouseClick(sender As Object, e As MouseEventArgs) Handles Button14.MouseClick
 
         Try
             ' Cycles the unit M -> K -> m -> M. Any other caption is left unchanged, and then none

@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' is registered again; SetToolTip replaces any earlier text for the same control, so repeated
     ''' clicks do not stack entries.
     ''' </summary>
-    Private Sub CheckBox12_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox12_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox12.MouseClick
 
         If CheckBox12.Checked = True Then
             ToolTip1.Active = True
@@ -249,7 +249,7 @@ Partial Public Class Form1
     ''' Runs on every tick to keep the issue name and timestamp fields current. The empty Catch
     ''' keeps the timer alive if any step throws.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Try
             ' String.Format with no arguments returns the pattern unchanged. The result is 14
             ' digits, from the 4-digit year down to seconds.
@@ -279,7 +279,7 @@ Partial Public Class Form1
     ''' six characters over TextBox261 to TextBox266. Whatever is set up by the Try block, the
     ''' handler stops itself at the end, so it runs again only when something re-enables Timer2.
     ''' </summary>
-    Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
         TextBox20.Text = TextBox5.Text
 
         Try
@@ -366,7 +366,7 @@ Partial Public Class Form1
     ''' One-shot redraw of the Obi-1 and Obi-2 overlays. The timer is disabled first so that it
     ''' fires once per enable.
     ''' </summary>
-    Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
         Timer3.Enabled = False
         Try
             ' Setting Checked to False and then back to True raises CheckedChanged twice, so

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' origin, and the twelve boxes below are placed at fixed offsets from it, so moving the origin
     ''' moves the whole frame. If ComboBox3 holds any other text, nothing moves.
     ''' </summary>
-    Private Sub Timer4_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Timer4.Enabled = False
         Try
 
@@ -124,7 +124,7 @@ Partial Public Class Form1
     ''' Periodic clamp-and-place pass. The timer is stopped while the pass runs and is restarted at
     ''' the end, so passes never overlap and each starts 5 seconds after the previous one finished.
     ''' </summary>
-    Private Sub Timer5_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
 
         ' Stopped first so a slow pass, or an error dialog, cannot be re-entered by the next tick.
         Timer5.Enabled = False
@@ -529,7 +529,7 @@ Partial Public Class Form1
     ''' TabControl1 makes the form 130 pixels wider. If neither orientation box is checked, nothing
     ''' changes.
     ''' </summary>
-    Private Sub CheckBox15_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox15_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox15.MouseClick
         ' Landscape: the height stays 440 and the panel starts at X = 589.
         If CheckBox13.Checked = True Then
             If CheckBox15.Checked = True Then

@@ -26,7 +26,7 @@ Partial Public Class Form1
 #Region "RigControl-SSB Function"
 #End Region
 
-    Private Sub Button18_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Button18_MouseClick(sender As Object, e As MouseEventArgs) Handles Button18.MouseClick
         Try
             ' If the remembered picture is gone, the dialog starts at C:\ with the default card
             ' name instead.
@@ -70,7 +70,7 @@ Partial Public Class Form1
             MessageBox.Show("Button18.MouseClick_Load_QSL_Picture" + vbCrLf + "Error:" + ex.Message)
         End Try
     End Sub
-    Private Sub CheckBox8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox8.CheckedChanged
 
         ' Compact layout puts every indicator in one column at X=600 but keeps each saved Y.
         If CheckBox8.Checked = True Then
@@ -171,7 +171,7 @@ Partial Public Class Form1
     ''' This only mirrors the state into CheckBox8. Its CheckedChanged fires only when the value
     ''' actually changes, so a click that leaves it unchanged does not reapply the layout.
     ''' </summary>
-    Private Sub CheckBox9_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox9_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox9.MouseClick
         If CheckBox9.Checked = True Then        '全萤屏 切換
             CheckBox8.Checked = True
             CheckBox8.Refresh()

@@ -673,11 +673,8 @@ Partial Public Class Form1
 
     Private QSLpFileName As String
 
-    Private Bmoji As String
-
     Private ReadOnly LogText As String
 
-    Private HamlogEditON As String
     Private TimYMDHMS As String
     ''' <summary>
     ''' A Graphics object is bound to the surface it was created from. It must not be used after

@@ -81,7 +81,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox10_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox10_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox10.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 ' Location is relative to the parent. PointToClient gives form coordinates, so the
@@ -99,7 +99,7 @@ Partial Public Class Form1
     '===↑===PictureBox10=========================================================================================================
 
     '===↓===PictureBox11=========================================================================================================
-    Private Sub PictureBox11_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox11_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseMove
         ' Only a held left button moves the box. Plain hovering leaves it where it is.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
@@ -115,7 +115,7 @@ Partial Public Class Form1
     End Sub
 
     '===================================================================================================================
-    Private Sub ALL_CheckBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ALL_CheckBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ALL_CheckBox2.MouseClick
         Try
             ' Checked already holds the new state when MouseClick is raised.
             If ALL_CheckBox2.Checked = True Then
@@ -169,7 +169,7 @@ Partial Public Class Form1
     ''' Opens a font dialog seeded from the text boxes. It stores the chosen font and colour back
     ''' into them, then draws every caption with a shadow into PictureBox10.
     ''' </summary>
-    Private Sub Button27_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button27_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button27.MouseClick
         Try
             Dim fs As New FontStyle
             fs = FontStyle.Regular
@@ -349,7 +349,7 @@ Partial Public Class Form1
     ''' Picks the shadow colour into ALL_TextBox8. It uses the same name table and repaint list as
     ''' the ALL_TextBox9 picker, and the two lists must be changed together.
     ''' </summary>
-    Private Sub Button26_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button26_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button26.MouseClick
         Try
 
             Dim res As DialogResult = ColorDialog1.ShowDialog() '顯示色彩盤
