@@ -410,8 +410,8 @@ Partial Public Class Form1
                     Dim MojiX_Kage As Integer = 2 '影の横
                     Dim MojiY_Kage As Integer = 2 '影の縦
                     Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Ur_TextBox9.Text))
-                    Dim MojiX As Integer = Convert.ToInt32(Conf_NumericUpDown3.Value)
-                    Dim MojiY As Integer = Convert.ToInt32(Conf_NumericUpDown4.Value)
+                    Dim MojiX As Integer = Convert.ToInt32(Ur_NumericUpDown3.Value)
+                    Dim MojiY As Integer = Convert.ToInt32(Ur_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     Using FontA_Src As New Font(FontName, FontSize, Font)
                         For i = -MojiX To MojiX

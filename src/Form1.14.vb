@@ -48,15 +48,15 @@ Partial Public Class Form1
                     ' The timestamped copy keeps every save. The copy written next uses only
                     ' year and month, so each save in the same month overwrites it, and it is
                     ' the file E_QSLp_Name refers to.
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox216.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox216.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
                     E_QSLp_Name = TextBox214.Text & ".jpg"
                 End If
 
                 'BMPの場合
                 If CheckBox29.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox216.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox216.Text & ".bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
                     ' When both JPG and BMP are checked, both formats are written and this
                     ' later assignment leaves E_QSLp_Name on the .bmp file. With neither
                     ' checked nothing is saved and the name keeps its old value.
@@ -77,13 +77,13 @@ Partial Public Class Form1
 
                 'JPGの場合
                 If CheckBox28.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox14.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox14.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
                     F_QSLp_Name = TextBox14.Text & ".jpg"
                 End If
 
                 'BMPの場合
                 If CheckBox29.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox14.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox14.Text & ".bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
                     F_QSLp_Name = TextBox14.Text & ".bmp"
                 End If
             End If
@@ -205,7 +205,7 @@ Partial Public Class Form1
 
             ' Saved under the MyT_TextBox1 text as its name, so each save replaces the
             ' previous file of that name. An empty box gives a file named only ".jpg".
-            PictureBox46.Image.Save(QSLpSaveAD & MyT_TextBox1.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            PictureBox46.Image.Save((QSLpSaveAD & MyT_TextBox1.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
             '========================================
             'ナノフォト General QSL生成保存
             '=======================================
@@ -595,11 +595,10 @@ Partial Public Class Form1
 
         Try
 
-            ' QSLp_LOAD_A and JARL_CALL_SET run even when the dialog is cancelled, with
+            ' QSLp_LOAD_A runs even when the dialog is cancelled, with
             ' QSLpLoadAD still holding its previous value.
             LoadDialog()
             QSLp_LOAD_A()
-            JARL_CALL_SET()
             TabControl1.SelectedIndex = 0
 
             Timer4.Interval = 2000

@@ -60,8 +60,6 @@ Partial Public Class Form1
             End If
             Me.QSLpLoadAD = MyPath_exe & "\QSLp\" & "Sample_Yoko.QSLp"
             QSLp_LOAD_A()
-            QSLp_LOAD_A()
-            JARL_CALL_SET()
             ' Timer4 is set to 2000 ms, so its first tick comes about 2 s after this click.
             Timer4.Interval = 2000
             Timer4.Enabled = True
@@ -85,8 +83,6 @@ Partial Public Class Form1
             End If
             Me.QSLpLoadAD = MyPath_exe & "\QSLp\" & "Sample_Tate.QSLp"
             QSLp_LOAD_A()
-            QSLp_LOAD_A()
-            JARL_CALL_SET()
             Timer4.Interval = 2000
             Timer4.Enabled = True
             ' In the CheckBox14 layout, CheckBox15 sits lower and CheckBox8 is hidden.

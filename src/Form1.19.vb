@@ -210,7 +210,7 @@ Partial Public Class Form1
         'JARL枠
         Try
             ' The logo outlines are 40x28 for CheckBox13 and 28x40 for CheckBox14. This matches
-            ' the 583x388 and 388x583 copy sizes in Copy1A_Click. If both boxes are checked, both
+            ' the 583x398 and 398x583 copy sizes in Copy1A_Click. If both boxes are checked, both
             ' sets are drawn.
             If CheckBox7.Checked = True Then
                 If CheckBox13.Checked = True Then
@@ -355,7 +355,7 @@ Partial Public Class Form1
                 Clipboard.SetDataObject(New DataObject())
                 Thread.Sleep(500)
                 ' Unlike loading, a pasted picture is re-encoded and written as a real BMP file.
-                PictureBox1.Image.Save(MyPath_exe & "\1010pM.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox1.Image.Save((MyPath_exe & "\1010pM.bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
             MessageBox.Show("TOP-Pic1_Pest_Click" & vbCrLf & "Error:" & ex.Message)
@@ -375,17 +375,17 @@ Partial Public Class Form1
             PictureBox43.Image = PictureBox42.Image
             QSLp_Print_SET()
 
-            ' The fixed sizes are 583x388 for landscape and 388x583 for portrait, and the image is
+            ' The fixed sizes are 583x398 for landscape and 398x583 for portrait, and the image is
             ' scaled, not cropped. If both boxes are checked, portrait wins. If neither is
             ' checked, PictureBox46 keeps its previous image.
             If CheckBox13.Checked = True Then
                 Dim B1 As New Bitmap(PictureBox1.Image)
-                Dim bmp2 As New Bitmap(B1, 583, 388)
+                Dim bmp2 As New Bitmap(B1, 583, 398)
                 PictureBox46.Image = bmp2
             End If
             If CheckBox14.Checked = True Then
                 Dim B1 As New Bitmap(PictureBox1.Image)
-                Dim bmp3 As New Bitmap(B1, 388, 583)
+                Dim bmp3 As New Bitmap(B1, 398, 583)
                 PictureBox46.Image = bmp3
             End If
             Dim bmpX As New Bitmap(PictureBox46.Image)
@@ -405,7 +405,7 @@ Partial Public Class Form1
             ProgressBar1.Value = 0
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message & "          Copy    583 x 388 or 388 x 583 ")
+            MessageBox.Show(ex.Message & "          Copy    583 x 398 or 398 x 583 ")
             ProgressBar1.Value = 0
         End Try
 

@@ -419,18 +419,18 @@ Partial Public Class Form1
     Dim Pic51c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51c_Click)
     Dim Pic51d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51d_Click)
 
-    Dim Pic26a As New ToolStripMenuItem("RIG/ANT_編集Boxへ", Nothing, AddressOf Pic26a_Click)
-    Dim Pic26_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic26_Lain1A_Click)
-    Dim Pic26b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic26b_Click)
-    Dim Pic26c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic26c_Click)
-    Dim Pic26d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic26d_Click)
+    Dim Pic26a As New ToolStripMenuItem("RIG/ANT_編集Boxへ", Nothing, AddressOf Pic51a_Click)
+    Dim Pic26_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic51_Lain1A_Click)
+    Dim Pic26b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic51b_Click)
+    Dim Pic26c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51c_Click)
+    Dim Pic26d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51d_Click)
 
 
-    Dim Pic27a As New ToolStripMenuItem("RIG/ANT_編集Boxへ", Nothing, AddressOf Pic27a_Click)
-    Dim Pic27_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic27_Lain1A_Click)
-    Dim Pic27b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic27b_Click)
-    Dim Pic27c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic27c_Click)
-    Dim Pic27d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic27d_Click)
+    Dim Pic27a As New ToolStripMenuItem("RIG/ANT_編集Boxへ", Nothing, AddressOf Pic51a_Click)
+    Dim Pic27_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic51_Lain1A_Click)
+    Dim Pic27b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic51b_Click)
+    Dim Pic27c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51c_Click)
+    Dim Pic27d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic51d_Click)
 
 
     Dim Pic53a As New ToolStripMenuItem("QTH/QRA_編集Boxへ", Nothing, AddressOf Pic53a_Click)
@@ -439,17 +439,17 @@ Partial Public Class Form1
     Dim Pic53c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53c_Click)
     Dim Pic53d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53d_Click)
 
-    Dim Pic28a As New ToolStripMenuItem("RTH/QRA_編集Boxへ", Nothing, AddressOf Pic28a_Click)
-    Dim Pic28_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic28_Lain1A_Click)
-    Dim Pic28b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic28b_Click)
-    Dim Pic28c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic28c_Click)
-    Dim Pic28d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic28d_Click)
+    Dim Pic28a As New ToolStripMenuItem("RTH/QRA_編集Boxへ", Nothing, AddressOf Pic53a_Click)
+    Dim Pic28_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic53_Lain1A_Click)
+    Dim Pic28b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic53b_Click)
+    Dim Pic28c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53c_Click)
+    Dim Pic28d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53d_Click)
 
-    Dim Pic29a As New ToolStripMenuItem("QTH/QRA_編集Boxへ", Nothing, AddressOf Pic29a_Click)
-    Dim Pic29_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic29_Lain1A_Click)
-    Dim Pic29b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic29b_Click)
-    Dim Pic29c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic29c_Click)
-    Dim Pic29d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic29d_Click)
+    Dim Pic29a As New ToolStripMenuItem("QTH/QRA_編集Boxへ", Nothing, AddressOf Pic53a_Click)
+    Dim Pic29_Lain1A As New ToolStripMenuItem("--------------------------", Nothing, AddressOf Pic53_Lain1A_Click)
+    Dim Pic29b As New ToolStripMenuItem("Font_編集", Nothing, AddressOf Pic53b_Click)
+    Dim Pic29c As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53c_Click)
+    Dim Pic29d As New ToolStripMenuItem("Font_枠色", Nothing, AddressOf Pic53d_Click)
 
     ''' <summary>
     ''' Pic30 and Pic31 have only font items: there is no edit-box entry and no divider.

@@ -496,8 +496,8 @@ Partial Public Class Form1
                     Dim z1r As Integer = 2                                             '文字タテヨコ　幅
                     Dim z2r As Integer = 2                                             '文字タテヨコ　高さ
                     Dim kazr6_k As New SolidBrush(Color.FromName(Ur_TextBox9.Text))   '文字タテヨコ色
-                    Dim qqr1 As Integer = Convert.ToDouble(Conf_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
-                    Dim qqr2 As Integer = Convert.ToDouble(Conf_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
+                    Dim qqr1 As Integer = Convert.ToDouble(Ur_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
+                    Dim qqr2 As Integer = Convert.ToDouble(Ur_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
                     g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias          '糸を滑らかに描画する
                     Using fntr As New Font(Ur, nr, z_r)
@@ -1904,7 +1904,7 @@ Partial Public Class Form1
         Try
             ' Note 1 takes its style from the H1_ controls and its text from HQ1_TextBox1, and is
             ' placed at picture 33.
-            If HQ1_CheckBox2.Checked = True Then
+            If HQ1_CheckBox1.Checked = True Then
                 'メニュ選択　A, B , C ,E
                 '·················································
                 Dim REMAH1 As String = H1_TextBox1.Text                           'Fontname
@@ -1979,7 +1979,7 @@ Partial Public Class Form1
         Try
             ' Note 2 takes its style from the H2_ controls and its text from HQ2_TextBox1, and is
             ' placed at picture 36.
-            If HQ2_CheckBox2.Checked = True Then
+            If HQ2_CheckBox1.Checked = True Then
                 'メニュ選択　A, B , C ,E
                 '·················································
                 Dim REMAH2 As String = H2_TextBox1.Text                           'Fontname

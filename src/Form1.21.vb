@@ -1211,7 +1211,7 @@ Partial Public Class Form1
 
             ' This saves whatever PictureBox1 shows now, which is the composite card. An earlier
             ' card with the same slot number is written over.
-            Me.PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Me.PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
             ' These checks advance eQSL_No one slot along the sequence 1 to 9, THW_QSL, THW_NAME,
             ' THW_QTH, THW_REMARKS1, THW_REMARKS2, THW_ALL, 16, THW_DUP, THW_SAVE, THW_SPOINT,
             ' THW_TEISEI, and back toward 1. They run from the end of the sequence toward its

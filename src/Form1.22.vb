@@ -36,4 +36,11 @@ Partial Public Class Form1
         Finally
         End Try
     End Sub
+    Private Sub HamQSL_800x509_Click(sender As System.Object, e As System.EventArgs)
+        Try
+            HamQSL_800x509_SET()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message & "Ham_QSL")
+        End Try
+    End Sub
 End Class

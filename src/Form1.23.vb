@@ -876,7 +876,7 @@ Partial Public Class Form1
                 Else
                     fstyle = fstyle And Not FontStyle.Italic
                 End If
-                If H1_TextBox6.Text = "True" Then
+                If H2_TextBox6.Text = "True" Then
                     fstyle = fstyle Or FontStyle.Underline
                 Else
                     fstyle = fstyle And Not FontStyle.Underline
@@ -1062,7 +1062,7 @@ Partial Public Class Form1
             ' The name shown in TextBox214 is also the file name, so it carries the current number
             ' before that number is advanced.
             TextBox214.Text = "HamQSL528_" & eQSL_No
-            PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".jpg", Imaging.ImageFormat.Jpeg)
+            PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Jpeg)
 
             ' The tests run from the top rung down, so a value stepped up by one test is not
             ' matched again by the tests after it. For example, 5 becomes 6 and stops there, where

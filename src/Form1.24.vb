@@ -531,7 +531,7 @@ Partial Public Class Form1
 
                 Threading.Thread.Sleep(500)
                 ' Unlike loading from a file, this writes real BMP data over 1010pT.bmp.
-                PictureBox2.Image.Save(MyPath_exe & "\1010pT.bmp", Imaging.ImageFormat.Bmp)
+                PictureBox2.Image.Save((MyPath_exe & "\1010pT.bmp").Replace("\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Bmp)
 
             End If
         Catch ex As Exception

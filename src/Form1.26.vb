@@ -70,7 +70,7 @@ Partial Public Class Form1
                 ' Emptying the clipboard makes a second paste find nothing and clear the box.
                 Clipboard.SetDataObject(New DataObject)
                 Threading.Thread.Sleep(500)
-                PictureBox3.Image.Save(MyPath_exe & "\1010pH.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox3.Image.Save((MyPath_exe & "\1010pH.bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
             MessageBox.Show("Pic3_Past_Click" & vbCrLf & "Error:" & ex.Message)
@@ -480,7 +480,7 @@ Partial Public Class Form1
                 ' nothing and clears the box.
                 Clipboard.SetDataObject(New DataObject)
                 Threading.Thread.Sleep(500)
-                PictureBox40.Image.Save(MyPath_exe & "\1010pD40.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox40.Image.Save((MyPath_exe & "\1010pD40.bmp").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
             MessageBox.Show(" Private Sub Obi1_Pest_Click" & vbCrLf & "Error:" & ex.Message)
@@ -542,7 +542,7 @@ Partial Public Class Form1
             ' This always fades the saved copy, never the image now shown, so repeated changes do
             ' not compound. It reads from Application.StartupPath while Load and Paste write under
             ' MyPath_exe, so a new picture shows here only when both name the same folder.
-            Dim img As Image = Image.FromFile(Application.StartupPath & "\1010pD40.bmp")
+            Dim img As Image = Image.FromFile((Application.StartupPath & "\1010pD40.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
             Dim cm As New ColorMatrix With {.Matrix33 = 1 - Num40}
             Dim ia As New ImageAttributes
             ia.SetColorMatrix(cm)

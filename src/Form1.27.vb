@@ -296,7 +296,7 @@ Partial Public Class Form1
                 PictureBox42.Image = imgClip
                 Clipboard.SetDataObject(New DataObject()) '*****一定要清空貼上,否則有二位圖片***
                 Thread.Sleep(500)
-                PictureBox42.Image.Save(MyPath_exe & "\" & "1010pD42.bmp", Imaging.ImageFormat.Bmp) 'Pest_貼上 Paste_Move_貼上 Backup_Save
+                PictureBox42.Image.Save((MyPath_exe & "\" & "1010pD42.bmp").Replace("\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Bmp) 'Pest_貼上 Paste_Move_貼上 Backup_Save
             End If
         Catch ex As Exception
             MessageBox.Show(" Private Sub Obi2_Pest_Click" & vbCrLf & "Error:" & ex.Message)
@@ -356,7 +356,7 @@ Partial Public Class Form1
             ' This reads 1010pD42.bmp from Application.StartupPath, while load and paste write it
             ' under MyPath_exe; both paths must name the same folder for a new picture to show
             ' here.
-            Dim theImage1 As Image = Image.FromFile(path01_T & "\1010pD42.bmp")
+            Dim theImage1 As Image = Image.FromFile((path01_T & "\1010pD42.bmp").Replace("\", IO.Path.DirectorySeparatorChar))
             Dim cm1 As New ColorMatrix
             ' Matrix33 scales alpha, so Tb 0 keeps the picture opaque and Tb 1 makes every pixel
             ' fully transparent; the rest of the matrix stays identity.
@@ -480,6 +480,466 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox4.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
+    End Sub
+
+    Private Sub PictureBox5_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox5.Paint
+        Try
+            Pic5X = PictureBox5.Location.X
+            Pic5Y = PictureBox5.Location.Y
+            Dim Pic5Text As String = If(My_CheckBox3.Checked, "de " + MyT_TextBox1.Text, MyT_TextBox1.Text)
+            Dim Pic5FontStyle As FontStyle = FontStyle.Regular
+            If My_TextBox4.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Bold
+            If My_TextBox5.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Italic
+            If My_TextBox6.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Underline
+            Dim drawFont As New Font(My_TextBox1.Text, Convert.ToSingle(My_TextBox2.Text), Pic5FontStyle)
+            Dim drawBrush As New SolidBrush(Color.FromName(My_TextBox3.Text))
+            e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            If My_CheckBox2.Checked = False Then
+                e.Graphics.DrawString(Pic5Text, drawFont, New SolidBrush(Color.FromName(My_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic5Text, drawFont, drawBrush, Convert.ToInt32(My_NumericUpDown1.Value), Convert.ToInt32(My_NumericUpDown2.Value))
+            Else
+                Dim X5 As Integer = Convert.ToInt32(My_NumericUpDown3.Value)
+                Dim Y5 As Integer = Convert.ToInt32(My_NumericUpDown4.Value)
+                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(My_TextBox9.Text))
+                For j As Integer = -X5 To X5
+                    For j2 As Integer = -X5 To X5
+                        e.Graphics.DrawString(Pic5Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
+                    Next
+                Next
+                e.Graphics.DrawString(Pic5Text, drawFont, drawBrush, 2 + Y5, 2 + Y5)
+            End If
+            Dim strSize As SizeF = e.Graphics.MeasureString(Pic5Text, drawFont)
+            PictureBox5.Width = strSize.Width + 15
+            PictureBox5.Height = strSize.Height + 3
+            PictureBox5.BringToFront()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox5.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox5_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox5.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox5_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If My_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic5a, Pic5_Lain1A, Pic5b, Pic5c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic5a, Pic5_Lain1A, Pic5b, Pic5d})
+                End If
+                PictureBox5.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox5.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox5_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox5.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox5.Location = Me.PointToClient(Cursor.Position) - PictureBox5_NewSize
+                Pic5X = PictureBox5.Location.X
+                Pic5Y = PictureBox5.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox5.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PictureBox6_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox6.Paint
+        Try
+            Pic6X = PictureBox6.Location.X
+            Pic6Y = PictureBox6.Location.Y
+            Dim Pic6Text As String = If(Ur_CheckBox3.Checked, "To " + TextBox5.Text, TextBox5.Text)
+            Dim Pic6FontStyle As FontStyle = FontStyle.Regular
+            If Ur_TextBox4.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Bold
+            If Ur_TextBox5.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Italic
+            If Ur_TextBox6.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Underline
+            Dim drawFont As New Font(Ur_TextBox1.Text, Convert.ToSingle(Ur_TextBox2.Text), Pic6FontStyle)
+            Dim drawBrush As New SolidBrush(Color.FromName(Ur_TextBox3.Text))
+            e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            If Ur_CheckBox2.Checked = False Then
+                e.Graphics.DrawString(Pic6Text, drawFont, New SolidBrush(Color.FromName(Ur_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic6Text, drawFont, drawBrush, Convert.ToInt32(Ur_NumericUpDown1.Value), Convert.ToInt32(Ur_NumericUpDown2.Value))
+            Else
+                Dim X6 As Integer = Convert.ToInt32(Ur_NumericUpDown3.Value)
+                Dim Y6 As Integer = Convert.ToInt32(Ur_NumericUpDown4.Value)
+                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(Ur_TextBox9.Text))
+                For j As Integer = -X6 To X6
+                    For j2 As Integer = -X6 To X6
+                        e.Graphics.DrawString(Pic6Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
+                    Next
+                Next
+                e.Graphics.DrawString(Pic6Text, drawFont, drawBrush, 2 + Y6, 2 + Y6)
+            End If
+            Dim strSize As SizeF = e.Graphics.MeasureString(Pic6Text, drawFont)
+            PictureBox6.Width = strSize.Width + 15
+            PictureBox6.Height = strSize.Height + 3
+            PictureBox6.BringToFront()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox6.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox6_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox6_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If Ur_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic6a, Pic6_Lain1A, Pic6b, Pic6c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic6a, Pic6_Lain1A, Pic6b, Pic6d})
+                End If
+                PictureBox6.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox6.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox6_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox6.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox6.Location = Me.PointToClient(Cursor.Position) - PictureBox6_NewSize
+                Pic6X = PictureBox6.Location.X
+                Pic6Y = PictureBox6.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox6.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+    Private Sub Pic4a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage2
+    End Sub
+    Private Sub Pic4_lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic4b_Click(sender As Object, e As EventArgs) Handles Button8.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If Conf_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If Conf_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If Conf_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(Conf_TextBox1.Text, Convert.ToSingle(Conf_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(Conf_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            Conf_TextBox1.Text = FontDialog1.Font.Name
+            Conf_TextBox2.Text = FontDialog1.Font.Size.ToString
+            Conf_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            Conf_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            Conf_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            Conf_TextBox7.Text = FontDialog1.Font.Style.ToString
+            Conf_TextBox3.Text = FontDialog1.Color.Name
+            Conf_TextBox3.BackColor = FontDialog1.Color
+            PictureBox4.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic4b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic4c_Click(sender As Object, e As EventArgs) Handles Button16.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Conf_TextBox8.BackColor = ColorDialog1.Color
+                Conf_TextBox8.Text = ColorDialog1.Color.Name
+                If Conf_TextBox8.Text = "ffff8080" Then Conf_TextBox8.Text = "Orange"
+                If Conf_TextBox8.Text = "ff804040" Then Conf_TextBox8.Text = "SaddleBrown"
+                If Conf_TextBox8.Text = "ff400000" Then Conf_TextBox8.Text = "Brown"
+                If Conf_TextBox8.Text = "ffffff80" Then Conf_TextBox8.Text = "Yellow"
+                If Conf_TextBox8.Text = "ffff8040" Then Conf_TextBox8.Text = "Orange"
+                If Conf_TextBox8.Text = "ffff8000" Then Conf_TextBox8.Text = "OrangeRed"
+                If Conf_TextBox8.Text = "ff804000" Then Conf_TextBox8.Text = "Brown"
+                If Conf_TextBox8.Text = "ff80ff80" Then Conf_TextBox8.Text = "Lime"
+                If Conf_TextBox8.Text = "ff80ff00" Then Conf_TextBox8.Text = "LightGreen"
+                If Conf_TextBox8.Text = "ff004000" Then Conf_TextBox8.Text = "Black"
+                If Conf_TextBox8.Text = "ff808040" Then Conf_TextBox8.Text = "Gray"
+                If Conf_TextBox8.Text = "ff00ff80" Then Conf_TextBox8.Text = "MediumSpringGreen"
+                If Conf_TextBox8.Text = "ff00ff40" Then Conf_TextBox8.Text = "Lime"
+                If Conf_TextBox8.Text = "ff008040" Then Conf_TextBox8.Text = "Teal"
+                If Conf_TextBox8.Text = "ff004040" Then Conf_TextBox8.Text = "Black"
+                If Conf_TextBox8.Text = "ff80ffff" Then Conf_TextBox8.Text = "Skyblue"
+                If Conf_TextBox8.Text = "ff004080" Then Conf_TextBox8.Text = "DarkGreen"
+                If Conf_TextBox8.Text = "ff408080" Then Conf_TextBox8.Text = "DarkOliveGreen"
+                If Conf_TextBox8.Text = "ff0080ff" Then Conf_TextBox8.Text = "Blue"
+                If Conf_TextBox8.Text = "ff0080c0" Then Conf_TextBox8.Text = "DeepSkyBlue"
+                If Conf_TextBox8.Text = "ff8080ff" Then Conf_TextBox8.Text = "RoyalBlue"
+                If Conf_TextBox8.Text = "ff000000" Then Conf_TextBox8.Text = "Black"
+                If Conf_TextBox8.Text = "ff000040" Then Conf_TextBox8.Text = "Black"
+                If Conf_TextBox8.Text = "ffff80c0" Then Conf_TextBox8.Text = "Pink"
+                If Conf_TextBox8.Text = "ff8080c0" Then Conf_TextBox8.Text = "MediumBlue"
+                If Conf_TextBox8.Text = "ff800040" Then Conf_TextBox8.Text = "Maroon"
+                If Conf_TextBox8.Text = "ff400040" Then Conf_TextBox8.Text = "Black"
+                If Conf_TextBox8.Text = "ffff80ff" Then Conf_TextBox8.Text = "Pink"
+                If Conf_TextBox8.Text = "ffff0080" Then Conf_TextBox8.Text = "Red"
+                If Conf_TextBox8.Text = "ff8000ff" Then Conf_TextBox8.Text = "Purple"
+                If Conf_TextBox8.Text = "ff400080" Then Conf_TextBox8.Text = "Purple"
+                PictureBox4.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic4c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic4d_Click(sender As Object, e As EventArgs) Handles Button52.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Conf_TextBox9.BackColor = ColorDialog1.Color
+                Conf_TextBox9.Text = ColorDialog1.Color.Name
+                If Conf_TextBox9.Text = "ffff8080" Then Conf_TextBox9.Text = "Orange"
+                If Conf_TextBox9.Text = "ff804040" Then Conf_TextBox9.Text = "SaddleBrown"
+                If Conf_TextBox9.Text = "ff400000" Then Conf_TextBox9.Text = "Brown"
+                If Conf_TextBox9.Text = "ffffff80" Then Conf_TextBox9.Text = "Yellow"
+                If Conf_TextBox9.Text = "ffff8040" Then Conf_TextBox9.Text = "Orange"
+                If Conf_TextBox9.Text = "ffff8000" Then Conf_TextBox9.Text = "OrangeRed"
+                If Conf_TextBox9.Text = "ff804000" Then Conf_TextBox9.Text = "Brown"
+                If Conf_TextBox9.Text = "ff80ff80" Then Conf_TextBox9.Text = "Lime"
+                If Conf_TextBox9.Text = "ff80ff00" Then Conf_TextBox9.Text = "LightGreen"
+                If Conf_TextBox9.Text = "ff004000" Then Conf_TextBox9.Text = "Black"
+                If Conf_TextBox9.Text = "ff808040" Then Conf_TextBox9.Text = "Gray"
+                If Conf_TextBox9.Text = "ff00ff80" Then Conf_TextBox9.Text = "MediumSpringGreen"
+                If Conf_TextBox9.Text = "ff00ff40" Then Conf_TextBox9.Text = "Lime"
+                If Conf_TextBox9.Text = "ff008040" Then Conf_TextBox9.Text = "Teal"
+                If Conf_TextBox9.Text = "ff004040" Then Conf_TextBox9.Text = "Black"
+                If Conf_TextBox9.Text = "ff80ffff" Then Conf_TextBox9.Text = "Skyblue"
+                If Conf_TextBox9.Text = "ff004080" Then Conf_TextBox9.Text = "DarkGreen"
+                If Conf_TextBox9.Text = "ff408080" Then Conf_TextBox9.Text = "DarkOliveGreen"
+                If Conf_TextBox9.Text = "ff0080ff" Then Conf_TextBox9.Text = "Blue"
+                If Conf_TextBox9.Text = "ff0080c0" Then Conf_TextBox9.Text = "DeepSkyBlue"
+                If Conf_TextBox9.Text = "ff8080ff" Then Conf_TextBox9.Text = "RoyalBlue"
+                If Conf_TextBox9.Text = "ff000000" Then Conf_TextBox9.Text = "Black"
+                If Conf_TextBox9.Text = "ff000040" Then Conf_TextBox9.Text = "Black"
+                If Conf_TextBox9.Text = "ffff80c0" Then Conf_TextBox9.Text = "Pink"
+                If Conf_TextBox9.Text = "ff8080c0" Then Conf_TextBox9.Text = "MediumBlue"
+                If Conf_TextBox9.Text = "ff800040" Then Conf_TextBox9.Text = "Maroon"
+                If Conf_TextBox9.Text = "ff400040" Then Conf_TextBox9.Text = "Black"
+                If Conf_TextBox9.Text = "ffff80ff" Then Conf_TextBox9.Text = "Pink"
+                If Conf_TextBox9.Text = "ffff0080" Then Conf_TextBox9.Text = "Red"
+                If Conf_TextBox9.Text = "ff8000ff" Then Conf_TextBox9.Text = "Purple"
+                If Conf_TextBox9.Text = "ff400080" Then Conf_TextBox9.Text = "Purple"
+                PictureBox4.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic4d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic5a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage21
+    End Sub
+    Private Sub Pic5_Lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic5b_Click(sender As Object, e As EventArgs) Handles My_Button1.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If My_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If My_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If My_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(My_TextBox1.Text, Convert.ToSingle(My_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(My_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            My_TextBox1.Text = FontDialog1.Font.Name
+            My_TextBox2.Text = FontDialog1.Font.Size.ToString
+            My_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            My_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            My_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            My_TextBox7.Text = FontDialog1.Font.Style.ToString
+            My_TextBox3.Text = FontDialog1.Color.Name
+            My_TextBox3.BackColor = FontDialog1.Color
+            PictureBox5.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic5b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic5c_Click(sender As Object, e As EventArgs) Handles My_Button2.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                My_TextBox8.BackColor = ColorDialog1.Color
+                My_TextBox8.Text = ColorDialog1.Color.Name
+                If My_TextBox8.Text = "ffff8080" Then My_TextBox8.Text = "Orange"
+                If My_TextBox8.Text = "ff804040" Then My_TextBox8.Text = "SaddleBrown"
+                If My_TextBox8.Text = "ff400000" Then My_TextBox8.Text = "Brown"
+                If My_TextBox8.Text = "ffffff80" Then My_TextBox8.Text = "Yellow"
+                If My_TextBox8.Text = "ffff8040" Then My_TextBox8.Text = "Orange"
+                If My_TextBox8.Text = "ffff8000" Then My_TextBox8.Text = "OrangeRed"
+                If My_TextBox8.Text = "ff804000" Then My_TextBox8.Text = "Brown"
+                If My_TextBox8.Text = "ff80ff80" Then My_TextBox8.Text = "Lime"
+                If My_TextBox8.Text = "ff80ff00" Then My_TextBox8.Text = "LightGreen"
+                If My_TextBox8.Text = "ff004000" Then My_TextBox8.Text = "Black"
+                If My_TextBox8.Text = "ff808040" Then My_TextBox8.Text = "Gray"
+                If My_TextBox8.Text = "ff00ff80" Then My_TextBox8.Text = "MediumSpringGreen"
+                If My_TextBox8.Text = "ff00ff40" Then My_TextBox8.Text = "Lime"
+                If My_TextBox8.Text = "ff008040" Then My_TextBox8.Text = "Teal"
+                If My_TextBox8.Text = "ff004040" Then My_TextBox8.Text = "Black"
+                If My_TextBox8.Text = "ff80ffff" Then My_TextBox8.Text = "Skyblue"
+                If My_TextBox8.Text = "ff004080" Then My_TextBox8.Text = "DarkGreen"
+                If My_TextBox8.Text = "ff408080" Then My_TextBox8.Text = "DarkOliveGreen"
+                If My_TextBox8.Text = "ff0080ff" Then My_TextBox8.Text = "Blue"
+                If My_TextBox8.Text = "ff0080c0" Then My_TextBox8.Text = "DeepSkyBlue"
+                If My_TextBox8.Text = "ff8080ff" Then My_TextBox8.Text = "RoyalBlue"
+                If My_TextBox8.Text = "ff000000" Then My_TextBox8.Text = "Black"
+                If My_TextBox8.Text = "ff000040" Then My_TextBox8.Text = "Black"
+                If My_TextBox8.Text = "ffff80c0" Then My_TextBox8.Text = "Pink"
+                If My_TextBox8.Text = "ff8080c0" Then My_TextBox8.Text = "MediumBlue"
+                If My_TextBox8.Text = "ff800040" Then My_TextBox8.Text = "Maroon"
+                If My_TextBox8.Text = "ff400040" Then My_TextBox8.Text = "Black"
+                If My_TextBox8.Text = "ffff80ff" Then My_TextBox8.Text = "Pink"
+                If My_TextBox8.Text = "ffff0080" Then My_TextBox8.Text = "Red"
+                If My_TextBox8.Text = "ff8000ff" Then My_TextBox8.Text = "Purple"
+                If My_TextBox8.Text = "ff400080" Then My_TextBox8.Text = "Purple"
+                PictureBox5.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic5c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic5d_Click(sender As Object, e As EventArgs) Handles My_Button3.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                My_TextBox9.BackColor = ColorDialog1.Color
+                My_TextBox9.Text = ColorDialog1.Color.Name
+                If My_TextBox9.Text = "ffff8080" Then My_TextBox9.Text = "Orange"
+                If My_TextBox9.Text = "ff804040" Then My_TextBox9.Text = "SaddleBrown"
+                If My_TextBox9.Text = "ff400000" Then My_TextBox9.Text = "Brown"
+                If My_TextBox9.Text = "ffffff80" Then My_TextBox9.Text = "Yellow"
+                If My_TextBox9.Text = "ffff8040" Then My_TextBox9.Text = "Orange"
+                If My_TextBox9.Text = "ffff8000" Then My_TextBox9.Text = "OrangeRed"
+                If My_TextBox9.Text = "ff804000" Then My_TextBox9.Text = "Brown"
+                If My_TextBox9.Text = "ff80ff80" Then My_TextBox9.Text = "Lime"
+                If My_TextBox9.Text = "ff80ff00" Then My_TextBox9.Text = "LightGreen"
+                If My_TextBox9.Text = "ff004000" Then My_TextBox9.Text = "Black"
+                If My_TextBox9.Text = "ff808040" Then My_TextBox9.Text = "Gray"
+                If My_TextBox9.Text = "ff00ff80" Then My_TextBox9.Text = "MediumSpringGreen"
+                If My_TextBox9.Text = "ff00ff40" Then My_TextBox9.Text = "Lime"
+                If My_TextBox9.Text = "ff008040" Then My_TextBox9.Text = "Teal"
+                If My_TextBox9.Text = "ff004040" Then My_TextBox9.Text = "Black"
+                If My_TextBox9.Text = "ff80ffff" Then My_TextBox9.Text = "Skyblue"
+                If My_TextBox9.Text = "ff004080" Then My_TextBox9.Text = "DarkGreen"
+                If My_TextBox9.Text = "ff408080" Then My_TextBox9.Text = "DarkOliveGreen"
+                If My_TextBox9.Text = "ff0080ff" Then My_TextBox9.Text = "Blue"
+                If My_TextBox9.Text = "ff0080c0" Then My_TextBox9.Text = "DeepSkyBlue"
+                If My_TextBox9.Text = "ff8080ff" Then My_TextBox9.Text = "RoyalBlue"
+                If My_TextBox9.Text = "ff000000" Then My_TextBox9.Text = "Black"
+                If My_TextBox9.Text = "ff000040" Then My_TextBox9.Text = "Black"
+                If My_TextBox9.Text = "ffff80c0" Then My_TextBox9.Text = "Pink"
+                If My_TextBox9.Text = "ff8080c0" Then My_TextBox9.Text = "MediumBlue"
+                If My_TextBox9.Text = "ff800040" Then My_TextBox9.Text = "Maroon"
+                If My_TextBox9.Text = "ff400040" Then My_TextBox9.Text = "Black"
+                If My_TextBox9.Text = "ffff80ff" Then My_TextBox9.Text = "Pink"
+                If My_TextBox9.Text = "ffff0080" Then My_TextBox9.Text = "Red"
+                If My_TextBox9.Text = "ff8000ff" Then My_TextBox9.Text = "Purple"
+                If My_TextBox9.Text = "ff400080" Then My_TextBox9.Text = "Purple"
+                PictureBox5.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic5d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic6a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage2
+    End Sub
+    Private Sub Pic6_lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic6b_Click(sender As Object, e As EventArgs) Handles Button15.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If Ur_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If Ur_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If Ur_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(Ur_TextBox1.Text, Convert.ToSingle(Ur_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(Ur_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            Ur_TextBox1.Text = FontDialog1.Font.Name
+            Ur_TextBox2.Text = FontDialog1.Font.Size.ToString
+            Ur_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            Ur_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            Ur_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            Ur_TextBox7.Text = FontDialog1.Font.Style.ToString
+            Ur_TextBox3.Text = FontDialog1.Color.Name
+            Ur_TextBox3.BackColor = FontDialog1.Color
+            PictureBox6.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic6b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic6c_Click(sender As Object, e As EventArgs) Handles Button17.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Ur_TextBox8.BackColor = ColorDialog1.Color
+                Ur_TextBox8.Text = ColorDialog1.Color.Name
+                If Ur_TextBox8.Text = "ffff8080" Then Ur_TextBox8.Text = "Orange"
+                If Ur_TextBox8.Text = "ff804040" Then Ur_TextBox8.Text = "SaddleBrown"
+                If Ur_TextBox8.Text = "ff400000" Then Ur_TextBox8.Text = "Brown"
+                If Ur_TextBox8.Text = "ffffff80" Then Ur_TextBox8.Text = "Yellow"
+                If Ur_TextBox8.Text = "ffff8040" Then Ur_TextBox8.Text = "Orange"
+                If Ur_TextBox8.Text = "ffff8000" Then Ur_TextBox8.Text = "OrangeRed"
+                If Ur_TextBox8.Text = "ff804000" Then Ur_TextBox8.Text = "Brown"
+                If Ur_TextBox8.Text = "ff80ff80" Then Ur_TextBox8.Text = "Lime"
+                If Ur_TextBox8.Text = "ff80ff00" Then Ur_TextBox8.Text = "LightGreen"
+                If Ur_TextBox8.Text = "ff004000" Then Ur_TextBox8.Text = "Black"
+                If Ur_TextBox8.Text = "ff808040" Then Ur_TextBox8.Text = "Gray"
+                If Ur_TextBox8.Text = "ff00ff80" Then Ur_TextBox8.Text = "MediumSpringGreen"
+                If Ur_TextBox8.Text = "ff00ff40" Then Ur_TextBox8.Text = "Lime"
+                If Ur_TextBox8.Text = "ff008040" Then Ur_TextBox8.Text = "Teal"
+                If Ur_TextBox8.Text = "ff004040" Then Ur_TextBox8.Text = "Black"
+                If Ur_TextBox8.Text = "ff80ffff" Then Ur_TextBox8.Text = "Skyblue"
+                If Ur_TextBox8.Text = "ff004080" Then Ur_TextBox8.Text = "DarkGreen"
+                If Ur_TextBox8.Text = "ff408080" Then Ur_TextBox8.Text = "DarkOliveGreen"
+                If Ur_TextBox8.Text = "ff0080ff" Then Ur_TextBox8.Text = "Blue"
+                If Ur_TextBox8.Text = "ff0080c0" Then Ur_TextBox8.Text = "DeepSkyBlue"
+                If Ur_TextBox8.Text = "ff8080ff" Then Ur_TextBox8.Text = "RoyalBlue"
+                If Ur_TextBox8.Text = "ff000000" Then Ur_TextBox8.Text = "Black"
+                If Ur_TextBox8.Text = "ff000040" Then Ur_TextBox8.Text = "Black"
+                If Ur_TextBox8.Text = "ffff80c0" Then Ur_TextBox8.Text = "Pink"
+                If Ur_TextBox8.Text = "ff8080c0" Then Ur_TextBox8.Text = "MediumBlue"
+                If Ur_TextBox8.Text = "ff800040" Then Ur_TextBox8.Text = "Maroon"
+                If Ur_TextBox8.Text = "ff400040" Then Ur_TextBox8.Text = "Black"
+                If Ur_TextBox8.Text = "ffff80ff" Then Ur_TextBox8.Text = "Pink"
+                If Ur_TextBox8.Text = "ffff0080" Then Ur_TextBox8.Text = "Red"
+                If Ur_TextBox8.Text = "ff8000ff" Then Ur_TextBox8.Text = "Purple"
+                If Ur_TextBox8.Text = "ff400080" Then Ur_TextBox8.Text = "Purple"
+                PictureBox6.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic6c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic6d_Click(sender As Object, e As EventArgs) Handles Button34.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Ur_TextBox9.BackColor = ColorDialog1.Color
+                Ur_TextBox9.Text = ColorDialog1.Color.Name
+                If Ur_TextBox9.Text = "ffff8080" Then Ur_TextBox9.Text = "Orange"
+                If Ur_TextBox9.Text = "ff804040" Then Ur_TextBox9.Text = "SaddleBrown"
+                If Ur_TextBox9.Text = "ff400000" Then Ur_TextBox9.Text = "Brown"
+                If Ur_TextBox9.Text = "ffffff80" Then Ur_TextBox9.Text = "Yellow"
+                If Ur_TextBox9.Text = "ffff8040" Then Ur_TextBox9.Text = "Orange"
+                If Ur_TextBox9.Text = "ffff8000" Then Ur_TextBox9.Text = "OrangeRed"
+                If Ur_TextBox9.Text = "ff804000" Then Ur_TextBox9.Text = "Brown"
+                If Ur_TextBox9.Text = "ff80ff80" Then Ur_TextBox9.Text = "Lime"
+                If Ur_TextBox9.Text = "ff80ff00" Then Ur_TextBox9.Text = "LightGreen"
+                If Ur_TextBox9.Text = "ff004000" Then Ur_TextBox9.Text = "Black"
+                If Ur_TextBox9.Text = "ff808040" Then Ur_TextBox9.Text = "Gray"
+                If Ur_TextBox9.Text = "ff00ff80" Then Ur_TextBox9.Text = "MediumSpringGreen"
+                If Ur_TextBox9.Text = "ff00ff40" Then Ur_TextBox9.Text = "Lime"
+                If Ur_TextBox9.Text = "ff008040" Then Ur_TextBox9.Text = "Teal"
+                If Ur_TextBox9.Text = "ff004040" Then Ur_TextBox9.Text = "Black"
+                If Ur_TextBox9.Text = "ff80ffff" Then Ur_TextBox9.Text = "Skyblue"
+                If Ur_TextBox9.Text = "ff004080" Then Ur_TextBox9.Text = "DarkGreen"
+                If Ur_TextBox9.Text = "ff408080" Then Ur_TextBox9.Text = "DarkOliveGreen"
+                If Ur_TextBox9.Text = "ff0080ff" Then Ur_TextBox9.Text = "Blue"
+                If Ur_TextBox9.Text = "ff0080c0" Then Ur_TextBox9.Text = "DeepSkyBlue"
+                If Ur_TextBox9.Text = "ff8080ff" Then Ur_TextBox9.Text = "RoyalBlue"
+                If Ur_TextBox9.Text = "ff000000" Then Ur_TextBox9.Text = "Black"
+                If Ur_TextBox9.Text = "ff000040" Then Ur_TextBox9.Text = "Black"
+                If Ur_TextBox9.Text = "ffff80c0" Then Ur_TextBox9.Text = "Pink"
+                If Ur_TextBox9.Text = "ff8080c0" Then Ur_TextBox9.Text = "MediumBlue"
+                If Ur_TextBox9.Text = "ff800040" Then Ur_TextBox9.Text = "Maroon"
+                If Ur_TextBox9.Text = "ff400040" Then Ur_TextBox9.Text = "Black"
+                If Ur_TextBox9.Text = "ffff80ff" Then Ur_TextBox9.Text = "Pink"
+                If Ur_TextBox9.Text = "ffff0080" Then Ur_TextBox9.Text = "Red"
+                If Ur_TextBox9.Text = "ff8000ff" Then Ur_TextBox9.Text = "Purple"
+                If Ur_TextBox9.Text = "ff400080" Then Ur_TextBox9.Text = "Purple"
+                PictureBox6.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic6d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
     Private Sub Conf_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs) Handles Conf_CheckBox1.MouseClick
         Try

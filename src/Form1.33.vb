@@ -400,11 +400,11 @@ Partial Public Class Form1
                 PictureBox26_NewSize = New System.Drawing.Size(e.X + 0, e.Y + 0)
             End If
             ' The one ContextMenuStrip1 serves all three labels, so it is emptied on every press
-            ' and refilled with this label's items. The last item depends on CheckBox2. A left
+            ' and refilled with this label's items. The last item depends on Rig_CheckBox2. A left
             ' press leaves it empty.
             ContextMenuStrip1.Items.Clear()
             If e.Button = MouseButtons.Right Then
-                If CheckBox2.Checked = False Then
+                If Rig_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange _
                         (New ToolStripItem() {Pic26a, Pic26_Lain1A, Pic26b, Pic26c})
                     PictureBox26.ContextMenuStrip = ContextMenuStrip1
@@ -428,7 +428,7 @@ Partial Public Class Form1
             End If
             ContextMenuStrip1.Items.Clear()
             If e.Button = MouseButtons.Right Then
-                If CheckBox2.Checked = False Then
+                If Rig_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange _
                         (New ToolStripItem() {Pic27a, Pic27_Lain1A, Pic27b, Pic27c})
                     PictureBox27.ContextMenuStrip = ContextMenuStrip1
@@ -451,7 +451,7 @@ Partial Public Class Form1
             End If
             ContextMenuStrip1.Items.Clear()
             If e.Button = MouseButtons.Right Then
-                If CheckBox2.Checked = False Then
+                If Rig_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange _
                         (New ToolStripItem() {Pic51a, Pic51_Lain1A, Pic51b, Pic51c})
                     PictureBox51.ContextMenuStrip = ContextMenuStrip1
@@ -554,6 +554,121 @@ Partial Public Class Form1
             New System.Drawing.Point(Pic51X + THW_ALL + PictureBox26.Width + 5, Pic51Y)
 
         CheckBox2.Location = New System.Drawing.Point(Pic51X, Pic51Y - THW_ALL)
+    End Sub
+    Private Sub Pic51a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage32
+    End Sub
+    Private Sub Pic51_Lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic51b_Click(sender As Object, e As EventArgs) Handles Button57.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If Rig_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If Rig_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If Rig_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(Rig_TextBox1.Text, Convert.ToSingle(Rig_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(Rig_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            Rig_TextBox1.Text = FontDialog1.Font.Name
+            Rig_TextBox2.Text = FontDialog1.Font.Size.ToString
+            Rig_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            Rig_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            Rig_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            Rig_TextBox7.Text = FontDialog1.Font.Style.ToString
+            Rig_TextBox3.Text = FontDialog1.Color.Name
+            Rig_TextBox3.BackColor = FontDialog1.Color
+            PictureBox26.Invalidate()
+            PictureBox27.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic51b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic51c_Click(sender As Object, e As EventArgs) Handles Button59.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Rig_TextBox8.BackColor = ColorDialog1.Color
+                Rig_TextBox8.Text = ColorDialog1.Color.Name
+                If Rig_TextBox8.Text = "ffff8080" Then Rig_TextBox8.Text = "Orange"
+                If Rig_TextBox8.Text = "ff804040" Then Rig_TextBox8.Text = "SaddleBrown"
+                If Rig_TextBox8.Text = "ff400000" Then Rig_TextBox8.Text = "Brown"
+                If Rig_TextBox8.Text = "ffffff80" Then Rig_TextBox8.Text = "Yellow"
+                If Rig_TextBox8.Text = "ffff8040" Then Rig_TextBox8.Text = "Orange"
+                If Rig_TextBox8.Text = "ffff8000" Then Rig_TextBox8.Text = "OrangeRed"
+                If Rig_TextBox8.Text = "ff804000" Then Rig_TextBox8.Text = "Brown"
+                If Rig_TextBox8.Text = "ff80ff80" Then Rig_TextBox8.Text = "Lime"
+                If Rig_TextBox8.Text = "ff80ff00" Then Rig_TextBox8.Text = "LightGreen"
+                If Rig_TextBox8.Text = "ff004000" Then Rig_TextBox8.Text = "Black"
+                If Rig_TextBox8.Text = "ff808040" Then Rig_TextBox8.Text = "Gray"
+                If Rig_TextBox8.Text = "ff00ff80" Then Rig_TextBox8.Text = "MediumSpringGreen"
+                If Rig_TextBox8.Text = "ff00ff40" Then Rig_TextBox8.Text = "Lime"
+                If Rig_TextBox8.Text = "ff008040" Then Rig_TextBox8.Text = "Teal"
+                If Rig_TextBox8.Text = "ff004040" Then Rig_TextBox8.Text = "Black"
+                If Rig_TextBox8.Text = "ff80ffff" Then Rig_TextBox8.Text = "Skyblue"
+                If Rig_TextBox8.Text = "ff004080" Then Rig_TextBox8.Text = "DarkGreen"
+                If Rig_TextBox8.Text = "ff408080" Then Rig_TextBox8.Text = "DarkOliveGreen"
+                If Rig_TextBox8.Text = "ff0080ff" Then Rig_TextBox8.Text = "Blue"
+                If Rig_TextBox8.Text = "ff0080c0" Then Rig_TextBox8.Text = "DeepSkyBlue"
+                If Rig_TextBox8.Text = "ff8080ff" Then Rig_TextBox8.Text = "RoyalBlue"
+                If Rig_TextBox8.Text = "ff000000" Then Rig_TextBox8.Text = "Black"
+                If Rig_TextBox8.Text = "ff000040" Then Rig_TextBox8.Text = "Black"
+                If Rig_TextBox8.Text = "ffff80c0" Then Rig_TextBox8.Text = "Pink"
+                If Rig_TextBox8.Text = "ff8080c0" Then Rig_TextBox8.Text = "MediumBlue"
+                If Rig_TextBox8.Text = "ff800040" Then Rig_TextBox8.Text = "Maroon"
+                If Rig_TextBox8.Text = "ff400040" Then Rig_TextBox8.Text = "Black"
+                If Rig_TextBox8.Text = "ffff80ff" Then Rig_TextBox8.Text = "Pink"
+                If Rig_TextBox8.Text = "ffff0080" Then Rig_TextBox8.Text = "Red"
+                If Rig_TextBox8.Text = "ff8000ff" Then Rig_TextBox8.Text = "Purple"
+                If Rig_TextBox8.Text = "ff400080" Then Rig_TextBox8.Text = "Purple"
+                PictureBox26.Invalidate()
+                PictureBox27.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic51c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic51d_Click(sender As Object, e As EventArgs) Handles Button69.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Rig_TextBox9.BackColor = ColorDialog1.Color
+                Rig_TextBox9.Text = ColorDialog1.Color.Name
+                If Rig_TextBox9.Text = "ffff8080" Then Rig_TextBox9.Text = "Orange"
+                If Rig_TextBox9.Text = "ff804040" Then Rig_TextBox9.Text = "SaddleBrown"
+                If Rig_TextBox9.Text = "ff400000" Then Rig_TextBox9.Text = "Brown"
+                If Rig_TextBox9.Text = "ffffff80" Then Rig_TextBox9.Text = "Yellow"
+                If Rig_TextBox9.Text = "ffff8040" Then Rig_TextBox9.Text = "Orange"
+                If Rig_TextBox9.Text = "ffff8000" Then Rig_TextBox9.Text = "OrangeRed"
+                If Rig_TextBox9.Text = "ff804000" Then Rig_TextBox9.Text = "Brown"
+                If Rig_TextBox9.Text = "ff80ff80" Then Rig_TextBox9.Text = "Lime"
+                If Rig_TextBox9.Text = "ff80ff00" Then Rig_TextBox9.Text = "LightGreen"
+                If Rig_TextBox9.Text = "ff004000" Then Rig_TextBox9.Text = "Black"
+                If Rig_TextBox9.Text = "ff808040" Then Rig_TextBox9.Text = "Gray"
+                If Rig_TextBox9.Text = "ff00ff80" Then Rig_TextBox9.Text = "MediumSpringGreen"
+                If Rig_TextBox9.Text = "ff00ff40" Then Rig_TextBox9.Text = "Lime"
+                If Rig_TextBox9.Text = "ff008040" Then Rig_TextBox9.Text = "Teal"
+                If Rig_TextBox9.Text = "ff004040" Then Rig_TextBox9.Text = "Black"
+                If Rig_TextBox9.Text = "ff80ffff" Then Rig_TextBox9.Text = "Skyblue"
+                If Rig_TextBox9.Text = "ff004080" Then Rig_TextBox9.Text = "DarkGreen"
+                If Rig_TextBox9.Text = "ff408080" Then Rig_TextBox9.Text = "DarkOliveGreen"
+                If Rig_TextBox9.Text = "ff0080ff" Then Rig_TextBox9.Text = "Blue"
+                If Rig_TextBox9.Text = "ff0080c0" Then Rig_TextBox9.Text = "DeepSkyBlue"
+                If Rig_TextBox9.Text = "ff8080ff" Then Rig_TextBox9.Text = "RoyalBlue"
+                If Rig_TextBox9.Text = "ff000000" Then Rig_TextBox9.Text = "Black"
+                If Rig_TextBox9.Text = "ff000040" Then Rig_TextBox9.Text = "Black"
+                If Rig_TextBox9.Text = "ffff80c0" Then Rig_TextBox9.Text = "Pink"
+                If Rig_TextBox9.Text = "ff8080c0" Then Rig_TextBox9.Text = "MediumBlue"
+                If Rig_TextBox9.Text = "ff800040" Then Rig_TextBox9.Text = "Maroon"
+                If Rig_TextBox9.Text = "ff400040" Then Rig_TextBox9.Text = "Black"
+                If Rig_TextBox9.Text = "ffff80ff" Then Rig_TextBox9.Text = "Pink"
+                If Rig_TextBox9.Text = "ffff0080" Then Rig_TextBox9.Text = "Red"
+                If Rig_TextBox9.Text = "ff8000ff" Then Rig_TextBox9.Text = "Purple"
+                If Rig_TextBox9.Text = "ff400080" Then Rig_TextBox9.Text = "Purple"
+                PictureBox26.Invalidate()
+                PictureBox27.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic51d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
 End Class

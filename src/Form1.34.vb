@@ -503,9 +503,9 @@ Partial Public Class Form1
             ContextMenuStrip1.Items.Clear()
             'add items to the context menu
             If e.Button = MouseButtons.Right Then
-                ' Only the last item depends on CheckBox3: the c item while it is unchecked, the d
+                ' Only the last item depends on Qth_CheckBox2: the c item while it is unchecked, the d
                 ' item while it is checked.
-                If CheckBox3.Checked = False Then
+                If Qth_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic28a, Pic28_Lain1A, Pic28b, Pic28c})
                     ' The strip is attached on the right button down, and Windows Forms opens it
                     ' only after the button is released, so this same click shows it.
@@ -531,7 +531,7 @@ Partial Public Class Form1
             ContextMenuStrip1.Items.Clear()
             'add items to the context menu
             If e.Button = MouseButtons.Right Then
-                If CheckBox3.Checked = False Then
+                If Qth_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic29a, Pic29_Lain1A, Pic29b, Pic29c})
                     PictureBox29.ContextMenuStrip = ContextMenuStrip1
                 Else
@@ -557,7 +557,7 @@ Partial Public Class Form1
             ContextMenuStrip1.Items.Clear()
             'add items to the context menu
             If e.Button = MouseButtons.Right Then
-                If CheckBox3.Checked = False Then
+                If Qth_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic53a, Pic53_Lain1A, Pic53b, Pic53c})
                     PictureBox53.ContextMenuStrip = ContextMenuStrip1
                 Else
@@ -633,6 +633,121 @@ Partial Public Class Form1
         ' 50) and 80 wide puts PictureBox29 at (185, 50).
         PictureBox29.Location = New Point(Pic53X + THW_ALL + PictureBox28.Width + 5, Pic53Y)
         CheckBox3.Location = New Point(Pic53X, Pic53Y - THW_ALL)
+    End Sub
+    Private Sub Pic53a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage32
+    End Sub
+    Private Sub Pic53_Lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic53b_Click(sender As Object, e As EventArgs) Handles Button58.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If Qth_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If Qth_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If Qth_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(Qth_TextBox1.Text, Convert.ToSingle(Qth_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(Qth_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            Qth_TextBox1.Text = FontDialog1.Font.Name
+            Qth_TextBox2.Text = FontDialog1.Font.Size.ToString
+            Qth_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            Qth_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            Qth_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            Qth_TextBox7.Text = FontDialog1.Font.Style.ToString
+            Qth_TextBox3.Text = FontDialog1.Color.Name
+            Qth_TextBox3.BackColor = FontDialog1.Color
+            PictureBox28.Invalidate()
+            PictureBox29.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic53b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic53c_Click(sender As Object, e As EventArgs) Handles Button60.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Qth_TextBox8.BackColor = ColorDialog1.Color
+                Qth_TextBox8.Text = ColorDialog1.Color.Name
+                If Qth_TextBox8.Text = "ffff8080" Then Qth_TextBox8.Text = "Orange"
+                If Qth_TextBox8.Text = "ff804040" Then Qth_TextBox8.Text = "SaddleBrown"
+                If Qth_TextBox8.Text = "ff400000" Then Qth_TextBox8.Text = "Brown"
+                If Qth_TextBox8.Text = "ffffff80" Then Qth_TextBox8.Text = "Yellow"
+                If Qth_TextBox8.Text = "ffff8040" Then Qth_TextBox8.Text = "Orange"
+                If Qth_TextBox8.Text = "ffff8000" Then Qth_TextBox8.Text = "OrangeRed"
+                If Qth_TextBox8.Text = "ff804000" Then Qth_TextBox8.Text = "Brown"
+                If Qth_TextBox8.Text = "ff80ff80" Then Qth_TextBox8.Text = "Lime"
+                If Qth_TextBox8.Text = "ff80ff00" Then Qth_TextBox8.Text = "LightGreen"
+                If Qth_TextBox8.Text = "ff004000" Then Qth_TextBox8.Text = "Black"
+                If Qth_TextBox8.Text = "ff808040" Then Qth_TextBox8.Text = "Gray"
+                If Qth_TextBox8.Text = "ff00ff80" Then Qth_TextBox8.Text = "MediumSpringGreen"
+                If Qth_TextBox8.Text = "ff00ff40" Then Qth_TextBox8.Text = "Lime"
+                If Qth_TextBox8.Text = "ff008040" Then Qth_TextBox8.Text = "Teal"
+                If Qth_TextBox8.Text = "ff004040" Then Qth_TextBox8.Text = "Black"
+                If Qth_TextBox8.Text = "ff80ffff" Then Qth_TextBox8.Text = "Skyblue"
+                If Qth_TextBox8.Text = "ff004080" Then Qth_TextBox8.Text = "DarkGreen"
+                If Qth_TextBox8.Text = "ff408080" Then Qth_TextBox8.Text = "DarkOliveGreen"
+                If Qth_TextBox8.Text = "ff0080ff" Then Qth_TextBox8.Text = "Blue"
+                If Qth_TextBox8.Text = "ff0080c0" Then Qth_TextBox8.Text = "DeepSkyBlue"
+                If Qth_TextBox8.Text = "ff8080ff" Then Qth_TextBox8.Text = "RoyalBlue"
+                If Qth_TextBox8.Text = "ff000000" Then Qth_TextBox8.Text = "Black"
+                If Qth_TextBox8.Text = "ff000040" Then Qth_TextBox8.Text = "Black"
+                If Qth_TextBox8.Text = "ffff80c0" Then Qth_TextBox8.Text = "Pink"
+                If Qth_TextBox8.Text = "ff8080c0" Then Qth_TextBox8.Text = "MediumBlue"
+                If Qth_TextBox8.Text = "ff800040" Then Qth_TextBox8.Text = "Maroon"
+                If Qth_TextBox8.Text = "ff400040" Then Qth_TextBox8.Text = "Black"
+                If Qth_TextBox8.Text = "ffff80ff" Then Qth_TextBox8.Text = "Pink"
+                If Qth_TextBox8.Text = "ffff0080" Then Qth_TextBox8.Text = "Red"
+                If Qth_TextBox8.Text = "ff8000ff" Then Qth_TextBox8.Text = "Purple"
+                If Qth_TextBox8.Text = "ff400080" Then Qth_TextBox8.Text = "Purple"
+                PictureBox28.Invalidate()
+                PictureBox29.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic53c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic53d_Click(sender As Object, e As EventArgs) Handles Button70.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                Qth_TextBox9.BackColor = ColorDialog1.Color
+                Qth_TextBox9.Text = ColorDialog1.Color.Name
+                If Qth_TextBox9.Text = "ffff8080" Then Qth_TextBox9.Text = "Orange"
+                If Qth_TextBox9.Text = "ff804040" Then Qth_TextBox9.Text = "SaddleBrown"
+                If Qth_TextBox9.Text = "ff400000" Then Qth_TextBox9.Text = "Brown"
+                If Qth_TextBox9.Text = "ffffff80" Then Qth_TextBox9.Text = "Yellow"
+                If Qth_TextBox9.Text = "ffff8040" Then Qth_TextBox9.Text = "Orange"
+                If Qth_TextBox9.Text = "ffff8000" Then Qth_TextBox9.Text = "OrangeRed"
+                If Qth_TextBox9.Text = "ff804000" Then Qth_TextBox9.Text = "Brown"
+                If Qth_TextBox9.Text = "ff80ff80" Then Qth_TextBox9.Text = "Lime"
+                If Qth_TextBox9.Text = "ff80ff00" Then Qth_TextBox9.Text = "LightGreen"
+                If Qth_TextBox9.Text = "ff004000" Then Qth_TextBox9.Text = "Black"
+                If Qth_TextBox9.Text = "ff808040" Then Qth_TextBox9.Text = "Gray"
+                If Qth_TextBox9.Text = "ff00ff80" Then Qth_TextBox9.Text = "MediumSpringGreen"
+                If Qth_TextBox9.Text = "ff00ff40" Then Qth_TextBox9.Text = "Lime"
+                If Qth_TextBox9.Text = "ff008040" Then Qth_TextBox9.Text = "Teal"
+                If Qth_TextBox9.Text = "ff004040" Then Qth_TextBox9.Text = "Black"
+                If Qth_TextBox9.Text = "ff80ffff" Then Qth_TextBox9.Text = "Skyblue"
+                If Qth_TextBox9.Text = "ff004080" Then Qth_TextBox9.Text = "DarkGreen"
+                If Qth_TextBox9.Text = "ff408080" Then Qth_TextBox9.Text = "DarkOliveGreen"
+                If Qth_TextBox9.Text = "ff0080ff" Then Qth_TextBox9.Text = "Blue"
+                If Qth_TextBox9.Text = "ff0080c0" Then Qth_TextBox9.Text = "DeepSkyBlue"
+                If Qth_TextBox9.Text = "ff8080ff" Then Qth_TextBox9.Text = "RoyalBlue"
+                If Qth_TextBox9.Text = "ff000000" Then Qth_TextBox9.Text = "Black"
+                If Qth_TextBox9.Text = "ff000040" Then Qth_TextBox9.Text = "Black"
+                If Qth_TextBox9.Text = "ffff80c0" Then Qth_TextBox9.Text = "Pink"
+                If Qth_TextBox9.Text = "ff8080c0" Then Qth_TextBox9.Text = "MediumBlue"
+                If Qth_TextBox9.Text = "ff800040" Then Qth_TextBox9.Text = "Maroon"
+                If Qth_TextBox9.Text = "ff400040" Then Qth_TextBox9.Text = "Black"
+                If Qth_TextBox9.Text = "ffff80ff" Then Qth_TextBox9.Text = "Pink"
+                If Qth_TextBox9.Text = "ffff0080" Then Qth_TextBox9.Text = "Red"
+                If Qth_TextBox9.Text = "ff8000ff" Then Qth_TextBox9.Text = "Purple"
+                If Qth_TextBox9.Text = "ff400080" Then Qth_TextBox9.Text = "Purple"
+                PictureBox28.Invalidate()
+                PictureBox29.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic53d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
 #End Region

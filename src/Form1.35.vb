@@ -34,6 +34,23 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub PictureBox30_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox30.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox30_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If ALL_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic30b, Pic30c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic30b, Pic30d})
+                End If
+                PictureBox30.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox30.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox30_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox30.MouseMove
 
         Try
@@ -197,7 +214,7 @@ Partial Public Class Form1
                 ' 57.4 x 18.2 gives a box of about 67 x 21 after conversion to Integer.
                 PictureBox34.Width = Pic34sizeF.Width + 10
                 PictureBox34.Height = Pic34sizeF.Height + 3
-                PictureBox14.BringToFront()
+                PictureBox34.BringToFront()
 
 
             Catch ex As Exception
@@ -306,13 +323,11 @@ Partial Public Class Form1
             If e.Button = Windows.Forms.MouseButtons.Right Then
 
                 If ALL_CheckBox2.Checked = False Then
-                    ' The two-box labels also offer Pic10a and Pic10_Lain1A ahead of the shared
-                    ' items.
-                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic10a, Pic10_Lain1A, Pic10b, Pic10c})
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic34a, Pic34_Lain1A, Pic34b, Pic34c})
                     PictureBox34.ContextMenuStrip = ContextMenuStrip1
 
                 Else
-                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic10a, Pic10_Lain1A, Pic10b, Pic10d})
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic34a, Pic34_Lain1A, Pic34b, Pic34d})
                     PictureBox34.ContextMenuStrip = ContextMenuStrip1
                 End If
             End If
@@ -331,11 +346,11 @@ Partial Public Class Form1
             If e.Button = Windows.Forms.MouseButtons.Right Then
 
                 If ALL_CheckBox2.Checked = False Then
-                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic10a, Pic10_Lain1A, Pic10b, Pic10c})
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic35a, Pic35_Lain1A, Pic35b, Pic35c})
                     PictureBox35.ContextMenuStrip = ContextMenuStrip1
 
                 Else
-                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic10a, Pic10_Lain1A, Pic10b, Pic10d})
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic35a, Pic35_Lain1A, Pic35b, Pic35d})
                     PictureBox35.ContextMenuStrip = ContextMenuStrip1
                 End If
             End If
@@ -570,8 +585,7 @@ Partial Public Class Form1
             ContextMenuStrip1.Items.Clear()
             If e.Button = Windows.Forms.MouseButtons.Right Then
 
-                ' Whether the menu shows Pic33c or Pic33d depends on HQ2_CheckBox2.
-                If HQ2_CheckBox2.Checked = False Then
+                If HQ1_CheckBox2.Checked = False Then
                     ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic33a, Pic33_Lain1A, Pic33b, Pic33c})
                     PictureBox33.ContextMenuStrip = ContextMenuStrip1
 
@@ -594,6 +608,192 @@ Partial Public Class Form1
                 Pic33Y = PictureBox33.Location.Y
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox33.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PictureBox36_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox36.Paint
+        Try
+            Pic36X = PictureBox36.Location.X
+            Pic36Y = PictureBox36.Location.Y
+            Dim Pic36Text As String = HQ2_TextBox1.Text
+            Dim Pic36FontStyle As FontStyle = FontStyle.Regular
+            If H2_TextBox4.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Bold
+            If H2_TextBox5.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Italic
+            If H2_TextBox6.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Underline
+            Dim drawFont As New Font(H2_TextBox1.Text, Convert.ToSingle(H2_TextBox2.Text), Pic36FontStyle)
+            Dim drawBrush As New SolidBrush(Color.FromName(H2_TextBox3.Text))
+            e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            If HQ2_CheckBox2.Checked = False Then
+                e.Graphics.DrawString(Pic36Text, drawFont, New SolidBrush(Color.FromName(H2_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic36Text, drawFont, drawBrush, Convert.ToInt32(HQ2_NumericUpDown1.Value), Convert.ToInt32(HQ2_NumericUpDown2.Value))
+            Else
+                Dim X36 As Integer = Convert.ToInt32(HQ2_NumericUpDown3.Value)
+                Dim Y36 As Integer = Convert.ToInt32(HQ2_NumericUpDown4.Value)
+                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(H2_TextBox9.Text))
+                For j As Integer = -X36 To X36
+                    For j2 As Integer = -X36 To X36
+                        e.Graphics.DrawString(Pic36Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
+                    Next
+                Next
+                e.Graphics.DrawString(Pic36Text, drawFont, drawBrush, 2 + Y36, 2 + Y36)
+            End If
+            Dim strSize As SizeF = e.Graphics.MeasureString(Pic36Text, drawFont)
+            PictureBox36.Width = strSize.Width + 15
+            PictureBox36.Height = strSize.Height + 3
+            PictureBox36.BringToFront()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox36.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox36_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox36.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox36_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If HQ2_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic36a, Pic36_Lain1A, Pic36b, Pic36c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic36a, Pic36_Lain1A, Pic36b, Pic36d})
+                End If
+                PictureBox36.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox36.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox36_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox36.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox36.Location = Me.PointToClient(Cursor.Position) - PictureBox36_NewSize
+                Pic36X = PictureBox36.Location.X
+                Pic36Y = PictureBox36.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox36.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PictureBox37_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox37.Paint
+        Try
+            Pic37X = PictureBox37.Location.X
+            Pic37Y = PictureBox37.Location.Y
+            Dim Pic37Text As String = "GL: " + TextBox27.Text
+            Dim Pic37FontStyle As FontStyle = FontStyle.Regular
+            If ALL_TextBox4.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Bold
+            If ALL_TextBox5.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Italic
+            If ALL_TextBox6.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Underline
+            Dim drawFont As New Font(ALL_TextBox1.Text, Convert.ToSingle(ALL_TextBox2.Text), Pic37FontStyle)
+            Dim drawBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
+            e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            If ALL_CheckBox2.Checked = False Then
+                e.Graphics.DrawString(Pic37Text, drawFont, New SolidBrush(Color.FromName(ALL_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic37Text, drawFont, drawBrush, Convert.ToInt32(ALL_NumericUpDown1.Value), Convert.ToInt32(ALL_NumericUpDown2.Value))
+            Else
+                Dim X37 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
+                Dim Y37 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
+                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                For j As Integer = -X37 To X37
+                    For j2 As Integer = -X37 To X37
+                        e.Graphics.DrawString(Pic37Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
+                    Next
+                Next
+                e.Graphics.DrawString(Pic37Text, drawFont, drawBrush, 2 + Y37, 2 + Y37)
+            End If
+            Dim strSize As SizeF = e.Graphics.MeasureString(Pic37Text, drawFont)
+            PictureBox37.Width = strSize.Width + 15
+            PictureBox37.Height = strSize.Height + 3
+            PictureBox37.BringToFront()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox37.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox37_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox37.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox37_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If ALL_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic37a, Pic37_Lain1A, Pic37b, Pic37c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic37a, Pic37_Lain1A, Pic37b, Pic37d})
+                End If
+                PictureBox37.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox37.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox37_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox37.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox37.Location = Me.PointToClient(Cursor.Position) - PictureBox37_NewSize
+                Pic37X = PictureBox37.Location.X
+                Pic37Y = PictureBox37.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox37.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PictureBox38_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox38.Paint
+        Try
+            Pic38X = PictureBox38.Location.X
+            Pic38Y = PictureBox38.Location.Y
+            Dim Pic38Text As String = Free_TextBox1.Text
+            Dim Pic38FontStyle As FontStyle = FontStyle.Regular
+            If F1_TextBox4.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Bold
+            If F1_TextBox5.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Italic
+            If F1_TextBox6.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Underline
+            Dim drawFont As New Font(F1_TextBox1.Text, Convert.ToSingle(F1_TextBox2.Text), Pic38FontStyle)
+            Dim drawBrush As New SolidBrush(Color.FromName(F1_TextBox3.Text))
+            e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+            If F1_CheckBox2.Checked = False Then
+                e.Graphics.DrawString(Pic38Text, drawFont, New SolidBrush(Color.FromName(F1_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic38Text, drawFont, drawBrush, Convert.ToInt32(F1_NumericUpDown1.Value), Convert.ToInt32(F1_NumericUpDown2.Value))
+            Else
+                Dim X38 As Integer = Convert.ToInt32(F1_NumericUpDown3.Value)
+                Dim Y38 As Integer = Convert.ToInt32(F1_NumericUpDown4.Value)
+                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(F1_TextBox9.Text))
+                For j As Integer = -X38 To X38
+                    For j2 As Integer = -X38 To X38
+                        e.Graphics.DrawString(Pic38Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
+                    Next
+                Next
+                e.Graphics.DrawString(Pic38Text, drawFont, drawBrush, 2 + Y38, 2 + Y38)
+            End If
+            Dim strSize As SizeF = e.Graphics.MeasureString(Pic38Text, drawFont)
+            PictureBox38.Width = strSize.Width + 15
+            PictureBox38.Height = strSize.Height + 3
+            PictureBox38.BringToFront()
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox38.Paint" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox38_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox38.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox38_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                If F1_CheckBox2.Checked = False Then
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic38a, Pic38_Lain1A, Pic38b, Pic38c})
+                Else
+                    ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic38a, Pic38_Lain1A, Pic38b, Pic38d})
+                End If
+                PictureBox38.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox38.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox38_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox38.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox38.Location = Me.PointToClient(Cursor.Position) - PictureBox38_NewSize
+                Pic38X = PictureBox38.Location.X
+                Pic38Y = PictureBox38.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox38.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
     End Sub
@@ -635,13 +835,342 @@ Partial Public Class Form1
                 TabControl1.Visible = False
             End If
         End If
-        ' Opens the tab at index THW_PTTONOFF.
-        TabControl1.SelectedIndex = THW_PTTONOFF
+        TabControl1.SelectedTab = TabPage22
         Me.Refresh()
     End Sub
 
     Private Sub Pic33_Lain1A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
+    End Sub
+    Private Sub Pic33b_Click(sender As Object, e As EventArgs) Handles HQ1_Button1.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If H1_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If H1_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If H1_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(H1_TextBox1.Text, Convert.ToSingle(H1_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(H1_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            H1_TextBox1.Text = FontDialog1.Font.Name
+            H1_TextBox2.Text = FontDialog1.Font.Size.ToString
+            H1_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            H1_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            H1_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            H1_TextBox7.Text = FontDialog1.Font.Style.ToString
+            H1_TextBox3.Text = FontDialog1.Color.Name
+            H1_TextBox3.BackColor = FontDialog1.Color
+            PictureBox33.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic33b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic33c_Click(sender As Object, e As EventArgs) Handles HQ1_Button2.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                H1_TextBox8.BackColor = ColorDialog1.Color
+                H1_TextBox8.Text = ColorDialog1.Color.Name
+                If H1_TextBox8.Text = "ffff8080" Then H1_TextBox8.Text = "Orange"
+                If H1_TextBox8.Text = "ff804040" Then H1_TextBox8.Text = "SaddleBrown"
+                If H1_TextBox8.Text = "ff400000" Then H1_TextBox8.Text = "Brown"
+                If H1_TextBox8.Text = "ffffff80" Then H1_TextBox8.Text = "Yellow"
+                If H1_TextBox8.Text = "ffff8040" Then H1_TextBox8.Text = "Orange"
+                If H1_TextBox8.Text = "ffff8000" Then H1_TextBox8.Text = "OrangeRed"
+                If H1_TextBox8.Text = "ff804000" Then H1_TextBox8.Text = "Brown"
+                If H1_TextBox8.Text = "ff80ff80" Then H1_TextBox8.Text = "Lime"
+                If H1_TextBox8.Text = "ff80ff00" Then H1_TextBox8.Text = "LightGreen"
+                If H1_TextBox8.Text = "ff004000" Then H1_TextBox8.Text = "Black"
+                If H1_TextBox8.Text = "ff808040" Then H1_TextBox8.Text = "Gray"
+                If H1_TextBox8.Text = "ff00ff80" Then H1_TextBox8.Text = "MediumSpringGreen"
+                If H1_TextBox8.Text = "ff00ff40" Then H1_TextBox8.Text = "Lime"
+                If H1_TextBox8.Text = "ff008040" Then H1_TextBox8.Text = "Teal"
+                If H1_TextBox8.Text = "ff004040" Then H1_TextBox8.Text = "Black"
+                If H1_TextBox8.Text = "ff80ffff" Then H1_TextBox8.Text = "Skyblue"
+                If H1_TextBox8.Text = "ff004080" Then H1_TextBox8.Text = "DarkGreen"
+                If H1_TextBox8.Text = "ff408080" Then H1_TextBox8.Text = "DarkOliveGreen"
+                If H1_TextBox8.Text = "ff0080ff" Then H1_TextBox8.Text = "Blue"
+                If H1_TextBox8.Text = "ff0080c0" Then H1_TextBox8.Text = "DeepSkyBlue"
+                If H1_TextBox8.Text = "ff8080ff" Then H1_TextBox8.Text = "RoyalBlue"
+                If H1_TextBox8.Text = "ff000000" Then H1_TextBox8.Text = "Black"
+                If H1_TextBox8.Text = "ff000040" Then H1_TextBox8.Text = "Black"
+                If H1_TextBox8.Text = "ffff80c0" Then H1_TextBox8.Text = "Pink"
+                If H1_TextBox8.Text = "ff8080c0" Then H1_TextBox8.Text = "MediumBlue"
+                If H1_TextBox8.Text = "ff800040" Then H1_TextBox8.Text = "Maroon"
+                If H1_TextBox8.Text = "ff400040" Then H1_TextBox8.Text = "Black"
+                If H1_TextBox8.Text = "ffff80ff" Then H1_TextBox8.Text = "Pink"
+                If H1_TextBox8.Text = "ffff0080" Then H1_TextBox8.Text = "Red"
+                If H1_TextBox8.Text = "ff8000ff" Then H1_TextBox8.Text = "Purple"
+                If H1_TextBox8.Text = "ff400080" Then H1_TextBox8.Text = "Purple"
+                PictureBox33.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic33c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic33d_Click(sender As Object, e As EventArgs) Handles HQ1_Button3.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                H1_TextBox9.BackColor = ColorDialog1.Color
+                H1_TextBox9.Text = ColorDialog1.Color.Name
+                If H1_TextBox9.Text = "ffff8080" Then H1_TextBox9.Text = "Orange"
+                If H1_TextBox9.Text = "ff804040" Then H1_TextBox9.Text = "SaddleBrown"
+                If H1_TextBox9.Text = "ff400000" Then H1_TextBox9.Text = "Brown"
+                If H1_TextBox9.Text = "ffffff80" Then H1_TextBox9.Text = "Yellow"
+                If H1_TextBox9.Text = "ffff8040" Then H1_TextBox9.Text = "Orange"
+                If H1_TextBox9.Text = "ffff8000" Then H1_TextBox9.Text = "OrangeRed"
+                If H1_TextBox9.Text = "ff804000" Then H1_TextBox9.Text = "Brown"
+                If H1_TextBox9.Text = "ff80ff80" Then H1_TextBox9.Text = "Lime"
+                If H1_TextBox9.Text = "ff80ff00" Then H1_TextBox9.Text = "LightGreen"
+                If H1_TextBox9.Text = "ff004000" Then H1_TextBox9.Text = "Black"
+                If H1_TextBox9.Text = "ff808040" Then H1_TextBox9.Text = "Gray"
+                If H1_TextBox9.Text = "ff00ff80" Then H1_TextBox9.Text = "MediumSpringGreen"
+                If H1_TextBox9.Text = "ff00ff40" Then H1_TextBox9.Text = "Lime"
+                If H1_TextBox9.Text = "ff008040" Then H1_TextBox9.Text = "Teal"
+                If H1_TextBox9.Text = "ff004040" Then H1_TextBox9.Text = "Black"
+                If H1_TextBox9.Text = "ff80ffff" Then H1_TextBox9.Text = "Skyblue"
+                If H1_TextBox9.Text = "ff004080" Then H1_TextBox9.Text = "DarkGreen"
+                If H1_TextBox9.Text = "ff408080" Then H1_TextBox9.Text = "DarkOliveGreen"
+                If H1_TextBox9.Text = "ff0080ff" Then H1_TextBox9.Text = "Blue"
+                If H1_TextBox9.Text = "ff0080c0" Then H1_TextBox9.Text = "DeepSkyBlue"
+                If H1_TextBox9.Text = "ff8080ff" Then H1_TextBox9.Text = "RoyalBlue"
+                If H1_TextBox9.Text = "ff000000" Then H1_TextBox9.Text = "Black"
+                If H1_TextBox9.Text = "ff000040" Then H1_TextBox9.Text = "Black"
+                If H1_TextBox9.Text = "ffff80c0" Then H1_TextBox9.Text = "Pink"
+                If H1_TextBox9.Text = "ff8080c0" Then H1_TextBox9.Text = "MediumBlue"
+                If H1_TextBox9.Text = "ff800040" Then H1_TextBox9.Text = "Maroon"
+                If H1_TextBox9.Text = "ff400040" Then H1_TextBox9.Text = "Black"
+                If H1_TextBox9.Text = "ffff80ff" Then H1_TextBox9.Text = "Pink"
+                If H1_TextBox9.Text = "ffff0080" Then H1_TextBox9.Text = "Red"
+                If H1_TextBox9.Text = "ff8000ff" Then H1_TextBox9.Text = "Purple"
+                If H1_TextBox9.Text = "ff400080" Then H1_TextBox9.Text = "Purple"
+                PictureBox33.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic33d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic36a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage22
+    End Sub
+    Private Sub Pic36_Lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic36b_Click(sender As Object, e As EventArgs) Handles HQ2_Button1.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If H2_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If H2_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If H2_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(H2_TextBox1.Text, Convert.ToSingle(H2_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(H2_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            H2_TextBox1.Text = FontDialog1.Font.Name
+            H2_TextBox2.Text = FontDialog1.Font.Size.ToString
+            H2_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            H2_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            H2_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            H2_TextBox7.Text = FontDialog1.Font.Style.ToString
+            H2_TextBox3.Text = FontDialog1.Color.Name
+            H2_TextBox3.BackColor = FontDialog1.Color
+            PictureBox36.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic36b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic36c_Click(sender As Object, e As EventArgs) Handles HQ2_Button2.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                H2_TextBox8.BackColor = ColorDialog1.Color
+                H2_TextBox8.Text = ColorDialog1.Color.Name
+                If H2_TextBox8.Text = "ffff8080" Then H2_TextBox8.Text = "Orange"
+                If H2_TextBox8.Text = "ff804040" Then H2_TextBox8.Text = "SaddleBrown"
+                If H2_TextBox8.Text = "ff400000" Then H2_TextBox8.Text = "Brown"
+                If H2_TextBox8.Text = "ffffff80" Then H2_TextBox8.Text = "Yellow"
+                If H2_TextBox8.Text = "ffff8040" Then H2_TextBox8.Text = "Orange"
+                If H2_TextBox8.Text = "ffff8000" Then H2_TextBox8.Text = "OrangeRed"
+                If H2_TextBox8.Text = "ff804000" Then H2_TextBox8.Text = "Brown"
+                If H2_TextBox8.Text = "ff80ff80" Then H2_TextBox8.Text = "Lime"
+                If H2_TextBox8.Text = "ff80ff00" Then H2_TextBox8.Text = "LightGreen"
+                If H2_TextBox8.Text = "ff004000" Then H2_TextBox8.Text = "Black"
+                If H2_TextBox8.Text = "ff808040" Then H2_TextBox8.Text = "Gray"
+                If H2_TextBox8.Text = "ff00ff80" Then H2_TextBox8.Text = "MediumSpringGreen"
+                If H2_TextBox8.Text = "ff00ff40" Then H2_TextBox8.Text = "Lime"
+                If H2_TextBox8.Text = "ff008040" Then H2_TextBox8.Text = "Teal"
+                If H2_TextBox8.Text = "ff004040" Then H2_TextBox8.Text = "Black"
+                If H2_TextBox8.Text = "ff80ffff" Then H2_TextBox8.Text = "Skyblue"
+                If H2_TextBox8.Text = "ff004080" Then H2_TextBox8.Text = "DarkGreen"
+                If H2_TextBox8.Text = "ff408080" Then H2_TextBox8.Text = "DarkOliveGreen"
+                If H2_TextBox8.Text = "ff0080ff" Then H2_TextBox8.Text = "Blue"
+                If H2_TextBox8.Text = "ff0080c0" Then H2_TextBox8.Text = "DeepSkyBlue"
+                If H2_TextBox8.Text = "ff8080ff" Then H2_TextBox8.Text = "RoyalBlue"
+                If H2_TextBox8.Text = "ff000000" Then H2_TextBox8.Text = "Black"
+                If H2_TextBox8.Text = "ff000040" Then H2_TextBox8.Text = "Black"
+                If H2_TextBox8.Text = "ffff80c0" Then H2_TextBox8.Text = "Pink"
+                If H2_TextBox8.Text = "ff8080c0" Then H2_TextBox8.Text = "MediumBlue"
+                If H2_TextBox8.Text = "ff800040" Then H2_TextBox8.Text = "Maroon"
+                If H2_TextBox8.Text = "ff400040" Then H2_TextBox8.Text = "Black"
+                If H2_TextBox8.Text = "ffff80ff" Then H2_TextBox8.Text = "Pink"
+                If H2_TextBox8.Text = "ffff0080" Then H2_TextBox8.Text = "Red"
+                If H2_TextBox8.Text = "ff8000ff" Then H2_TextBox8.Text = "Purple"
+                If H2_TextBox8.Text = "ff400080" Then H2_TextBox8.Text = "Purple"
+                PictureBox36.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic36c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic36d_Click(sender As Object, e As EventArgs) Handles HQ2_Button3.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                H2_TextBox9.BackColor = ColorDialog1.Color
+                H2_TextBox9.Text = ColorDialog1.Color.Name
+                If H2_TextBox9.Text = "ffff8080" Then H2_TextBox9.Text = "Orange"
+                If H2_TextBox9.Text = "ff804040" Then H2_TextBox9.Text = "SaddleBrown"
+                If H2_TextBox9.Text = "ff400000" Then H2_TextBox9.Text = "Brown"
+                If H2_TextBox9.Text = "ffffff80" Then H2_TextBox9.Text = "Yellow"
+                If H2_TextBox9.Text = "ffff8040" Then H2_TextBox9.Text = "Orange"
+                If H2_TextBox9.Text = "ffff8000" Then H2_TextBox9.Text = "OrangeRed"
+                If H2_TextBox9.Text = "ff804000" Then H2_TextBox9.Text = "Brown"
+                If H2_TextBox9.Text = "ff80ff80" Then H2_TextBox9.Text = "Lime"
+                If H2_TextBox9.Text = "ff80ff00" Then H2_TextBox9.Text = "LightGreen"
+                If H2_TextBox9.Text = "ff004000" Then H2_TextBox9.Text = "Black"
+                If H2_TextBox9.Text = "ff808040" Then H2_TextBox9.Text = "Gray"
+                If H2_TextBox9.Text = "ff00ff80" Then H2_TextBox9.Text = "MediumSpringGreen"
+                If H2_TextBox9.Text = "ff00ff40" Then H2_TextBox9.Text = "Lime"
+                If H2_TextBox9.Text = "ff008040" Then H2_TextBox9.Text = "Teal"
+                If H2_TextBox9.Text = "ff004040" Then H2_TextBox9.Text = "Black"
+                If H2_TextBox9.Text = "ff80ffff" Then H2_TextBox9.Text = "Skyblue"
+                If H2_TextBox9.Text = "ff004080" Then H2_TextBox9.Text = "DarkGreen"
+                If H2_TextBox9.Text = "ff408080" Then H2_TextBox9.Text = "DarkOliveGreen"
+                If H2_TextBox9.Text = "ff0080ff" Then H2_TextBox9.Text = "Blue"
+                If H2_TextBox9.Text = "ff0080c0" Then H2_TextBox9.Text = "DeepSkyBlue"
+                If H2_TextBox9.Text = "ff8080ff" Then H2_TextBox9.Text = "RoyalBlue"
+                If H2_TextBox9.Text = "ff000000" Then H2_TextBox9.Text = "Black"
+                If H2_TextBox9.Text = "ff000040" Then H2_TextBox9.Text = "Black"
+                If H2_TextBox9.Text = "ffff80c0" Then H2_TextBox9.Text = "Pink"
+                If H2_TextBox9.Text = "ff8080c0" Then H2_TextBox9.Text = "MediumBlue"
+                If H2_TextBox9.Text = "ff800040" Then H2_TextBox9.Text = "Maroon"
+                If H2_TextBox9.Text = "ff400040" Then H2_TextBox9.Text = "Black"
+                If H2_TextBox9.Text = "ffff80ff" Then H2_TextBox9.Text = "Pink"
+                If H2_TextBox9.Text = "ffff0080" Then H2_TextBox9.Text = "Red"
+                If H2_TextBox9.Text = "ff8000ff" Then H2_TextBox9.Text = "Purple"
+                If H2_TextBox9.Text = "ff400080" Then H2_TextBox9.Text = "Purple"
+                PictureBox36.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic36d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic38a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage3
+    End Sub
+    Private Sub Pic38_Lain1A_Click(sender As Object, e As EventArgs)
+    End Sub
+    Private Sub Pic38b_Click(sender As Object, e As EventArgs) Handles Button30.MouseClick
+        Try
+            Dim fs As FontStyle = FontStyle.Regular
+            If F1_TextBox4.Text = "True" Then fs = fs Or FontStyle.Bold
+            If F1_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
+            If F1_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
+            FontDialog1.Font = New Font(F1_TextBox1.Text, Convert.ToSingle(F1_TextBox2.Text), fs)
+            FontDialog1.Color = Color.FromName(F1_TextBox3.Text)
+            If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+            F1_TextBox1.Text = FontDialog1.Font.Name
+            F1_TextBox2.Text = FontDialog1.Font.Size.ToString
+            F1_TextBox4.Text = FontDialog1.Font.Bold.ToString
+            F1_TextBox5.Text = FontDialog1.Font.Italic.ToString
+            F1_TextBox6.Text = FontDialog1.Font.Underline.ToString
+            F1_TextBox7.Text = FontDialog1.Font.Style.ToString
+            F1_TextBox3.Text = FontDialog1.Color.Name
+            F1_TextBox3.BackColor = FontDialog1.Color
+            PictureBox38.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic38b_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic38c_Click(sender As Object, e As EventArgs) Handles Button29.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                F1_TextBox8.BackColor = ColorDialog1.Color
+                F1_TextBox8.Text = ColorDialog1.Color.Name
+                If F1_TextBox8.Text = "ffff8080" Then F1_TextBox8.Text = "Orange"
+                If F1_TextBox8.Text = "ff804040" Then F1_TextBox8.Text = "SaddleBrown"
+                If F1_TextBox8.Text = "ff400000" Then F1_TextBox8.Text = "Brown"
+                If F1_TextBox8.Text = "ffffff80" Then F1_TextBox8.Text = "Yellow"
+                If F1_TextBox8.Text = "ffff8040" Then F1_TextBox8.Text = "Orange"
+                If F1_TextBox8.Text = "ffff8000" Then F1_TextBox8.Text = "OrangeRed"
+                If F1_TextBox8.Text = "ff804000" Then F1_TextBox8.Text = "Brown"
+                If F1_TextBox8.Text = "ff80ff80" Then F1_TextBox8.Text = "Lime"
+                If F1_TextBox8.Text = "ff80ff00" Then F1_TextBox8.Text = "LightGreen"
+                If F1_TextBox8.Text = "ff004000" Then F1_TextBox8.Text = "Black"
+                If F1_TextBox8.Text = "ff808040" Then F1_TextBox8.Text = "Gray"
+                If F1_TextBox8.Text = "ff00ff80" Then F1_TextBox8.Text = "MediumSpringGreen"
+                If F1_TextBox8.Text = "ff00ff40" Then F1_TextBox8.Text = "Lime"
+                If F1_TextBox8.Text = "ff008040" Then F1_TextBox8.Text = "Teal"
+                If F1_TextBox8.Text = "ff004040" Then F1_TextBox8.Text = "Black"
+                If F1_TextBox8.Text = "ff80ffff" Then F1_TextBox8.Text = "Skyblue"
+                If F1_TextBox8.Text = "ff004080" Then F1_TextBox8.Text = "DarkGreen"
+                If F1_TextBox8.Text = "ff408080" Then F1_TextBox8.Text = "DarkOliveGreen"
+                If F1_TextBox8.Text = "ff0080ff" Then F1_TextBox8.Text = "Blue"
+                If F1_TextBox8.Text = "ff0080c0" Then F1_TextBox8.Text = "DeepSkyBlue"
+                If F1_TextBox8.Text = "ff8080ff" Then F1_TextBox8.Text = "RoyalBlue"
+                If F1_TextBox8.Text = "ff000000" Then F1_TextBox8.Text = "Black"
+                If F1_TextBox8.Text = "ff000040" Then F1_TextBox8.Text = "Black"
+                If F1_TextBox8.Text = "ffff80c0" Then F1_TextBox8.Text = "Pink"
+                If F1_TextBox8.Text = "ff8080c0" Then F1_TextBox8.Text = "MediumBlue"
+                If F1_TextBox8.Text = "ff800040" Then F1_TextBox8.Text = "Maroon"
+                If F1_TextBox8.Text = "ff400040" Then F1_TextBox8.Text = "Black"
+                If F1_TextBox8.Text = "ffff80ff" Then F1_TextBox8.Text = "Pink"
+                If F1_TextBox8.Text = "ffff0080" Then F1_TextBox8.Text = "Red"
+                If F1_TextBox8.Text = "ff8000ff" Then F1_TextBox8.Text = "Purple"
+                If F1_TextBox8.Text = "ff400080" Then F1_TextBox8.Text = "Purple"
+                PictureBox38.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic38c_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub Pic38d_Click(sender As Object, e As EventArgs) Handles Button67.MouseClick
+        Try
+            If ColorDialog1.ShowDialog() = DialogResult.OK Then
+                F1_TextBox9.BackColor = ColorDialog1.Color
+                F1_TextBox9.Text = ColorDialog1.Color.Name
+                If F1_TextBox9.Text = "ffff8080" Then F1_TextBox9.Text = "Orange"
+                If F1_TextBox9.Text = "ff804040" Then F1_TextBox9.Text = "SaddleBrown"
+                If F1_TextBox9.Text = "ff400000" Then F1_TextBox9.Text = "Brown"
+                If F1_TextBox9.Text = "ffffff80" Then F1_TextBox9.Text = "Yellow"
+                If F1_TextBox9.Text = "ffff8040" Then F1_TextBox9.Text = "Orange"
+                If F1_TextBox9.Text = "ffff8000" Then F1_TextBox9.Text = "OrangeRed"
+                If F1_TextBox9.Text = "ff804000" Then F1_TextBox9.Text = "Brown"
+                If F1_TextBox9.Text = "ff80ff80" Then F1_TextBox9.Text = "Lime"
+                If F1_TextBox9.Text = "ff80ff00" Then F1_TextBox9.Text = "LightGreen"
+                If F1_TextBox9.Text = "ff004000" Then F1_TextBox9.Text = "Black"
+                If F1_TextBox9.Text = "ff808040" Then F1_TextBox9.Text = "Gray"
+                If F1_TextBox9.Text = "ff00ff80" Then F1_TextBox9.Text = "MediumSpringGreen"
+                If F1_TextBox9.Text = "ff00ff40" Then F1_TextBox9.Text = "Lime"
+                If F1_TextBox9.Text = "ff008040" Then F1_TextBox9.Text = "Teal"
+                If F1_TextBox9.Text = "ff004040" Then F1_TextBox9.Text = "Black"
+                If F1_TextBox9.Text = "ff80ffff" Then F1_TextBox9.Text = "Skyblue"
+                If F1_TextBox9.Text = "ff004080" Then F1_TextBox9.Text = "DarkGreen"
+                If F1_TextBox9.Text = "ff408080" Then F1_TextBox9.Text = "DarkOliveGreen"
+                If F1_TextBox9.Text = "ff0080ff" Then F1_TextBox9.Text = "Blue"
+                If F1_TextBox9.Text = "ff0080c0" Then F1_TextBox9.Text = "DeepSkyBlue"
+                If F1_TextBox9.Text = "ff8080ff" Then F1_TextBox9.Text = "RoyalBlue"
+                If F1_TextBox9.Text = "ff000000" Then F1_TextBox9.Text = "Black"
+                If F1_TextBox9.Text = "ff000040" Then F1_TextBox9.Text = "Black"
+                If F1_TextBox9.Text = "ffff80c0" Then F1_TextBox9.Text = "Pink"
+                If F1_TextBox9.Text = "ff8080c0" Then F1_TextBox9.Text = "MediumBlue"
+                If F1_TextBox9.Text = "ff800040" Then F1_TextBox9.Text = "Maroon"
+                If F1_TextBox9.Text = "ff400040" Then F1_TextBox9.Text = "Black"
+                If F1_TextBox9.Text = "ffff80ff" Then F1_TextBox9.Text = "Pink"
+                If F1_TextBox9.Text = "ffff0080" Then F1_TextBox9.Text = "Red"
+                If F1_TextBox9.Text = "ff8000ff" Then F1_TextBox9.Text = "Purple"
+                If F1_TextBox9.Text = "ff400080" Then F1_TextBox9.Text = "Purple"
+                PictureBox38.Invalidate()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Private Sub Pic38d_Click" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
 

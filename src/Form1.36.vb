@@ -68,6 +68,30 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox47_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox47.MouseDown
+        Try
+            If e.Button = MouseButtons.Left Then PictureBox47_NewSize = New Size(e.X + 3, e.Y + 3)
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = MouseButtons.Right Then
+                ContextMenuStrip1.Items.Add(Pic47a)
+                PictureBox47.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Handles PictureBox47.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox47_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox47.MouseMove
+        If e.Button = MouseButtons.Left Then
+            Try
+                PictureBox47.Location = Me.PointToClient(Cursor.Position) - PictureBox47_NewSize
+                Pic47X = PictureBox47.Location.X
+                Pic47Y = PictureBox47.Location.Y
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox47.MouseMove" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
     '/// 20200929
     Private Sub Pic47a_Click(sender As Object, e As EventArgs)
 
@@ -293,13 +317,13 @@ Partial Public Class Form1
             End If
             If Button14.Text = "m" Then
 
-                Dim kk1 As Integer
+                Dim kk1 As Double
                 Dim kk2 As Integer
 
-                ' The text is converted to a whole number before dividing, so 14 MHz gives 300 /
-                ' 14 = 21.4, shown as 21 m. With 0, the division yields infinity and the
-                ' conversion to Integer throws, ending in the message box.
-                kk1 = CType(TXT_XX, Integer)
+                ' 300 is divided by the MHz value, then rounded to a whole metre, so 3.5 MHz gives
+                ' 85.7, shown as 86 m. With 0, the division yields infinity and the conversion to
+                ' Integer throws, ending in the message box.
+                kk1 = CType(TXT_XX, Double)
                 kk2 = CType(300 / kk1, Integer)
                 TextBox4.Text = kk2 & " m"  'mark1
 

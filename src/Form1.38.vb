@@ -16,7 +16,7 @@ Partial Public Class Form1
             ' Type_A puts the fields in rows at origin Y + 5, + 35 and + 65. For example, with
             ' A47X = 20, PictureBox16 lands at X = 225.
             If ComboBox3.Text = "Type_A" Then
-                WakuABC = ComboBox3.Text : TextBox215.Text = "A" : PictureBox47.Location = New Point(A47X, A47Y)
+                WakuABC = ComboBox3.Text : TextBox215.Text = "A" : PictureBox47.Location = New Point(A47X, A47Y) : Pic47X = A47X : Pic47Y = A47Y
                 PictureBox10.Location = New Point(A47X + THW_TEISEI, A47Y + 5)
                 PictureBox11.Location = New Point(A47X + THW_Get_CALL, A47Y + 5)
                 PictureBox12.Location = New Point(A47X + 5, A47Y + 35)
@@ -33,7 +33,7 @@ Partial Public Class Form1
             ' Type_B places PictureBox10 and PictureBox11 above the origin, THW_PTTON pixels up,
             ' instead of below it.
             If ComboBox3.Text = "Type_B" Then
-                WakuABC = ComboBox3.Text : TextBox215.Text = "B" : PictureBox47.Location = New Point(B47X, B47Y)
+                WakuABC = ComboBox3.Text : TextBox215.Text = "B" : PictureBox47.Location = New Point(B47X, B47Y) : Pic47X = B47X : Pic47Y = B47Y
                 PictureBox10.Location = New Point(B47X + THW_QSL, B47Y - THW_PTTON)
                 PictureBox11.Location = New Point(B47X + 85, B47Y - THW_PTTON)
                 PictureBox12.Location = New Point(B47X + 5, B47Y + THW_ALL)
@@ -49,7 +49,7 @@ Partial Public Class Form1
             End If
             ' Type_C lays the fields out as two columns, at X + 2 and X + 85, going down in rows.
             If ComboBox3.Text = "Type_C" Then
-                WakuABC = ComboBox3.Text : TextBox215.Text = "C" : PictureBox47.Location = New Point(C47X, C47Y)
+                WakuABC = ComboBox3.Text : TextBox215.Text = "C" : PictureBox47.Location = New Point(C47X, C47Y) : Pic47X = C47X : Pic47Y = C47Y
                 PictureBox10.Location = New Point(C47X + THW_TEISEI, C47Y + THW_QSL)
                 PictureBox11.Location = New Point(C47X + THW_Get_CALL, C47Y + THW_QSL)
                 PictureBox12.Location = New Point(C47X + 2, C47Y + 45)
@@ -65,7 +65,7 @@ Partial Public Class Form1
             End If
             ' Type_D uses exactly the Type_C offsets; only the origin, D47X/D47Y, differs.
             If ComboBox3.Text = "Type_D" Then
-                WakuABC = ComboBox3.Text : TextBox215.Text = "D" : PictureBox47.Location = New Point(D47X, D47Y)
+                WakuABC = ComboBox3.Text : TextBox215.Text = "D" : PictureBox47.Location = New Point(D47X, D47Y) : Pic47X = D47X : Pic47Y = D47Y
                 PictureBox10.Location = New Point(D47X + THW_TEISEI, D47Y + THW_QSL)
                 PictureBox11.Location = New Point(D47X + THW_Get_CALL, D47Y + THW_QSL)
                 PictureBox12.Location = New Point(D47X + 2, D47Y + 45)
@@ -80,9 +80,6 @@ Partial Public Class Form1
                 PictureBox23.Location = New Point(D47X + 85, D47Y + 165)
             End If
             If ComboBox3.Text = "Type_E" Then
-                ' Only Type_E and Type_F also copy the origin into Pic47X/Pic47Y. Timer5 later
-                ' moves PictureBox47 to Pic47X/Pic47Y while CheckBox8 is unchecked, so for these
-                ' two styles that move puts the frame back where it is placed here.
                 WakuABC = ComboBox3.Text : TextBox215.Text = "E" : PictureBox47.Location = New Point(E47X, E47Y) : Pic47X = E47X : Pic47Y = E47Y
                 PictureBox10.Location = New Point(E47X + THW_TEISEI, E47Y - 25)
                 PictureBox11.Location = New Point(E47X + THW_Get_CALL, E47Y - 25)

@@ -184,9 +184,9 @@ Partial Public Class Form1
                 My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\Email_AD")
             End If
 
-            Dim lod7 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSL")
+            Dim lod7 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\MyQSL")
             If lod7 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSL")
+                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\MyQSL")
             End If
 
             ''定型QSLPファイルの無ければ書き込み
@@ -340,7 +340,7 @@ Partial Public Class Form1
                 .NotifyFilter = IO.NotifyFilters.FileName Or
                      IO.NotifyFilters.DirectoryName Or
                      IO.NotifyFilters.LastWrite
-                .Path = MyPath_exe & "\QSLpSave"
+                .Path = (MyPath_exe & "\QSLpSave").Replace("\", IO.Path.DirectorySeparatorChar)
             End With
 
             With ListBox1
@@ -398,13 +398,6 @@ Partial Public Class Form1
             E_QSLp_Name = ""
             F_QSLp_Name = ""
             Url_QSLp = "http://www.qslp.example/home/QSLp/"
-
-
-            FtpUserName = "YOUR_FTP_USER"
-            FtpPassword = "YOUR_FTP_PASSWORD"
-
-            FtpUrl = "ftp://www.qslp.example"
-            FtpDir = "/QSLp/"
 
             ' LoadAsync returns at once and the image arrives later. A missing file is reported
             ' through LoadCompleted rather than thrown here. The other card box is cleared so only

@@ -69,6 +69,15 @@ Partial Public Class Form1
                         Case "Form3_Hagaki_H"
                             TextBox130.Text = READL(1)
 
+                        Case "FtpUser"
+                            FtpUserName = READL(1)
+                        Case "FtpPass"
+                            FtpPassword = READL(1)
+                        Case "FtpUrl"
+                            FtpUrl = READL(1)
+                        Case "FtpDir"
+                            FtpDir = READL(1)
+
                             '1201
                         Case "MyCALL"
                             MyT_TextBox1.Text = READL(1)

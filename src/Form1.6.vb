@@ -71,6 +71,13 @@ Partial Public Class Form1
             sw.WriteLine("Form3_Hagaki_H=" & TextBox130.Text)
             sw.WriteLine("[EOF]")
 
+            sw.WriteLine("[FTP]")
+            sw.WriteLine("FtpUser=" & FtpUserName)
+            sw.WriteLine("FtpPass=" & FtpPassword)
+            sw.WriteLine("FtpUrl=" & FtpUrl)
+            sw.WriteLine("FtpDir=" & FtpDir)
+            sw.WriteLine("[EOF]")
+
 
             sw.WriteLine("[MyData]")
             sw.WriteLine("MyCALL=" & MyT_TextBox1.Text)

@@ -669,7 +669,7 @@ Partial Public Class Form1
 
                         ' \\\\\\ Comment
                     Case "FreeTMsg_1"
-                        Free_TextBox1.Text = Bmoji
+                        TextBoxRig6.Text = Bmoji
                         Bmoji = StringList(1) & vbCrLf
 
                     Case "QTH_QRA_1"

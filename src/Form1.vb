@@ -698,10 +698,10 @@ Partial Public Class Form1
     Private E_QSLp_Name As String
     Private F_QSLp_Name As String
     Private Url_QSLp As String
-    Private FtpUserName As String
-    Private FtpPassword As String
-    Private FtpUrl As String
-    Private FtpDir As String
+    Friend FtpUserName As String = "YOUR_FTP_USER"
+    Friend FtpPassword As String = "YOUR_FTP_PASSWORD"
+    Friend FtpUrl As String = "ftp://www.qslp.example"
+    Friend FtpDir As String = "/QSLp/"
 
     Private ReadOnly FtpFileName As String
     Private ReadOnly UploadFileDir As String

@@ -86,7 +86,7 @@ Partial Class Form2
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(282, 16)
         Me.Label1.TabIndex = 19
-        Me.Label1.Text = "QSL SAVE =  C:\RALTETO\0928-1010p\MyQSL\"
+        Me.Label1.Text = "QSL SAVE =  MyQSL\"
         '
         'Label2
         '
@@ -137,7 +137,7 @@ Partial Class Form2
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(218, 21)
         Me.TextBox2.TabIndex = 23
-        Me.TextBox2.Text = "C:\RALTETO\0928-1010p\MyQSL\"
+        Me.TextBox2.Text = Application.StartupPath & "\MyQSL\"
         Me.TextBox2.Visible = False
         '
         'Button2

@@ -8,11 +8,6 @@ Public Class Form2
     Dim measureFLG As Boolean
     Dim ftpCredential As NetworkCredential
 
-    Private ReadOnly FtpUserName As String = "YOUR_FTP_USER"
-    Private ReadOnly FtpPassword As String = "YOUR_FTP_PASSWORD"
-    Private ReadOnly FtpUrl As String = "ftp://ftp.qsl.example"
-    Private ReadOnly FtpDir As String = "/QSLp/"
-
     ' FTP切断処理
     Private Sub DisconnectFtp(uri As String)
         Try
@@ -100,7 +95,7 @@ Public Class Form2
             End If
 
             TextBox1.Text = ""
-            TextBox2.Text = "C:\RALTETO\0928-1010p\MyQSL\"
+            TextBox2.Text = Application.StartupPath & "\MyQSL\"
             ListBox1.Text = ""
 
             Set_Load()
@@ -179,8 +174,8 @@ Public Class Form2
     Private Sub FTP_List_File()
         Try
 
-            ftpCredential = New NetworkCredential(FtpUserName, FtpPassword)
-            Dim Files() As String = GetFtpDirectoryList(FtpUrl & FtpDir)
+            ftpCredential = New NetworkCredential(Form1.FtpUserName, Form1.FtpPassword)
+            Dim Files() As String = GetFtpDirectoryList(Form1.FtpUrl & Form1.FtpDir)
 
             TextBox1.Text = ""
 
@@ -194,7 +189,7 @@ Public Class Form2
                 TextBox1.Text &= vbCrLf & File
             Next
 
-            DisconnectFtp(FtpUrl)
+            DisconnectFtp(Form1.FtpUrl)
         Catch ex As Exception
             MessageBox.Show("FTP_List_File()" & ControlChars.CrLf & "Error:" & ex.Message)
         End Try
@@ -306,13 +301,13 @@ Public Class Form2
             ProgressBar1.Invalidate()
             Threading.Thread.Sleep(100)
 
-            ftpCredential = New NetworkCredential(FtpUserName, FtpPassword)
-            DeleteFtpFile(FtpUrl & FtpDir & QSLp_Name)
-            Dim Files() As String = GetFtpDirectoryList(FtpUrl & FtpDir)
+            ftpCredential = New NetworkCredential(Form1.FtpUserName, Form1.FtpPassword)
+            DeleteFtpFile(Form1.FtpUrl & Form1.FtpDir & QSLp_Name)
+            Dim Files() As String = GetFtpDirectoryList(Form1.FtpUrl & Form1.FtpDir)
             For Each File In Files
                 ListBox1.Text &= vbCrLf & File
             Next
-            DisconnectFtp(FtpUrl)
+            DisconnectFtp(Form1.FtpUrl)
 
             ' DeleteFtpFile reports its own errors and returns normally, so the entry leaves the
             ' list even when the server refused DELE.
@@ -385,10 +380,10 @@ Public Class Form2
                 MessageBox.Show("QSL DownLoad Forder ?? " &
                                 ControlChars.CrLf &
                                 ControlChars.CrLf &
-                        "QSL を保存するホルダの登録が必要です。[ C:\RALTETO\0928-1010p/MyQSL\ ]")
+                        "QSL を保存するホルダの登録が必要です。[ " & Application.StartupPath & "\MyQSL\ ]")
                 ' Only the folder is filled in here. Nothing is downloaded until the operator
                 ' clicks again.
-                TextBox2.Text = "C:\RALTETO\0928-1010p/MyQSL\ "
+                TextBox2.Text = Application.StartupPath & "\MyQSL\"
             Else
                 ProgressBar1.Value = 5
                 ProgressBar1.Invalidate()
@@ -414,9 +409,9 @@ Public Class Form2
 
                     Dim Sftpc As WebClient
                     Dim ftpc As New WebClient()
-                    ftpc.Credentials = New NetworkCredential(FtpUserName, FtpPassword)
+                    ftpc.Credentials = New NetworkCredential(Form1.FtpUserName, Form1.FtpPassword)
                     Sftpc = ftpc
-                    Sftpc.DownloadFile(FtpUrl & FtpDir & File, savePath)
+                    Sftpc.DownloadFile(Form1.FtpUrl & Form1.FtpDir & File, savePath)
                     Sftpc.Dispose()
 
                     QSLp_Name = File

@@ -85,6 +85,16 @@ Public Module Ui
         Return m.Invoke(target, args)
     End Function
 
+    ''' <summary>Raises a control's event as a user's action does, through its protected On&lt;Event&gt; method.</summary>
+    Public Sub Raise(c As Object, eventName As String, e As EventArgs)
+        c.GetType().GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>A left click, as MouseClick handlers receive it.</summary>
+    Public Sub Click(c As Control)
+        Raise(c, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
     Public Function Field(target As Object, name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target)
     End Function

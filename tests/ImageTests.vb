@@ -1,0 +1,86 @@
+Public Class ImageTests
+    <Fact>
+    Public Sub HamQSL528ItemSavesThe528x336CardInTheHamQSLFolder()
+        Ui.Run(Sub()
+                   Dim n = CInt(Ui.Field(F1, "eQSL_No"))
+                   Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL528_" & n & ".jpg")
+                   If File.Exists(jpg) Then File.Delete(jpg)
+                   Try
+                       CType(Ui.Field(F1, "HamQSL_528x336"), ToolStripMenuItem).PerformClick()
+                       Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
+                           Assert.Equal(New Size(528, 336), img.Size)
+                       End Using
+                   Finally
+                       Ui.SetField(F1, "eQSL_No", n)
+                       If File.Exists(jpg) Then File.Delete(jpg)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BannerFadeRedrawsPictureBox40FromTheSavedBanner()
+        Ui.Run(Sub()
+                   Dim was = (F1.Obi1_NumericUpDown1.Value, F1.PictureBox40.Image)
+                   Try
+                       F1.Obi1_NumericUpDown1.Value = 10
+                       Ui.Raise(F1.Obi1_NumericUpDown1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+                       Dim faded = CType(F1.PictureBox40.Image, Bitmap)
+                       Assert.NotSame(was.Item2, faded)
+                       Assert.Equal(F1.PictureBox40.Size, faded.Size)
+                       Assert.Equal(0, faded.GetPixel(0, 0).A)
+                   Finally
+                       F1.Obi1_NumericUpDown1.Value = was.Item1
+                       F1.PictureBox40.Image = was.Item2
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CallSignTilesLoadWhenCheckBox7IsTurnedOn()
+        Ui.Run(Sub()
+                   Dim was = (F1.CheckBox7.Checked, F1.TextBox261.Text, F1.TextBox266.Text)
+                   Dim tiles = {F1.PictureBox61, F1.PictureBox62, F1.PictureBox63, F1.PictureBox64, F1.PictureBox65, F1.PictureBox66}
+                   Try
+                       F1.TextBox261.Text = "J" : F1.TextBox266.Text = ""
+                       For Each t In tiles : t.Image = Nothing : Next
+                       F1.CheckBox7.Checked = True
+                       Ui.Click(F1.CheckBox7)
+                       Ui.Pump(1000)
+                       Assert.EndsWith(If(F1.CheckBox13.Checked, "JARL_CALL\Jy.jpg", "JARL_CALL\Jt.jpg"), F1.PictureBox61.ImageLocation)
+                       Assert.EndsWith("JARL_CALL\Xx.jpg", F1.PictureBox66.ImageLocation)
+                       For Each t In tiles
+                           Assert.True(t.Visible, t.Name)
+                           Assert.NotNull(t.Image)
+                           Assert.NotSame(t.InitialImage, t.Image)
+                           Assert.NotSame(t.ErrorImage, t.Image)
+                       Next
+                   Finally
+                       F1.TextBox261.Text = was.Item2 : F1.TextBox266.Text = was.Item3
+                       F1.CheckBox7.Checked = was.Item1
+                       Ui.Click(F1.CheckBox7)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LayoutClickWithTilesOnLoadsEachTileOnce()
+        Ui.Run(Sub()
+                   Dim was = (F1.CheckBox7.Checked, F1.CheckBox13.Checked)
+                   Dim loads = 0
+                   Dim count As ComponentModel.AsyncCompletedEventHandler = Sub(s, e) loads += 1
+                   Try
+                       F1.CheckBox7.Checked = True
+                       Ui.Pump(500)
+                       AddHandler F1.PictureBox61.LoadCompleted, count
+                       Ui.Click(If(was.Item2, F1.CheckBox14, F1.CheckBox13))
+                       Ui.Pump(1000)
+                       Assert.Equal(1, loads)
+                   Finally
+                       RemoveHandler F1.PictureBox61.LoadCompleted, count
+                       F1.CheckBox7.Checked = was.Item1
+                       Ui.Click(If(was.Item2, F1.CheckBox13, F1.CheckBox14))
+                       Ui.Pump(500)
+                   End Try
+               End Sub)
+    End Sub
+End Class

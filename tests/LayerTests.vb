@@ -1,0 +1,90 @@
+Imports System.Reflection
+
+Public Class LayerTests
+    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    <Fact>
+    Public Sub CallSignLayerDrawsItsTextInTheMyFont()
+        Ui.Run(Sub()
+                   Dim old = {F1.My_TextBox1.Text, F1.My_TextBox2.Text, F1.My_TextBox3.Text, F1.My_TextBox4.Text}
+                   Dim de = F1.My_CheckBox3.Checked
+                   Try
+                       F1.My_TextBox1.Text = "Arial" : F1.My_TextBox2.Text = "20" : F1.My_TextBox3.Text = "Red" : F1.My_TextBox4.Text = "True"
+                       Dim widths As New List(Of Integer)
+                       For Each withDe In {False, True}
+                           F1.My_CheckBox3.Checked = withDe
+                           Using bmp As New Bitmap(600, 100)
+                               F1.PictureBox5.DrawToBitmap(bmp, New Rectangle(0, 0, 600, 100))
+                               F1.PictureBox5.DrawToBitmap(bmp, New Rectangle(0, 0, 600, 100))
+                               Dim red = Enumerable.Range(0, F1.PictureBox5.Width).Any(Function(x) Enumerable.Range(0, F1.PictureBox5.Height).Any(Function(y) bmp.GetPixel(x, y).R > 200 AndAlso bmp.GetPixel(x, y).G < 80))
+                               Assert.True(red, "no red text drawn")
+                           End Using
+                           Using g = F1.PictureBox5.CreateGraphics(), fnt As New Font("Arial", 20, FontStyle.Bold)
+                               g.TextRenderingHint = Text.TextRenderingHint.AntiAlias
+                               Dim w = g.MeasureString(If(withDe, "de ", "") & "JA1TST", fnt).Width + 15
+                               Assert.InRange(F1.PictureBox5.Width, CInt(w) - 2, CInt(w) + 2)
+                           End Using
+                           widths.Add(F1.PictureBox5.Width)
+                       Next
+                       Assert.True(widths(1) > widths(0), "the ""de "" prefix of My_CheckBox3 is not drawn")
+                   Finally
+                       F1.My_TextBox1.Text = old(0) : F1.My_TextBox2.Text = old(1) : F1.My_TextBox3.Text = old(2) : F1.My_TextBox4.Text = old(3)
+                       F1.My_CheckBox3.Checked = de
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RightPressOffersTheGroupItemsByItsModeBox()
+        Ui.Run(Sub()
+                   ' layer, its mode box, first item, item offered without / with the mode box
+                   Dim cases = {
+                       New Object() {F1.PictureBox5, F1.My_CheckBox2, "Pic5a", "Pic5c", "Pic5d"},
+                       New Object() {F1.PictureBox36, F1.HQ2_CheckBox2, "Pic36a", "Pic36c", "Pic36d"},
+                       New Object() {F1.PictureBox33, F1.HQ1_CheckBox2, "Pic33a", "Pic33c", "Pic33d"},
+                       New Object() {F1.PictureBox26, F1.Rig_CheckBox2, "Pic26a", "Pic26c", "Pic26d"},
+                       New Object() {F1.PictureBox28, F1.Qth_CheckBox2, "Pic28a", "Pic28c", "Pic28d"},
+                       New Object() {F1.PictureBox34, F1.ALL_CheckBox2, "Pic34a", "Pic34c", "Pic34d"},
+                       New Object() {F1.PictureBox30, F1.ALL_CheckBox2, "Pic30b", "Pic30c", "Pic30d"}}
+                   For Each c In cases
+                       Dim layer As PictureBox = c(0), box As CheckBox = c(1), was = box.Checked
+                       Try
+                           For Each on_ In {False, True}
+                               box.Checked = on_
+                               Raise(layer, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
+                               Dim items = F1.ContextMenuStrip1.Items
+                               Assert.Same(Ui.Field(F1, c(2)), items(0))
+                               Assert.Same(Ui.Field(F1, c(If(on_, 4, 3))), items(items.Count - 1))
+                               Assert.Same(F1.ContextMenuStrip1, layer.ContextMenuStrip)
+                           Next
+                       Finally
+                           box.Checked = was
+                       End Try
+                   Next
+                   Raise(F1.PictureBox47, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
+                   Assert.Same(Ui.Field(F1, "Pic47a"), F1.ContextMenuStrip1.Items.Cast(Of ToolStripItem).Single())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeftDragMovesTheLayer()
+        Ui.Run(Sub()
+                   For Each p In {F1.PictureBox5, F1.PictureBox38, F1.PictureBox47}
+                       Dim was = p.Location
+                       Try
+                           Raise(p, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 4, 5, 0))
+                           Cursor.Position = F1.PointToScreen(New Point(120, 90))
+                           Raise(p, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 4, 5, 0))
+                           Dim want = F1.PointToClient(Cursor.Position) - New Size(7, 8)
+                           Assert.Equal(want, p.Location)
+                           Dim n = p.Name.Substring(10)
+                           Assert.Equal(want.X, CInt(Ui.Field(F1, "Pic" & n & "X")))
+                       Finally
+                           p.Location = was
+                       End Try
+                   Next
+               End Sub)
+    End Sub
+End Class
