@@ -230,10 +230,6 @@ Partial Public Class Form1
     Private Sub Pic10_lain1A_Click(sender As Object, e As EventArgs)
 
     End Sub
-    Private Sub Pic37a_Click(sender As Object, e As EventArgs)
-        Pic10a_Click(sender, e)
-        TabControl1.SelectedTab = TabPage21
-    End Sub
     Private Sub Pic10b_Click(sender As Object, e As EventArgs)
         '出現字型對話盒並設置圖檔文字的格式
         Try

@@ -1060,6 +1060,10 @@ Partial Public Class Form1
             MessageBox.Show("Private Sub Pic36d_Click" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
+    Private Sub Pic37a_Click(sender As Object, e As EventArgs)
+        Pic10a_Click(sender, e)
+        TabControl1.SelectedTab = TabPage21
+    End Sub
     Private Sub Pic38a_Click(sender As Object, e As EventArgs)
         Pic10a_Click(sender, e)
         TabControl1.SelectedTab = TabPage3

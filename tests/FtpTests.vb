@@ -6,7 +6,7 @@ Public Class FtpTests
     Private Shared ReadOnly Root As String = If(Environment.GetEnvironmentVariable("FTP_DIR"), "/tmp/ftproot")
     Private Shared ReadOnly ServerDir As String = Path.Combine(Root, "QSLp")
 
-    Private Shared Sub Click(c As Control, Optional x As Integer = 1, Optional y As Integer = 1)
+    Private Shared Sub ClickAt(c As Control, Optional x As Integer = 1, Optional y As Integer = 1)
         Dim a As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
         GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {a})
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {a})
@@ -19,9 +19,9 @@ Public Class FtpTests
             File.WriteAllText(Path.Combine(ServerDir, n), n)
         Next
         F1.FtpUrl = "ftp://127.0.0.1:2121" : F1.FtpUserName = "qslp" : F1.FtpPassword = "qslp"
-        Click(F1.Button53)
+        ClickAt(F1.Button53)
         Dim f2 = WindowsApplication1.My.MyProject.Forms.Form2
-        Click(f2.Button1)
+        ClickAt(f2.Button1)
         Return f2
     End Function
 
@@ -39,6 +39,9 @@ Public Class FtpTests
         Ui.Run(Sub()
                    Dim ini = Path.Combine(Ui.Dir, "0928-1010p.ini")
                    Dim iniText = File.ReadAllText(ini)
+                   ' Save SET's round trip rewrites these boxes (the texts gain "#"): put them back after.
+                   Dim boxes = {F1.TextBox3, F1.TextBox41, F1.TextBox42, F1.TextBox43, F1.TextBox44, F1.TextBox45, F1.TextBox46, F1.TextBox47, F1.TextBox48, F1.TextBox49, F1.Free_TextBox1}
+                   Dim texts = boxes.Select(Function(t) t.Text).ToArray()
                    Dim name As String = ""
                    Try
                        Directory.CreateDirectory(ServerDir)
@@ -48,13 +51,14 @@ Public Class FtpTests
                        Ui.Invoke(F1, "LOAD_ini_File")
                        Assert.Equal("ftp://127.0.0.1:2121", F1.FtpUrl)
 
-                       Click(F1.Button51)
+                       ClickAt(F1.Button51)
                        name = CStr(Ui.Field(F1, "F_QSLp_Name"))
                        Dim sent = File.ReadAllBytes(Path.Combine(ServerDir, name))
                        Assert.Equal(File.ReadAllBytes(Path.Combine(Ui.Dir, "QSLpSave", name)), sent)
                        Assert.Equal({&HFF, &HD8}, sent.Take(2).Select(Function(b) CInt(b)).ToArray())
                    Finally
                        File.WriteAllText(ini, iniText)
+                       For i = 0 To boxes.Length - 1 : boxes(i).Text = texts(i) : Next
                        F1.FtpUrl = "ftp://www.qslp.example" : F1.FtpUserName = "YOUR_FTP_USER" : F1.FtpPassword = "YOUR_FTP_PASSWORD"
                        If name <> "" Then File.Delete(Path.Combine(ServerDir, name))
                    End Try
@@ -84,8 +88,8 @@ Public Class FtpTests
                    Dim left = F1.TextBox170.Text, top = F1.TextBox171.Text
                    Try
                        Dim f2 = ListedForm2("JA1TST-JA2AAA_QSLp.jpg")
-                       Click(f2.ListBox1, 5, 5)
-                       Click(f2.Button2)
+                       ClickAt(f2.ListBox1, 5, 5)
+                       ClickAt(f2.Button2)
                        Assert.Equal("JA1TST-JA2AAA_QSLp.jpg", File.ReadAllText(saved))
                        Assert.False(File.Exists(onServer))
                        Assert.Empty(f2.ListBox1.Items)
@@ -103,8 +107,8 @@ Public Class FtpTests
                    Try
                        Dim f2 = ListedForm2(names)
                        Dim r = f2.ListBox1.GetItemRectangle(f2.ListBox1.Items.IndexOf("JA1TST-JA3BBB_QSLp.jpg"))
-                       Click(f2.ListBox1, r.X + 5, r.Y + r.Height \ 2)
-                       Click(f2.Button4)
+                       ClickAt(f2.ListBox1, r.X + 5, r.Y + r.Height \ 2)
+                       ClickAt(f2.Button4)
                        Assert.False(File.Exists(Path.Combine(ServerDir, "JA1TST-JA3BBB_QSLp.jpg")))
                        Assert.True(File.Exists(Path.Combine(ServerDir, "JA1TST-JA2AAA_QSLp.jpg")))
                        Assert.Equal({"JA1TST-JA2AAA_QSLp.jpg"}, f2.ListBox1.Items.Cast(Of String).ToArray())

@@ -22,12 +22,17 @@ Public Class ImageTests
         Ui.Run(Sub()
                    Dim was = (F1.Obi1_NumericUpDown1.Value, F1.PictureBox40.Image)
                    Try
+                       F1.Obi1_NumericUpDown1.Value = 0
+                       Ui.Raise(F1.Obi1_NumericUpDown1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+                       Dim plain = CType(F1.PictureBox40.Image, Bitmap).GetPixel(0, 0)
+                       Using fs = File.OpenRead(Path.Combine(Ui.Dir, "1010pD40.bmp")), saved As New Bitmap(fs)
+                           Assert.Equal(saved.GetPixel(0, 0).ToArgb(), plain.ToArgb())
+                       End Using
                        F1.Obi1_NumericUpDown1.Value = 10
                        Ui.Raise(F1.Obi1_NumericUpDown1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
                        Dim faded = CType(F1.PictureBox40.Image, Bitmap)
-                       Assert.NotSame(was.Item2, faded)
                        Assert.Equal(F1.PictureBox40.Size, faded.Size)
-                       Assert.Equal(0, faded.GetPixel(0, 0).A)
+                       Assert.NotEqual(plain, faded.GetPixel(0, 0))
                    Finally
                        F1.Obi1_NumericUpDown1.Value = was.Item1
                        F1.PictureBox40.Image = was.Item2

@@ -1,12 +1,6 @@
-Imports System.Reflection
-
 ' Issue 7: the jobs that the restored Handles clauses make reachable, each run as a user runs it.
 Public Class JobTests
-    Private Shared ReadOnly Click As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
-
-    Private Shared Sub Raise(c As Control, onName As String, e As EventArgs)
-        GetType(Control).GetMethod(onName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
+    Private Shared ReadOnly Release As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
 
     <Fact>
     Public Sub SaveSetWritesIniAndLayoutAndLoadsThemBack()
@@ -17,7 +11,7 @@ Public Class JobTests
                    Try
                        F1.TextBox22.Text = " ja1tst@example.org "
                        F1.TextBox1.Text = "Confirming our QSO"
-                       Raise(F1.Button13, "OnMouseClick", Click)
+                       Ui.Click(F1.Button13)
                        Assert.Contains("EmailAD=ja1tst@example.org", File.ReadAllLines(ini))
                        Assert.Contains("MyCALL=JA1TST", File.ReadAllLines(ini))
                        Assert.Contains("Conf_T=Confirming our QSO", File.ReadAllLines(qslp))
@@ -78,7 +72,7 @@ Public Class JobTests
                    Dim ch6Old = F1.CheckBox6.Checked, t115Old = F1.TextBox115.Text
                    Try
                        F1.TextBox5.Text = "JA1WIR" : F1.TextBox16.Text = "ja1wir@example.org"
-                       Raise(F1.Button66, "OnMouseClick", Click)
+                       Ui.Click(F1.Button66)
                        Assert.Equal("ja1wir@example.org", File.ReadAllText(file_))
                        ' Next contact of the same call, entered without Hamlog: the call as HamData
                        ' leaves it, then the address lookup of Button23.
@@ -134,7 +128,7 @@ Public Class JobTests
                        F1.Button36.Text = "A" : F1.TextBox166.Text = "2023/08/28"
                        Dim seen As New List(Of String)
                        For i = 1 To 4
-                           Raise(F1.Button36, "OnMouseClick", Click)
+                           Ui.Click(F1.Button36)
                            seen.Add(F1.Button36.Text & " " & F1.TextBox6.Text)
                        Next
                        Assert.Equal({"B 08/28/2023", "C 2023/Aug/28", "D Aug/28/2023", "A 2023/08/28"}, seen)
@@ -152,7 +146,7 @@ Public Class JobTests
                        F1.Button14.Text = "M" : F1.TextBox10.Text = "144.450"
                        Dim seen As New List(Of String)
                        For i = 1 To 3
-                           Raise(F1.Button14, "OnMouseClick", Click)
+                           Ui.Click(F1.Button14)
                            seen.Add(F1.TextBox4.Text)
                        Next
                        Assert.Equal({"144450 KHz", "2 m", "144.450 MHz"}, seen)
@@ -201,8 +195,8 @@ Public Class JobTests
                        ' The frame of Type_A dragged elsewhere first.
                        F1.ComboBox3.SelectedIndex = 0
                        F1.PictureBox47.Location = c + New Size(30, 20)
-                       Raise(F1.PictureBox47, "OnMouseUp", Click)
-                       Raise(F1.ComboBox3, "OnMouseUp", Click)
+                       Ui.Raise(F1.PictureBox47, "MouseUp", Release)
+                       Ui.Raise(F1.ComboBox3, "MouseUp", Release)
                        F1.ComboBox3.SelectedIndex = 2
                        Ui.Pump(2500)
                        Assert.Equal("C", F1.TextBox215.Text)
@@ -210,7 +204,7 @@ Public Class JobTests
                        Assert.Equal(c + New Size(2, 45), F1.PictureBox12.Location)
                        Assert.Equal(c + New Size(85, 165), F1.PictureBox23.Location)
                        ' Releasing another layer runs Timer5's placing pass: the frame keeps its place.
-                       Raise(F1.PictureBox48, "OnMouseUp", Click)
+                       Ui.Raise(F1.PictureBox48, "MouseUp", Release)
                        Ui.Pump(1000)
                        Assert.Equal(c, F1.PictureBox47.Location)
                        Assert.Equal(c, New Point(CInt(Ui.Field(F1, "C47X")), CInt(Ui.Field(F1, "C47Y"))))

@@ -1,10 +1,4 @@
-Imports System.Reflection
-
 Public Class LayerTests
-    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     <Fact>
     Public Sub CallSignLayerDrawsItsTextInTheMyFont()
         Ui.Run(Sub()
@@ -53,7 +47,7 @@ Public Class LayerTests
                        Try
                            For Each on_ In {False, True}
                                box.Checked = on_
-                               Raise(layer, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
+                               Ui.Raise(layer, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
                                Dim items = F1.ContextMenuStrip1.Items
                                Assert.Same(Ui.Field(F1, c(2)), items(0))
                                Assert.Same(Ui.Field(F1, c(If(on_, 4, 3))), items(items.Count - 1))
@@ -63,7 +57,7 @@ Public Class LayerTests
                            box.Checked = was
                        End Try
                    Next
-                   Raise(F1.PictureBox47, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
+                   Ui.Raise(F1.PictureBox47, "MouseDown", New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0))
                    Assert.Same(Ui.Field(F1, "Pic47a"), F1.ContextMenuStrip1.Items.Cast(Of ToolStripItem).Single())
                End Sub)
     End Sub
@@ -74,9 +68,9 @@ Public Class LayerTests
                    For Each p In {F1.PictureBox5, F1.PictureBox38, F1.PictureBox47}
                        Dim was = p.Location
                        Try
-                           Raise(p, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 4, 5, 0))
+                           Ui.Raise(p, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 4, 5, 0))
                            Cursor.Position = F1.PointToScreen(New Point(120, 90))
-                           Raise(p, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 4, 5, 0))
+                           Ui.Raise(p, "MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 4, 5, 0))
                            Dim want = F1.PointToClient(Cursor.Position) - New Size(7, 8)
                            Assert.Equal(want, p.Location)
                            Dim n = p.Name.Substring(10)

@@ -14,7 +14,7 @@ Public Class MenuTests
     Private Class PickedFont
         Inherits FontDialog
         Protected Overrides Function RunDialog(hWndOwner As IntPtr) As Boolean
-            Font = New Font(FontFamily.GenericSerif, 13.5F, FontStyle.Bold Or FontStyle.Underline)
+            Font = New Font(FontFamily.GenericSerif, 14, FontStyle.Bold Or FontStyle.Underline)
             Color = Color.Red
             Return Accept(Me)
         End Function
@@ -48,10 +48,9 @@ Public Class MenuTests
                    Dim keep = boxes.Select(Function(b) (b.Text, b.BackColor)).ToArray()
                    Dim layout = (F1.Size, F1.CheckBox15.Checked, Tab:=F1.TabControl1.Bounds, TabOn:=F1.TabControl1.Visible, F1.TabControl1.SelectedIndex, Box:=F1.GroupBox10.Bounds, BoxOn:=F1.GroupBox10.Visible)
                    Dim fontDlg = F1.FontDialog1, colorDlg = F1.ColorDialog1, picked As New PickedColor
-                   Dim font = New Font(FontFamily.GenericSerif, 13.5F, FontStyle.Bold Or FontStyle.Underline)
                    ' What b, c and d write into the group's boxes (c and d: hex names the handlers turn into known names).
                    Dim picks = {Color.Empty, Color.FromArgb(255, 255, 128, 128), Color.FromArgb(255, 128, 0, 255)}
-                   Dim wants = {New Dictionary(Of Integer, String) From {{1, font.Name}, {2, 13.5F.ToString}, {3, "Red"}, {4, "True"}, {5, "False"}, {6, "True"}, {7, "Bold, Underline"}},
+                   Dim wants = {New Dictionary(Of Integer, String) From {{1, New Font(FontFamily.GenericSerif, 14).Name}, {2, 14.ToString}, {3, "Red"}, {4, "True"}, {5, "False"}, {6, "True"}, {7, "Bold, Underline"}},
                                 New Dictionary(Of Integer, String) From {{8, "Orange"}}, New Dictionary(Of Integer, String) From {{9, "Purple"}}}
                    F1.FontDialog1 = New PickedFont
                    F1.ColorDialog1 = picked
@@ -85,6 +84,8 @@ Public Class MenuTests
                                Next
                            Next
                        Next
+                       CType(Ui.Field(F1, "Pic37a"), ToolStripMenuItem).PerformClick()
+                       Assert.Equal("TabPage21", F1.TabControl1.SelectedTab.Name)
                    Finally
                        For i = 0 To boxes.Length - 1
                            boxes(i).Text = keep(i).Text
