@@ -70,21 +70,30 @@ Public Class ImageTests
     <Fact>
     Public Sub LayoutClickWithTilesOnLoadsEachTileOnce()
         Ui.Run(Sub()
-                   Dim was = (F1.CheckBox7.Checked, F1.CheckBox13.Checked)
+                   Dim sample = Path.Combine(Ui.Dir, "QSLp", "Sample_Yoko")
+                   Dim parts = {".QSLp", "M.bmp", "T.bmp", "H.bmp", "D40.bmp", "D42.bmp"}
+                   Dim old = parts.Select(Function(p) File.ReadAllBytes(sample & p)).ToArray()
+                   Dim fields = {"QSLpLoadAD", "QSLpSaveAD", "QSLpFileName"}.ToDictionary(Function(f) f, Function(f) Ui.Field(F1, f))
+                   Dim was = (F1.CheckBox7.Checked, F1.Text)
                    Dim loads = 0
                    Dim count As ComponentModel.AsyncCompletedEventHandler = Sub(s, e) loads += 1
                    Try
+                       ' The sample that CheckBox13 loads is first saved from the card shown, so the click changes nothing else.
+                       Ui.SetField(F1, "QSLpSaveAD", sample & ".QSLp") : Ui.SetField(F1, "QSLpFileName", sample)
+                       Ui.Invoke(F1, "QSLp_SAVE_A")
                        F1.CheckBox7.Checked = True
                        Ui.Pump(500)
                        AddHandler F1.PictureBox61.LoadCompleted, count
-                       Ui.Click(If(was.Item2, F1.CheckBox14, F1.CheckBox13))
+                       Ui.Click(F1.CheckBox13)
                        Ui.Pump(1000)
                        Assert.Equal(1, loads)
                    Finally
                        RemoveHandler F1.PictureBox61.LoadCompleted, count
+                       For i = 0 To parts.Length - 1 : File.WriteAllBytes(sample & parts(i), old(i)) : Next
+                       For Each f In fields : Ui.SetField(F1, f.Key, f.Value) : Next
+                       F1.Text = was.Item2
                        F1.CheckBox7.Checked = was.Item1
-                       Ui.Click(If(was.Item2, F1.CheckBox13, F1.CheckBox14))
-                       Ui.Pump(500)
+                       Ui.Click(F1.CheckBox7)
                    End Try
                End Sub)
     End Sub

@@ -7,7 +7,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim ini = Path.Combine(Ui.Dir, "0928-1010p.ini"), qslp = Path.Combine(Ui.Dir, "1010p.QSLp")
                    Dim iniOld = File.ReadAllBytes(ini), qslpOld = File.ReadAllBytes(qslp)
-                   Dim mailOld = F1.TextBox22.Text, confOld = F1.TextBox1.Text
+                   Dim mailOld = F1.TextBox22.Text, confOld = F1.TextBox1.Text, loadOld = Ui.Field(F1, "QSLpLoadAD")
                    Try
                        F1.TextBox22.Text = " ja1tst@example.org "
                        F1.TextBox1.Text = "Confirming our QSO"
@@ -17,6 +17,7 @@ Public Class JobTests
                        Assert.Contains("Conf_T=Confirming our QSO", File.ReadAllLines(qslp))
                        F1.TextBox22.Text = "" : F1.TextBox1.Text = ""
                        Ui.Invoke(F1, "LOAD_ini_File")
+                       Ui.SetField(F1, "QSLpLoadAD", qslp)
                        Ui.Invoke(F1, "QSLp_LOAD_ini")
                        Assert.Equal("ja1tst@example.org", F1.TextBox22.Text)
                        Assert.Equal("Confirming our QSO", F1.TextBox1.Text)
@@ -24,6 +25,7 @@ Public Class JobTests
                    Finally
                        File.WriteAllBytes(ini, iniOld) : File.WriteAllBytes(qslp, qslpOld)
                        F1.TextBox22.Text = mailOld : F1.TextBox1.Text = confOld
+                       Ui.SetField(F1, "QSLpLoadAD", loadOld)
                    End Try
                End Sub)
     End Sub
