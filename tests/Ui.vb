@@ -6,10 +6,18 @@ Imports System.Reflection
 Imports System.Threading
 
 <Assembly: CollectionBehavior(CollectionBehavior.CollectionPerAssembly)>
+<Assembly: AssemblyFixture(GetType(UiShutdown))>
+
+Public Class UiShutdown
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Stop()
+    End Sub
+End Class
 
 Public Module Ui
     Private ReadOnly Work As New BlockingCollection(Of Action)
-    Private UiThread As Thread
+    Private UiThread As Thread, Stuck As Boolean
     Public ReadOnly Dialogs As New List(Of String)
     Public ReadOnly Dir As String = Windows.Forms.Application.StartupPath
 
@@ -29,9 +37,18 @@ Public Module Ui
                 Call0(AddressOf StartForm1)
             End If
         End SyncLock
-        Dialogs.Clear()
-        Call0(body)
-        Assert.Empty(Dialogs)
+        Try
+            Call0(body)
+            Assert.Empty(Dialogs)
+        Finally
+            Dialogs.Clear()
+        End Try
+    End Sub
+
+    ''' <summary>Ends the UI loop before the process exits, so no paint runs while it is torn down.</summary>
+    Public Sub [Stop]()
+        Work.CompleteAdding()
+        If UiThread IsNot Nothing Then UiThread.Join(10000)
     End Sub
 
     Private Sub Call0(body As Action)
@@ -45,7 +62,10 @@ Public Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(TimeSpan.FromSeconds(120)) Then Throw New TimeoutException("UI thread busy: " & String.Join(" | ", Dialogs))
+        If Stuck OrElse Not done.Wait(TimeSpan.FromSeconds(120)) Then
+            Stuck = True
+            Throw New TimeoutException("UI thread busy: " & String.Join(" | ", Dialogs))
+        End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
@@ -56,7 +76,7 @@ Public Module Ui
         Do
             Dim a As Action = Nothing
             If Work.TryTake(a, 20) Then a() Else Windows.Forms.Application.DoEvents()
-        Loop
+        Loop Until Work.IsCompleted
     End Sub
 
     Private Sub CloseDialogs(sender As Object, e As EventArgs)
