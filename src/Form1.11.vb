@@ -211,7 +211,7 @@ Partial Public Class Form1
 
                 If CheckBox13.Checked = True Then
                     '縦
-                    PictureBox18.LoadAsync(MyPath_exe & "\YokoQSLp.jpg")
+                    PictureBox18.Load((MyPath_exe & "\YokoQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                     PictureBox19.Image = Nothing
                 End If
 
@@ -258,7 +258,7 @@ Partial Public Class Form1
 
                 If CheckBox14.Checked = True Then
                     '横
-                    PictureBox19.LoadAsync(MyPath_exe & "\TateQSLp.jpg")
+                    PictureBox19.Load((MyPath_exe & "\TateQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                     PictureBox18.Image = Nothing
                 End If
 

@@ -53,9 +53,9 @@ Partial Public Class Form1
             CheckBox13.Checked = True
             CheckBox14.Checked = False
             If CheckBox13.Checked = True Then
-                ' LoadAsync reads the picture in the background after this returns. The other
-                ' layout's picture box is cleared so only one preview shows.
-                PictureBox18.LoadAsync(MyPath_exe & "\YokoQSLp.jpg")
+                ' Load reads the picture before this returns. The other layout's picture box is
+                ' cleared so only one preview shows.
+                PictureBox18.Load((MyPath_exe & "\YokoQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                 PictureBox19.Image = Nothing
             End If
             Me.QSLpLoadAD = MyPath_exe & "\QSLp\" & "Sample_Yoko.QSLp"
@@ -78,7 +78,7 @@ Partial Public Class Form1
             CheckBox14.Checked = True
             CheckBox13.Checked = False
             If CheckBox14.Checked = True Then
-                PictureBox19.LoadAsync(MyPath_exe & "\TateQSLp.jpg")
+                PictureBox19.Load((MyPath_exe & "\TateQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                 PictureBox18.Image = Nothing
             End If
             Me.QSLpLoadAD = MyPath_exe & "\QSLp\" & "Sample_Tate.QSLp"

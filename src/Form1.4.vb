@@ -399,11 +399,10 @@ Partial Public Class Form1
             F_QSLp_Name = ""
             Url_QSLp = "http://www.qslp.example/home/QSLp/"
 
-            ' LoadAsync returns at once and the image arrives later. A missing file is reported
-            ' through LoadCompleted rather than thrown here. The other card box is cleared so only
-            ' one orientation shows.
-            If CheckBox13.Checked = True Then PictureBox18.LoadAsync(MyPath_exe & "\YokoQSLp.jpg") : PictureBox19.Image = Nothing '' 追加起動時 YokoQSLpImageLOAD / Imageクリア
-            If CheckBox14.Checked = True Then PictureBox19.LoadAsync(MyPath_exe & "\TateQSLp.jpg") : PictureBox18.Image = Nothing '' 追加起動時 TateQSLpImageLOAD / Imageクリア
+            ' Load reads the image before it returns, so a missing file is thrown into the Catch
+            ' below. The other card box is cleared so only one orientation shows.
+            If CheckBox13.Checked = True Then PictureBox18.Load((MyPath_exe & "\YokoQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar)) : PictureBox19.Image = Nothing '' 追加起動時 YokoQSLpImageLOAD / Imageクリア
+            If CheckBox14.Checked = True Then PictureBox19.Load((MyPath_exe & "\TateQSLp.jpg").Replace("\", IO.Path.DirectorySeparatorChar)) : PictureBox18.Image = Nothing '' 追加起動時 TateQSLpImageLOAD / Imageクリア
 
             ' Yoko layout: 885 x 440 with GroupBox10 at x 589. CheckBox15 sits 64 pixels left of
             ' the group box in both layouts (589 - 525, 404 - 340).
