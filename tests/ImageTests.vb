@@ -1,19 +1,21 @@
 Public Class ImageTests
     <Fact>
-    Public Sub HamQSL528ItemSavesThe528x336CardInTheHamQSLFolder()
+    Public Sub HamQSLItemsSaveTheirCardSizeInTheHamQSLFolder()
         Ui.Run(Sub()
                    Dim n = CInt(Ui.Field(F1, "eQSL_No"))
-                   Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL528_" & n & ".jpg")
-                   If File.Exists(jpg) Then File.Delete(jpg)
-                   Try
-                       CType(Ui.Field(F1, "HamQSL_528x336"), ToolStripMenuItem).PerformClick()
-                       Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
-                           Assert.Equal(New Size(528, 336), img.Size)
-                       End Using
-                   Finally
-                       Ui.SetField(F1, "eQSL_No", n)
+                   For Each size In {New Size(528, 336), New Size(800, 509)}
+                       Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL" & size.Width & "_" & n & ".jpg")
                        If File.Exists(jpg) Then File.Delete(jpg)
-                   End Try
+                       Try
+                           CType(Ui.Field(F1, "HamQSL_" & size.Width & "x" & size.Height), ToolStripMenuItem).PerformClick()
+                           Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
+                               Assert.Equal(size, img.Size)
+                           End Using
+                       Finally
+                           Ui.SetField(F1, "eQSL_No", n)
+                           If File.Exists(jpg) Then File.Delete(jpg)
+                       End Try
+                   Next
                End Sub)
     End Sub
 

@@ -103,22 +103,4 @@ Public Class MenuTests
                    End Try
                End Sub)
     End Sub
-
-    <Fact>
-    Public Sub HamQSL800ItemSavesThe800x509Card()
-        Ui.Run(Sub()
-                   Dim n = CInt(Ui.Field(F1, "eQSL_No"))
-                   Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL800_" & n & ".jpg")
-                   If File.Exists(jpg) Then File.Delete(jpg)
-                   Try
-                       CType(Ui.Field(F1, "HamQSL_800x509"), ToolStripMenuItem).PerformClick()
-                       Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
-                           Assert.Equal(New Size(800, 509), img.Size)
-                       End Using
-                   Finally
-                       Ui.SetField(F1, "eQSL_No", n)
-                       If File.Exists(jpg) Then File.Delete(jpg)
-                   End Try
-               End Sub)
-    End Sub
 End Class
