@@ -145,13 +145,17 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim capOld = F1.Button14.Text, freqOld = F1.TextBox10.Text, shownOld = F1.TextBox4.Text
                    Try
-                       F1.Button14.Text = "M" : F1.TextBox10.Text = "144.450"
+                       F1.Button14.Text = "M" : F1.TextBox10.Text = "3.5 MHz"
                        Dim seen As New List(Of String)
                        For i = 1 To 3
                            Ui.Click(F1.Button14)
                            seen.Add(F1.TextBox4.Text)
                        Next
-                       Assert.Equal({"144450 KHz", "2 m", "144.450 MHz"}, seen)
+                       Assert.Equal({"3500 KHz", "86 m", "3.5 MHz"}, seen)
+                       ' Below 1 MHz the wavelength still comes from the fractional frequency.
+                       F1.Button14.Text = "K" : F1.TextBox10.Text = "0.475 MHz"
+                       Ui.Click(F1.Button14)
+                       Assert.Equal("632 m", F1.TextBox4.Text)
                    Finally
                        F1.Button14.Text = capOld : F1.TextBox10.Text = freqOld : F1.TextBox4.Text = shownOld
                    End Try

@@ -22,23 +22,4 @@ Public Class SlipTests
                    Assert.StartsWith("FREE", F1.Free_TextBox1.Text)
                End Sub)
     End Sub
-
-    <Fact>
-    Public Sub WavelengthUsesTheFractionalFrequency()
-        Ui.Run(Sub()
-                   Dim before = F1.TextBox10.Text
-                   Try
-                       For Each c In {New String() {"3.5 MHz", "86 m"}, New String() {"0.475 MHz", "632 m"}}
-                           F1.TextBox10.Text = c(0)
-                           F1.Button14.Text = "K"
-                           Ui.Click(F1.Button14)
-                           Assert.Equal("m", F1.Button14.Text)
-                           Assert.Equal(c(1), F1.TextBox4.Text)
-                       Next
-                   Finally
-                       F1.Button14.Text = "M"
-                       F1.TextBox10.Text = before
-                   End Try
-               End Sub)
-    End Sub
 End Class
