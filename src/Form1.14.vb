@@ -595,10 +595,8 @@ Partial Public Class Form1
 
         Try
 
-            ' QSLp_LOAD_A runs even when the dialog is cancelled, with
-            ' QSLpLoadAD still holding its previous value.
-            LoadDialog()
-            QSLp_LOAD_A()
+            ' QSLp_LOAD_A runs only when the dialog returned OK; Cancel leaves the design as it was.
+            If LoadDialog() = DialogResult.OK Then QSLp_LOAD_A()
             TabControl1.SelectedIndex = 0
 
             Timer4.Interval = 2000
@@ -615,11 +613,12 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shows the open dialog for design files and stores the chosen path in QSLpLoadAD only on
-    ''' OK. Multiselect is set after ShowDialog, so it affects only the next use of the shared
-    ''' OpenFileDialog1. Button7, Button3 and Button12 set it back to False before showing it.
+    ''' Shows the open dialog for design files, stores the chosen path in QSLpLoadAD only on OK
+    ''' and returns the dialog's result (None after an error). Multiselect is set after
+    ''' ShowDialog, so it affects only the next use of the shared OpenFileDialog1. Button7, Button3
+    ''' and Button12 set it back to False before showing it.
     ''' </summary>
-    Private Sub LoadDialog()
+    Private Function LoadDialog() As DialogResult
 
         Try
 
@@ -632,6 +631,7 @@ Partial Public Class Form1
 
             'ダイアログを表示する
             Dim DialogResult_A As DialogResult = OpenFileDialog1.ShowDialog()
+            LoadDialog = DialogResult_A
 
             'マルチ選択をサポート　なしの場合の必要項目
             OpenFileDialog1.Multiselect = True
@@ -650,7 +650,7 @@ Partial Public Class Form1
 
         End Try
 
-    End Sub
+    End Function
 
 
     Private Sub Button6_MouseClick(sender As Object, e As MouseEventArgs) Handles Button6.MouseClick
@@ -976,6 +976,9 @@ Partial Public Class Form1
             ' because SaveDialog and the card-saving routines leave other paths in it.
             QSLpSaveAD = MyPath_exe & "\1010p.QSLp"
             QSLp_SAVE_ini()
+            ' Both files are written (the layout's free text also with "≒"): the boxes read "="
+            ' again as the user typed it.
+            Text_SearchB()
             TabControl1.SelectedIndex = 0
 
         Catch ex As Exception

@@ -85,9 +85,9 @@ Partial Public Class Form1
             QSLp_LOAD_A()
             Timer4.Interval = 2000
             Timer4.Enabled = True
-            ' In the CheckBox14 layout, CheckBox15 sits lower and CheckBox8 is hidden.
+            ' In the CheckBox14 layout, CheckBox15 sits lower and the landscape-only CheckBox9 is hidden.
             CheckBox15.Location = New System.Drawing.Point(340, 560)
-            CheckBox8.Visible = False
+            CheckBox9.Visible = False
             Refresh()
         Catch ex As Exception
             MessageBox.Show("Error !! CheckBox14.MouseClick " & vbCrLf & "Error:" & ex.Message)

@@ -77,6 +77,43 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub CheckBox3_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox3.MouseClick
+        '======== Qth Check Box3 ==============
+        Try
+            ' The card-side QTH switch sets Qth_CheckBox1, which the QTH Paint handlers read, and
+            ' shows or hides both QTH pictures, as QSLp_LOAD_ini_SET does on a load.
+            Qth_CheckBox1.Checked = CheckBox3.Checked
+            PictureBox28.Visible = CheckBox3.Checked
+            PictureBox29.Visible = CheckBox3.Checked
+            PictureBox28.Invalidate()
+            PictureBox29.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Handles CheckBox3.MouseClick" & vbNewLine & "Error:" & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The text layer switches of the settings panel: the layer is shown or hidden at once and the
+    ''' switch is red when on, as QSLp_LOAD_ini_SET sets them on a load. Ur_ and F1_ also read ON/OFF.
+    ''' </summary>
+    Private Sub Layer_CheckBox1_MouseClick(sender As Object, e As MouseEventArgs) _
+        Handles Ur_CheckBox1.MouseClick, F1_CheckBox1.MouseClick, GL_CheckBox1.MouseClick, HQ1_CheckBox1.MouseClick, HQ2_CheckBox1.MouseClick
+        Dim Box As CheckBox = CType(sender, CheckBox)
+        Try
+            Dim Layer As PictureBox = PictureBox36
+            If Box Is Ur_CheckBox1 Then Layer = PictureBox6
+            If Box Is F1_CheckBox1 Then Layer = PictureBox38
+            If Box Is GL_CheckBox1 Then Layer = PictureBox37
+            If Box Is HQ1_CheckBox1 Then Layer = PictureBox33
+            If Box Is Ur_CheckBox1 OrElse Box Is F1_CheckBox1 Then Box.Text = If(Box.Checked, "ON", "OFF")
+            Box.ForeColor = If(Box.Checked, Color.Red, Color.Black)
+            Layer.Visible = Box.Checked
+            Layer.Invalidate()
+        Catch ex As Exception
+            MessageBox.Show("Handles " & Box.Name & ".MouseClick" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub Rig_CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles Rig_CheckBox2.MouseClick
         '======== Rig Check Box2 ==============
         Try

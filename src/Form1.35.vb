@@ -110,6 +110,65 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox30_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox30.Paint
+        If Qsl_CheckBox1.Checked = True Then
+            Try
+                Pic30X = PictureBox30.Location.X
+                Pic30Y = PictureBox30.Location.Y
+                ' Keeps PictureBox31 3 px to the right of this box, as PictureBox34_Paint keeps 35.
+                PictureBox31.Location = New Point(Pic30X + PictureBox30.Width + 3, Pic30Y)
+                QSL_No_Paint(PictureBox30, TextBox122.Text, e.Graphics, 10)
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox30.Paint" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PictureBox31_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox31.Paint
+        If Qsl_CheckBox1.Checked = True Then
+            Try
+                Pic31X = PictureBox31.Location.X
+                Pic31Y = PictureBox31.Location.Y
+                PictureBox30.Location = New Point(Pic31X - PictureBox30.Width - 3, Pic31Y)
+                QSL_No_Paint(PictureBox31, TextBox123.Text, e.Graphics, 3)
+            Catch ex As Exception
+                MessageBox.Show("Handles PictureBox31.Paint" & vbCrLf & "Error:" & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws a QSL# text in the ALL_ style, as QSLp_Print_SET puts it on the card, and sizes its
+    ''' box to the text measured at Regular style, as the JCC pair does.
+    ''' </summary>
+    Private Sub QSL_No_Paint(Box As PictureBox, QslText As String, Gr As Graphics, AddWidth As Integer)
+        Dim QslStyle As FontStyle = FontStyle.Regular
+        If ALL_TextBox4.Text = "True" Then QslStyle = QslStyle Or FontStyle.Bold
+        If ALL_TextBox5.Text = "True" Then QslStyle = QslStyle Or FontStyle.Italic
+        If ALL_TextBox6.Text = "True" Then QslStyle = QslStyle Or FontStyle.Underline
+        Dim QslSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+        Dim drawFont As New Font(ALL_TextBox1.Text, QslSize, QslStyle)
+        Dim drawBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
+        Gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+        If ALL_CheckBox2.Checked = False Then
+            Gr.DrawString(QslText, drawFont, New SolidBrush(Color.FromName(ALL_TextBox8.Text)), 0, 0)
+            Gr.DrawString(QslText, drawFont, drawBrush, Convert.ToInt32(ALL_NumericUpDown1.Value), Convert.ToInt32(ALL_NumericUpDown2.Value))
+        Else
+            Dim Outline As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
+            Dim Shift As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
+            For x As Integer = -Outline To Outline
+                For y As Integer = -Outline To Outline
+                    Gr.DrawString(QslText, drawFont, New SolidBrush(Color.FromName(ALL_TextBox9.Text)), 2 + x, 2 + y)
+                Next
+            Next
+            Gr.DrawString(QslText, drawFont, drawBrush, 2 + Shift, 2 + Shift)
+        End If
+        Dim strSize As SizeF = Gr.MeasureString(QslText, New Font(ALL_TextBox1.Text, QslSize), 580)
+        Box.Width = strSize.Width + AddWidth
+        Box.Height = strSize.Height + 3
+        Box.BringToFront()
+    End Sub
+
     ''' <summary>
     ''' Paint also resizes this box to fit its text. Changing Width or Height inside Paint can queue
     ''' another paint, which settles once the measured size stops changing.

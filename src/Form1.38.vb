@@ -493,7 +493,9 @@ Partial Public Class Form1
     Private Sub Pic1_R90_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             With PictureBox1
-                ' RotateFlip changes the bitmap in place.
+                ' A 32-bit copy is rotated: rotating the shown 24-bit bitmap in place aborts
+                ' libgdiplus (Mono).
+                .Image = New Bitmap(.Image)
                 .Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
                 ' Assigning the same image back makes the PictureBox pick up the rotated bitmap.
                 .Image = .Image
@@ -511,6 +513,7 @@ Partial Public Class Form1
     Private Sub Pic1_L90_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             With PictureBox1
+                .Image = New Bitmap(.Image)
                 .Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
                 .Image = .Image
                 .Location = New Point(0, 0)

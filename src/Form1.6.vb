@@ -174,8 +174,7 @@ Partial Public Class Form1
             sw.WriteLine("[Email_CH]")
             sw.WriteLine("JiyuuTXT=" & CStr(CheckBox24.Checked))
             sw.WriteLine("TeikeiTXT=" & CStr(CheckBox25.Checked))
-            ' Written as the constant True, whatever the form shows.
-            sw.WriteLine("JARLcom=True")
+            sw.WriteLine("JARLcom=" & CStr(CheckBox6.Checked))
             sw.WriteLine("MyMAIL=" & CStr(CheckBox48.Checked))
             sw.WriteLine("DX=" & CStr(CheckBox11.Checked))
             sw.WriteLine("Mail_H=" & CStr(CheckBox60.Checked))
@@ -196,8 +195,7 @@ Partial Public Class Form1
             sw.WriteLine("[EOF]")
 
             sw.WriteLine("[QSL]")
-            ' Always written as True. No control feeds this key.
-            sw.WriteLine("QSL=True")
+            sw.WriteLine("QSL=" & CStr(CheckBox7.Checked))
             sw.WriteLine("[EOF]")
 
             sw.WriteLine("[QRZ_QSL_ON]")

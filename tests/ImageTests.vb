@@ -99,4 +99,18 @@ Public Class ImageTests
                    End Try
                End Sub)
     End Sub
+    <Fact>
+    Public Sub Right90TurnsTheCardBackgroundAndTheProgramGoesOn()
+        Ui.Run(Sub()
+                   Dim was = F1.PictureBox1.Image
+                   Try
+                       Dim size = was.Size
+                       CType(Ui.Field(F1, "Pic1_R90"), ToolStripMenuItem).PerformClick()
+                       Assert.Equal(New Size(size.Height, size.Width), F1.PictureBox1.Image.Size)
+                       F1.Refresh()
+                   Finally
+                       F1.PictureBox1.Image = was
+                   End Try
+               End Sub)
+    End Sub
 End Class

@@ -8,12 +8,16 @@ Public Class JobTests
                    Dim ini = Path.Combine(Ui.Dir, "0928-1010p.ini"), qslp = Path.Combine(Ui.Dir, "1010p.QSLp")
                    Dim iniOld = File.ReadAllBytes(ini), qslpOld = File.ReadAllBytes(qslp)
                    Dim mailOld = F1.TextBox22.Text, confOld = F1.TextBox1.Text, loadOld = Ui.Field(F1, "QSLpLoadAD")
+                   Dim freeOld = F1.Free_TextBox1.Text, jarlOld = (F1.CheckBox6.Checked, F1.CheckBox7.Checked)
                    Try
                        F1.TextBox22.Text = " ja1tst@example.org "
                        F1.TextBox1.Text = "Confirming our QSO"
+                       F1.Free_TextBox1.Text = "5=9" : F1.CheckBox6.Checked = False : F1.CheckBox7.Checked = False
                        Ui.Click(F1.Button13)
                        Assert.Contains("EmailAD=ja1tst@example.org", File.ReadAllLines(ini))
                        Assert.Contains("MyCALL=JA1TST", File.ReadAllLines(ini))
+                       Assert.Equal("5=9", F1.Free_TextBox1.Text)
+                       F1.CheckBox6.Checked = True : F1.CheckBox7.Checked = True
                        Assert.Contains("Conf_T=Confirming our QSO", File.ReadAllLines(qslp))
                        F1.TextBox22.Text = "" : F1.TextBox1.Text = ""
                        Ui.Invoke(F1, "LOAD_ini_File")
@@ -22,9 +26,12 @@ Public Class JobTests
                        Assert.Equal("ja1tst@example.org", F1.TextBox22.Text)
                        Assert.Equal("Confirming our QSO", F1.TextBox1.Text)
                        Assert.Equal("JA1TST", F1.MyT_TextBox1.Text)
+                       Assert.False(F1.CheckBox6.Checked, "@jarl.com back on after a restart")
+                       Assert.False(F1.CheckBox7.Checked, "JARL tiles back on after a restart")
                    Finally
                        File.WriteAllBytes(ini, iniOld) : File.WriteAllBytes(qslp, qslpOld)
-                       F1.TextBox22.Text = mailOld : F1.TextBox1.Text = confOld
+                       F1.TextBox22.Text = mailOld : F1.TextBox1.Text = confOld : F1.Free_TextBox1.Text = freeOld
+                       F1.CheckBox6.Checked = jarlOld.Item1 : F1.CheckBox7.Checked = jarlOld.Item2
                        Ui.SetField(F1, "QSLpLoadAD", loadOld)
                    End Try
                End Sub)

@@ -81,4 +81,71 @@ Public Class LayerTests
                    Next
                End Sub)
     End Sub
+    <Fact>
+    Public Sub LayerSwitchesShowAndHideTheirLayerOnClick()
+        Ui.Run(Sub()
+                   ' switch, layer, caption when on / off (Nothing: caption stays)
+                   Dim cases = {
+                       New Object() {F1.Ur_CheckBox1, F1.PictureBox6, "ON", "OFF"},
+                       New Object() {F1.F1_CheckBox1, F1.PictureBox38, "ON", "OFF"},
+                       New Object() {F1.GL_CheckBox1, F1.PictureBox37, Nothing, Nothing},
+                       New Object() {F1.HQ1_CheckBox1, F1.PictureBox33, Nothing, Nothing},
+                       New Object() {F1.HQ2_CheckBox1, F1.PictureBox36, Nothing, Nothing},
+                       New Object() {F1.CheckBox3, F1.PictureBox28, Nothing, Nothing}}
+                   For Each c In cases
+                       Dim box As CheckBox = c(0), layer As PictureBox = c(1)
+                       Dim was = (box.Checked, box.Text, box.ForeColor, layer.Visible, F1.Qth_CheckBox1.Checked, F1.PictureBox29.Visible)
+                       Try
+                           For Each on_ In {True, False}
+                               box.Checked = on_
+                               Ui.Click(box)
+                               Assert.Equal(on_, layer.Visible)
+                               If box Is F1.CheckBox3 Then
+                                   Assert.Equal(on_, F1.Qth_CheckBox1.Checked)
+                                   Assert.Equal(on_, F1.PictureBox29.Visible)
+                               Else
+                                   Assert.Equal(If(on_, Color.Red, Color.Black), box.ForeColor)
+                                   Assert.Equal(If(c(If(on_, 2, 3)), was.Item2), box.Text)
+                               End If
+                           Next
+                       Finally
+                           box.Checked = was.Item1 : box.Text = was.Item2 : box.ForeColor = was.Item3 : layer.Visible = was.Item4
+                           F1.Qth_CheckBox1.Checked = was.Item5 : F1.PictureBox29.Visible = was.Item6
+                       End Try
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QslNumberLayersDrawTheirTextsInTheAllStyle()
+        Ui.Run(Sub()
+                   Dim old = {F1.ALL_TextBox1.Text, F1.ALL_TextBox2.Text, F1.ALL_TextBox3.Text, F1.TextBox122.Text, F1.TextBox123.Text}
+                   Dim was = (F1.Qsl_CheckBox1.Checked, F1.PictureBox30.Location, F1.PictureBox31.Location, F1.ALL_CheckBox2.Checked)
+                   Try
+                       F1.ALL_TextBox1.Text = "Arial" : F1.ALL_TextBox2.Text = "20" : F1.ALL_TextBox3.Text = "Red" : F1.ALL_CheckBox2.Checked = False
+                       F1.TextBox122.Text = "QSL#" : F1.TextBox123.Text = "1234567"
+                       F1.Qsl_CheckBox1.Checked = True
+                       Ui.Click(F1.Qsl_CheckBox1)
+                       For Each p In {F1.PictureBox30, F1.PictureBox31}
+                           Using bmp As New Bitmap(600, 100)
+                               p.DrawToBitmap(bmp, New Rectangle(0, 0, 600, 100))
+                               p.DrawToBitmap(bmp, New Rectangle(0, 0, 600, 100))
+                               Dim red = Enumerable.Range(0, p.Width).Any(Function(x) Enumerable.Range(0, p.Height).Any(Function(y) bmp.GetPixel(x, y).R > 200 AndAlso bmp.GetPixel(x, y).G < 80))
+                               Assert.True(red, p.Name & ": no red text drawn")
+                           End Using
+                       Next
+                       Using g = F1.PictureBox31.CreateGraphics(), fnt As New Font("Arial", 20)
+                           g.TextRenderingHint = Text.TextRenderingHint.AntiAlias
+                           Assert.InRange(F1.PictureBox31.Width, CInt(g.MeasureString("1234567", fnt).Width + 3) - 2, CInt(g.MeasureString("1234567", fnt).Width + 3) + 2)
+                       End Using
+                       Assert.True(F1.PictureBox31.Width > F1.PictureBox30.Width, "the box does not follow its text")
+                   Finally
+                       F1.ALL_TextBox1.Text = old(0) : F1.ALL_TextBox2.Text = old(1) : F1.ALL_TextBox3.Text = old(2)
+                       F1.TextBox122.Text = old(3) : F1.TextBox123.Text = old(4)
+                       F1.Qsl_CheckBox1.Checked = was.Item1 : F1.ALL_CheckBox2.Checked = was.Item4
+                       Ui.Click(F1.Qsl_CheckBox1)
+                       F1.PictureBox30.Location = was.Item2 : F1.PictureBox31.Location = was.Item3
+                   End Try
+               End Sub)
+    End Sub
 End Class
