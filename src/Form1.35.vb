@@ -156,9 +156,10 @@ Partial Public Class Form1
         Else
             Dim Outline As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
             Dim Shift As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
+            Dim ADD_DrawBrush As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
             For x As Integer = -Outline To Outline
                 For y As Integer = -Outline To Outline
-                    Gr.DrawString(QslText, drawFont, New SolidBrush(Color.FromName(ALL_TextBox9.Text)), 2 + x, 2 + y)
+                    Gr.DrawString(QslText, drawFont, ADD_DrawBrush, 2 + x, 2 + y)
                 Next
             Next
             Gr.DrawString(QslText, drawFont, drawBrush, 2 + Shift, 2 + Shift)
