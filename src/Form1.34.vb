@@ -40,9 +40,11 @@ Partial Public Class Form1
 
 #End Region
 
-    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox2.MouseClick
+    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox2.MouseClick, Rig_CheckBox1.MouseClick
         '======== Rig Check Box2 ==============
         Try
+            ' The settings-panel switch Rig_CheckBox1 sets CheckBox2 first and then does the same work.
+            If sender Is Rig_CheckBox1 Then CheckBox2.Checked = Rig_CheckBox1.Checked
             Dim s As String
             s = CheckBox2.Checked()
             If s = "" Then CheckBox2.Checked = True
@@ -77,9 +79,11 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub CheckBox3_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox3.MouseClick
+    Private Sub CheckBox3_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox3.MouseClick, Qth_CheckBox1.MouseClick
         '======== Qth Check Box3 ==============
         Try
+            ' The settings-panel switch Qth_CheckBox1 sets CheckBox3 first and then does the same work.
+            If sender Is Qth_CheckBox1 Then CheckBox3.Checked = Qth_CheckBox1.Checked
             ' The card-side QTH switch sets Qth_CheckBox1, which the QTH Paint handlers read, and
             ' shows or hides both QTH pictures, as QSLp_LOAD_ini_SET does on a load.
             Qth_CheckBox1.Checked = CheckBox3.Checked

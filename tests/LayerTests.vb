@@ -84,25 +84,28 @@ Public Class LayerTests
     <Fact>
     Public Sub LayerSwitchesShowAndHideTheirLayerOnClick()
         Ui.Run(Sub()
-                   ' switch, layer, caption when on / off (Nothing: caption stays)
+                   ' switch, layer, caption when on / off (Nothing: caption stays), the switch that follows it and its second layer
                    Dim cases = {
-                       New Object() {F1.Ur_CheckBox1, F1.PictureBox6, "ON", "OFF"},
-                       New Object() {F1.F1_CheckBox1, F1.PictureBox38, "ON", "OFF"},
-                       New Object() {F1.GL_CheckBox1, F1.PictureBox37, Nothing, Nothing},
-                       New Object() {F1.HQ1_CheckBox1, F1.PictureBox33, Nothing, Nothing},
-                       New Object() {F1.HQ2_CheckBox1, F1.PictureBox36, Nothing, Nothing},
-                       New Object() {F1.CheckBox3, F1.PictureBox28, Nothing, Nothing}}
+                       New Object() {F1.Ur_CheckBox1, F1.PictureBox6, "ON", "OFF", Nothing, Nothing},
+                       New Object() {F1.F1_CheckBox1, F1.PictureBox38, "ON", "OFF", Nothing, Nothing},
+                       New Object() {F1.GL_CheckBox1, F1.PictureBox37, Nothing, Nothing, Nothing, Nothing},
+                       New Object() {F1.HQ1_CheckBox1, F1.PictureBox33, Nothing, Nothing, Nothing, Nothing},
+                       New Object() {F1.HQ2_CheckBox1, F1.PictureBox36, Nothing, Nothing, Nothing, Nothing},
+                       New Object() {F1.CheckBox3, F1.PictureBox28, Nothing, Nothing, F1.Qth_CheckBox1, F1.PictureBox29},
+                       New Object() {F1.Qth_CheckBox1, F1.PictureBox28, Nothing, Nothing, F1.CheckBox3, F1.PictureBox29},
+                       New Object() {F1.Rig_CheckBox1, F1.PictureBox26, Nothing, Nothing, F1.CheckBox2, F1.PictureBox27}}
                    For Each c In cases
-                       Dim box As CheckBox = c(0), layer As PictureBox = c(1)
-                       Dim was = (box.Checked, box.Text, box.ForeColor, layer.Visible, F1.Qth_CheckBox1.Checked, F1.PictureBox29.Visible)
+                       Dim box As CheckBox = c(0), layer As PictureBox = c(1), mirror As CheckBox = c(4), layer2 As PictureBox = c(5)
+                       Dim was = (box.Checked, box.Text, box.ForeColor, layer.Visible)
+                       Dim wasMirror = If(mirror Is Nothing, (False, False), (mirror.Checked, layer2.Visible))
                        Try
                            For Each on_ In {True, False}
                                box.Checked = on_
                                Ui.Click(box)
                                Assert.Equal(on_, layer.Visible)
-                               If box Is F1.CheckBox3 Then
-                                   Assert.Equal(on_, F1.Qth_CheckBox1.Checked)
-                                   Assert.Equal(on_, F1.PictureBox29.Visible)
+                               If mirror IsNot Nothing Then
+                                   Assert.Equal(on_, mirror.Checked)
+                                   Assert.Equal(on_, layer2.Visible)
                                Else
                                    Assert.Equal(If(on_, Color.Red, Color.Black), box.ForeColor)
                                    Assert.Equal(If(c(If(on_, 2, 3)), was.Item2), box.Text)
@@ -110,7 +113,7 @@ Public Class LayerTests
                            Next
                        Finally
                            box.Checked = was.Item1 : box.Text = was.Item2 : box.ForeColor = was.Item3 : layer.Visible = was.Item4
-                           F1.Qth_CheckBox1.Checked = was.Item5 : F1.PictureBox29.Visible = was.Item6
+                           If mirror IsNot Nothing Then mirror.Checked = wasMirror.Item1 : layer2.Visible = wasMirror.Item2
                        End Try
                    Next
                End Sub)
