@@ -205,7 +205,8 @@ Public Class JobTests
                    Dim typeOld = F1.ComboBox3.SelectedIndex, t215Old = F1.TextBox215.Text, t5Old = F1.Timer5.Enabled
                    Try
                        Dim c As New Point(CInt(Ui.Field(F1, "C47X")), CInt(Ui.Field(F1, "C47Y")))
-                       ' The frame of Type_A dragged elsewhere first.
+                       ' The frame of Type_A dragged elsewhere first; Timer5's pass waits until a layer is released.
+                       F1.Timer5.Enabled = False
                        F1.ComboBox3.SelectedIndex = 0
                        F1.PictureBox47.Location = c + New Size(30, 20)
                        Ui.Raise(F1.PictureBox47, "MouseUp", Release)
