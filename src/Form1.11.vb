@@ -434,7 +434,7 @@ Partial Public Class Form1
             TXTDATA = TXTDATA.Remove(0, DX_RcvdRST_NO1 + 2)
 
             Dim DX_SendRST_NO1 As Integer = TXTDATA.IndexOf(vbNewLine)
-            Dim DX_SendRST_NO2 As String = TXTDATA.Substring(0, DX_RcvdRST_NO1)
+            Dim DX_SendRST_NO2 As String = TXTDATA.Substring(0, DX_SendRST_NO1)
 
             Dim DX_SendRST_NO3 = DX_SendRST_NO2.Replace("DB", "dB")
 
@@ -960,7 +960,7 @@ Partial Public Class Form1
             cds.lpData = TextBox19.Text
 
             RESULT = SendMessage(findHWND, WM_COPYDATA, Me.Handle, cds)
-            SetForegroundWindow(RESULT)
+            SetForegroundWindow(findHWND)
             ' SendKeys goes to whichever window has focus at that moment.
             SendKeys.Send("{ESC}")
 
