@@ -187,14 +187,15 @@ Partial Public Class Form1
                 MessageBox.Show("SMTP Mail Error ! !  SMTP_MAIL()")
             End Try
             message.Dispose()
+            client.Dispose()
             Threading.Thread.Sleep(500)
             If CheckBox48.Checked Then TO_MAIL()
         Catch ex As Exception
             MessageBox.Show("SMTP MAIL()          Error ! !SMTP_MAIL()" & vbNewLine & "Error:" & ex.Message)
         End Try
         Try
-            If Directory.Exists(MyPath_exe & "\QSLpSave\" & E_QSLp_Name) Then
-                Directory.Delete(MyPath_exe & "\QSLpSave\" & E_QSLp_Name, True)
+            If File.Exists(MyPath_exe & "\QSLpSave\" & E_QSLp_Name) Then
+                File.Delete(MyPath_exe & "\QSLpSave\" & E_QSLp_Name)
             End If
         Catch ex As Exception
             MessageBox.Show("SMTP MAIL()          Error ! !SMTP_MAIL()" & vbNewLine & "Error:" & ex.Message)
@@ -228,6 +229,7 @@ Partial Public Class Form1
             End Try
             Threading.Thread.Sleep(500)
             _message.Dispose()
+            client.Dispose()
         Catch ex As Exception
             MessageBox.Show("Error:TO_MAIL()" & ex.Message)
         End Try

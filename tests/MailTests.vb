@@ -77,8 +77,8 @@ Public Class MailTests
             F1.CheckBox10.Checked = False : F1.CheckBox28.Checked = True : F1.CheckBox29.Checked = False
             Ui.Pump(1100) ' Timer1 has ticked, as before any user's click: it sets the date in the file names
             Ui.Click(F1.Button50)
-            Dim card = Path.Combine(saveDir, F1.TextBox214.Text & ".jpg")
-            Assert.True(File.Exists(card), card)
+            Dim card = Path.Combine(saveDir, F1.TextBox214.Text & ".jpg"), kept = Path.Combine(saveDir, F1.TextBox216.Text & ".jpg")
+            Assert.False(File.Exists(card), card) ' the mailed copy goes once sent; the timestamped one stays
             Dim mails = Log.Where(Function(x) x.StartsWith("MAIL ")).
                 Select(Function(x) MimeKit.MimeMessage.Load(New MemoryStream(Encoding.UTF8.GetBytes(x.Substring(5))))).ToList()
             For Each m In mails
@@ -87,7 +87,7 @@ Public Class MailTests
                 Assert.Equal(Path.GetFileName(card), a.FileName)
                 Using s As New MemoryStream
                     a.Content.DecodeTo(s)
-                    Assert.Equal(File.ReadAllBytes(card), s.ToArray())
+                    Assert.Equal(File.ReadAllBytes(kept), s.ToArray())
                 End Using
             Next
             Return mails
