@@ -472,10 +472,12 @@ Partial Public Class Form1
                 ' The name from the list is resolved against QSLpSave, so only files in that
                 ' folder open. TextBox222 is set and Form3 shown only after the image has
                 ' loaded.
-                Dim fsA As IO.FileStream = New IO.FileStream(MyPath_exe & "\QSLpSave\" & item, System.IO.FileMode.Open)
+                Using fsA As IO.FileStream = New IO.FileStream(MyPath_exe & "\QSLpSave\" & item, System.IO.FileMode.Open)
 
-                PictureBox46.Image = Image.FromStream(fsA)
-                fsA.Close()
+                    Using img As Image = Image.FromStream(fsA)
+                        PictureBox46.Image = New Bitmap(img)
+                    End Using
+                End Using
                 TextBox222.Text = "List1_Click"
                 Form3.Show()
             End If
@@ -503,6 +505,7 @@ Partial Public Class Form1
                 MsgBox("0928-1010p は Turbo HAMLOG/Win の交信情報が必要です。　　　　　" & vbCrLf & vbCrLf &
                        "TurboHamlogw.exe のアドレスを記入お願いします。")
                 TabControl1.SelectedIndex = 5
+                Exit Sub
             Else
                 ' Reset here so that only a process found by the scan below marks the program
                 ' as running.
