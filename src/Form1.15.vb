@@ -145,7 +145,8 @@ Partial Public Class Form1
             cds.lpData = lpData
 
             'COPYDATASTRUCT 構造体を使って文字列を送る
-            Wnd = SendMessage(idWnd, WM_COPYDATA, Me.Handle, cds)
+            SendMessage(idWnd, WM_COPYDATA, Me.Handle, cds)
+            Wnd = idWnd
 
             SetForegroundWindow(Wnd)                             '前面ウィンドウに移動
             If Wnd > 0 Then
@@ -193,15 +194,15 @@ Partial Public Class Form1
         Dim chktxt As String
 
         chktxt = TextBox6.Text
-        ' TextBox166 must hold at least 10 characters as yyyy?MM?dd, with the month at index 5 and
-        ' the day at index 8. A shorter text throws here, before the Try, so the error box below
-        ' never shows. Example "2023/08/28": B gives "08/28/2023", C gives "2023/Aug/28", D gives
-        ' "Aug/28/2023", and A restores "2023/08/28".
-        Dim chktxtYear As String = chktxt.Substring(0, 4)
-        Dim chktxtMonth As String = chktxt.Substring(5, 2)
-        Dim chktxtDate As String = chktxt.Substring(8, 2)
-
         Try
+            ' TextBox166 must hold at least 10 characters as yyyy?MM?dd, with the month at index 5 and
+            ' the day at index 8. A shorter text throws here, and the error box below reports it.
+            ' Example "2023/08/28": B gives "08/28/2023", C gives "2023/Aug/28", D gives
+            ' "Aug/28/2023", and A restores "2023/08/28".
+            Dim chktxtYear As String = chktxt.Substring(0, 4)
+            Dim chktxtMonth As String = chktxt.Substring(5, 2)
+            Dim chktxtDate As String = chktxt.Substring(8, 2)
+
             ' The button label names the format now shown and steps A, B, C, D, then back to A. A
             ' label outside A to D leaves TextBox6 as the plain copy and the label unchanged.
             If Button36.Text = "A" Then
@@ -544,7 +545,8 @@ LineJump:
                 cds.lpData = lpData
 
                 'COPYDATASTRUCT 構造体を使って文字列を送る
-                Wnd = SendMessage(idWnd, WM_COPYDATA, Me.Handle, cds)
+                SendMessage(idWnd, WM_COPYDATA, Me.Handle, cds)
+                Wnd = idWnd
 
                 SetForegroundWindow(Wnd)                             '前面ウィンドウに移動
                 If Wnd > 0 Then
