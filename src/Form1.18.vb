@@ -563,8 +563,8 @@ Partial Public Class Form1
                 ftpReq.Credentials = ftpCredential
             End If
             ftpReq.Method = WebRequestMethods.Ftp.UploadFile
-            Dim reqStream As Stream = ftpReq.GetRequestStream()
-            Dim readStream As New FileStream(upfilePath, FileMode.Open, FileAccess.Read)
+            Using reqStream As Stream = ftpReq.GetRequestStream()
+            Using readStream As New FileStream(upfilePath, FileMode.Open, FileAccess.Read)
             ' The file is copied in 1024-byte chunks. For example, a 2500-byte file goes out as
             ' 1024, 1024 and 452 bytes, and a read of 0 ends the loop.
             Dim buff(1023) As Byte
@@ -576,14 +576,14 @@ Partial Public Class Form1
                 End If
                 reqStream.Write(buff, 0, readLength)
             Loop
-            readStream.Close()
-            reqStream.Close()
+            End Using
+            End Using
             ' The upload only completes, and the server's status is only read, when GetResponse is
-            ' called after the request stream is closed. All errors are swallowed, so the caller
-            ' gets no signal of failure.
+            ' called after the request stream is closed. Errors are passed on to the caller.
             Using ftpRes As FtpWebResponse = CType(ftpReq.GetResponse(), FtpWebResponse)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
