@@ -16,8 +16,8 @@ Partial Public Class Form1
     Private Sub X412_Copy_SET()
 
 #Region "------------- ****** Pic1_L_Name_QTH_REMAEKS ****** -----------------------------------------------"
-        ' This Catch is empty, so a failure while building the canvas shows nothing. The later
-        ' blocks then draw through whatever g already holds.
+        ' A failure while building the canvas shows a message and ends the routine, so the later
+        ' blocks do not draw through whatever g already holds.
         Try
             With PictureBox1
                 ' This is the only place in the routine that assigns g. When CheckBox13 is off,
@@ -38,6 +38,8 @@ Partial Public Class Form1
                 End If
             End With
         Catch ex As Exception
+            MessageBox.Show("X412_Copy_SET(Pic1)" & vbCrLf & "Error:" & ex.Message)
+            Exit Sub
         End Try
 #End Region
 
@@ -340,8 +342,12 @@ Partial Public Class Form1
 
                         g.DrawString(TextBox1.Text, fnt, kaz6, Pic4X + qq2, Pic4Y + qq2)             '本体
                     End Using
+                    kaz6_k.Dispose()
 
                 End If
+                f6.Dispose()
+                kaz6.Dispose()
+                kaz6_3.Dispose()
             Else
             End If
 
