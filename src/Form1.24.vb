@@ -244,6 +244,7 @@ Partial Public Class Form1
             End If
             For h As Integer = 0 To list_Label_2.Count - 1
                 Me.Controls.Remove(list_Label_2(h))
+                list_Label_2(h).Dispose()
             Next
             list_Label_2.Clear()
         Catch ex As Exception
@@ -365,6 +366,8 @@ Partial Public Class Form1
             Dim Fontno2 As New Font("Arial", 9.75, txtStyle)
             Dim solidBrushno2 As New SolidBrush(Color.FromName("Blue"))
             e.Graphics.DrawString("P-2", Fontno2, solidBrushno2, 1, 1)
+            solidBrushno2.Dispose()
+            Fontno2.Dispose()
             ' Keeps the proxy PictureBox48 above PictureBox2 each time PictureBox2 repaints.
             PictureBox48.BringToFront()
         Catch ex As Exception
@@ -382,6 +385,8 @@ Partial Public Class Form1
             Dim Fontno2 As New Font("Arial", 9.75, txtStyle)
             Dim solidBrushno2 As New SolidBrush(Color.FromName("Blue"))
             e.Graphics.DrawString("P-2", Fontno2, solidBrushno2, 1, 1)
+            solidBrushno2.Dispose()
+            Fontno2.Dispose()
         Catch ex As Exception
             MessageBox.Show("PictureBox48.Paint" & vbCrLf & "Error:" & ex.Message)
         Finally
