@@ -196,6 +196,7 @@ Partial Public Class Form1
             If list_Label_3.Count = 0 Then Exit Sub
             For s1 = 0 To list_Label_3.Count - 1
                 Me.Controls.Remove(list_Label_3.Item(s1))
+                list_Label_3.Item(s1).Dispose()
             Next s1
             list_Label_3.Clear()
 
@@ -299,6 +300,8 @@ Partial Public Class Form1
                 Dim font1 As New Font("Arial", 9.75!, myFontStyle)
                 Dim FontBrush_B1 As New SolidBrush(Color.FromName("Blue"))
                 .DrawString("P-3", font1, FontBrush_B1, 1.0F, 0.0F)
+                font1.Dispose()
+                FontBrush_B1.Dispose()
             End With
             ' Keep the overlay above PictureBox3 after each repaint.
             PictureBox49.BringToFront()
@@ -318,6 +321,8 @@ Partial Public Class Form1
                 Dim font1 As New Font("Arial", 9.75!, myFontStyle)
                 Dim FontBrush_B1 As New SolidBrush(Color.FromName("Blue"))
                 .DrawString("P-3", font1, FontBrush_B1, 1.0F, 0.0F)
+                font1.Dispose()
+                FontBrush_B1.Dispose()
             End With
             PictureBox49.BringToFront()
 
