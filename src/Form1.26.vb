@@ -237,6 +237,7 @@ Partial Public Class Form1
             If list_Label_40.Count = 0 Then Exit Sub
             For I = 0 To list_Label_40.Count - 1
                 Me.Controls.Remove(list_Label_40(I))
+                list_Label_40(I).Dispose()
             Next
             list_Label_40.Clear()
         Catch ex As Exception
@@ -330,6 +331,8 @@ Partial Public Class Form1
             Dim b As SolidBrush = New SolidBrush(Color.FromName("Black"))
 
             e.Graphics.DrawString("O-1", f, b, 1, 1)
+            f.Dispose()
+            b.Dispose()
             ' PictureBox50 is raised on each paint of either picture so it stays above
             ' PictureBox40.
             PictureBox50.BringToFront()
@@ -344,6 +347,8 @@ Partial Public Class Form1
             Dim b As SolidBrush = New SolidBrush(Color.FromName("Black"))
 
             e.Graphics.DrawString("O-1", f, b, 1, 1)
+            f.Dispose()
+            b.Dispose()
             PictureBox50.BringToFront()
         Catch ex As Exception
             MessageBox.Show("PictureBox50.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -524,15 +529,14 @@ Partial Public Class Form1
         Pic40T1_Scroll()
     End Sub
     ''' <summary>
-    ''' The NumericUpDown value is divided by 10 and rounded to even, and 1 minus that result scales
-    ''' alpha. A value of 4 gives 0 and the picture stays opaque. A value of 10 gives 1, so Matrix33
-    ''' is 0 and the pixels are drawn fully transparent. A value of 5 rounds to 0 and 15 rounds to
-    ''' 2.
+    ''' The NumericUpDown value is divided by 10, and 1 minus that result scales alpha. A value of 4
+    ''' gives 0.4 and the picture is drawn at 60% opacity. A value of 10 gives 1, so Matrix33 is 0
+    ''' and the pixels are drawn fully transparent.
     ''' </summary>
     Private Sub Pic40T1_Scroll()
         Try
             Dim Num40 As Single = Convert.ToInt32(Obi1_NumericUpDown1.Value)
-            Num40 = CInt(Num40 / 10)
+            Num40 = Num40 / 10
 
             ' The canvas has PictureBox40's size, but the image is drawn at its own pixel size
             ' from the top-left. A larger image is cropped, and a smaller one leaves a transparent
@@ -552,7 +556,10 @@ Partial Public Class Form1
             ' lets Load and Paste overwrite 1010pD40.bmp later.
             img.Dispose()
             gg.Dispose()
+            ia.Dispose()
+            Dim oldImage As Image = PictureBox40.Image
             PictureBox40.Image = newBitmap
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             PictureBox40.Invalidate()
             PictureBox1.Invalidate()
             Obi1_CheckBox1.Refresh()
