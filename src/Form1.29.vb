@@ -37,7 +37,7 @@ Partial Public Class Form1
                 If ALL_TextBox9.Text = "ff008040" Then ALL_TextBox9.Text = "Teal"
                 If ALL_TextBox9.Text = "ff004040" Then ALL_TextBox9.Text = "Black"
                 If ALL_TextBox9.Text = "ff80ffff" Then ALL_TextBox9.Text = "Skyblue"
-                If ALL_TextBox9.Text = "ff004080" Then ALL_TextBox9.Text = "DarkGreen"
+                If ALL_TextBox9.Text = "ff004080" Then ALL_TextBox9.Text = "Navy"
                 If ALL_TextBox9.Text = "ff408080" Then ALL_TextBox9.Text = "DarkOliveGreen"
                 If ALL_TextBox9.Text = "ff0080ff" Then ALL_TextBox9.Text = "Blue"
                 If ALL_TextBox9.Text = "ff0080c0" Then ALL_TextBox9.Text = "DeepSkyBlue"
@@ -269,7 +269,7 @@ Partial Public Class Form1
                 ' outline starts at negative coordinates and is cut off.
                 Dim x As Integer = 2
                 Dim y As Integer = 2
-                Dim sbC As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim sbC As SolidBrush = New SolidBrush(OutlineColorFromText(ALL_TextBox9.Text))
                 Dim bi As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim ad As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
 
@@ -292,6 +292,7 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox102.Text, fontToMeasure, sb, x + ad, y + ad)
 
                 End Using
+                sbC.Dispose()
             End If
 
             ' The size is measured with the plain style and without the shadow or outline offset.
@@ -307,6 +308,12 @@ Partial Public Class Form1
             ' With a layout width of 580, the text wraps to lines no wider than 580. The width
             ' stays under 583 while the height grows with the line count.
             Dim stringSize = g.MeasureString(TextBox102.Text, ff2, maxWidth, strFormat)
+            g.Dispose()
+            bmp.Dispose()
+            ff2.Dispose()
+            FF.Dispose()
+            sb.Dispose()
+            sbB.Dispose()
 
             ' Changing the size inside Paint makes the control repaint at the new size. Measuring
             ' again gives the same size, so that repaint leaves the size unchanged.
@@ -317,6 +324,13 @@ Partial Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox12.Paint" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
+
+    Private Function OutlineColorFromText(text As String) As Color
+        Dim c As Color = Color.FromName(text)
+        Dim argb As Integer
+        If Not c.IsKnownColor AndAlso Integer.TryParse(text, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, argb) Then c = Color.FromArgb(argb)
+        Return c
+    End Function
 
     Private Sub PictureBox13_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox13.Paint
         Try
@@ -372,6 +386,8 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawString(TextBox6.Text, ff2, Brushes.Black, 0, 0, strFormat)
             Dim stringSize = g.MeasureString(TextBox6.Text, ff2, maxWidth, strFormat)
+            g.Dispose()
+            bmp.Dispose()
 
             PictureBox13.Width = CInt(stringSize.Width + 3)
             PictureBox13.Height = CInt(stringSize.Height + 3)
@@ -514,6 +530,8 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawString(TextBox104.Text, ff2, Brushes.Black, 0, 0, strFormat)
             Dim stringSize = g.MeasureString(TextBox104.Text, ff2, maxWidth, strFormat)
+            g.Dispose()
+            bmp.Dispose()
 
             PictureBox14.Width = CInt(stringSize.Width + 3)
             PictureBox14.Height = CInt(stringSize.Height + 3)
