@@ -43,6 +43,8 @@ Partial Public Class Form1
             ' name it does not know, so a mistyped color draws nothing instead of failing.
             Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0
+            Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 ' Convert.ToInt32 on the Decimal value rounds half to even, so 2.5 becomes 2 and
                 ' 3.5 becomes 4.
@@ -54,6 +56,8 @@ Partial Public Class Form1
                 ' to the left of the text.
                 e.Graphics.DrawString(TextBox7.Text, myFont, BacColor1, 0, 0)
                 e.Graphics.DrawString(TextBox7.Text, myFont, myColor, CSng(xx), CSng(yy))
+                ExtraX = Math.Max(xx, 0)
+                ExtraY = Math.Max(yy, 0)
             Else
                 ' The fixed 2 px inset is the centre of the outline stamps. Stamps with offsets
                 ' below -2 fall outside the box's top or left edge.
@@ -77,20 +81,30 @@ Partial Public Class Form1
                     ' exactly on the centre stamp.
                     e.Graphics.DrawString(TextBox7.Text, myFont1, myColor, CSng(xx + BigZ), CSng(yy + BigZ))
                 End Using
+                BacColor.Dispose()
+                ExtraX = xx + Math.Max(Math.Max(BigM, BigZ), 0)
+                ExtraY = yy + Math.Max(Math.Max(BigM, BigZ), 0)
             End If
-            Dim Test As New Font(DrawString, DrawSize)
+            myFont.Dispose()
+            myColor.Dispose()
+            BacColor1.Dispose()
+            Dim Test As New Font(DrawString, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
             Dim gggg As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
             g.DrawString(TextBox7.Text, Test, Brushes.Black, 0, 0, gggg)
-            ' Measured with the family and size only, inside a 580 px layout width. A caption
+            ' Measured with the family, size and style, inside a 580 px layout width. A caption
             ' wider than 580 px wraps, and the box grows in height instead of width.
             Dim s0 As SizeF = g.MeasureString(TextBox7.Text, Test, myWidth, gggg)
+            Test.Dispose()
+            g.Dispose()
+            img0.Dispose()
+            gggg.Dispose()
             ' Assigning a Single to Width rounds half to even. A measured width of 97.5 plus 3
-            ' gives 100.5, which is stored as 100.
-            PictureBox15.Width = s0.Width + 3
-            PictureBox15.Height = s0.Height + 3
+            ' and no offset gives 100.5, which is stored as 100.
+            PictureBox15.Width = s0.Width + 3 + ExtraX
+            PictureBox15.Height = s0.Height + 3 + ExtraY
             ' Keeps this label above the other controls after it has been resized.
             PictureBox15.BringToFront()
         Catch ex As Exception
