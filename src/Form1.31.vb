@@ -122,6 +122,7 @@ Partial Public Class Form1
                     '主要繪畫
                     e.Graphics.DrawString(TextBox112.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                 End Using
+                f_shadowBrush2.Dispose()
             End If
 
             ' ------------------------    重新製作圖片的大小.大小會自動配合文字長度.不然無論TEXT長短, 大小是固定圖片大小. 就算細圖片也空白一大片.
@@ -143,6 +144,7 @@ Partial Public Class Form1
             ' This brings the label to the top on every paint so it stays above the other boxes it
             ' may overlap.
             PictureBox22.BringToFront()
+            gh.Dispose() : bm.Dispose() : f.Dispose() : stringFormat.Dispose() : f_Font.Dispose() : f_SolidBrush.Dispose() : f_shadowBrush.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox22.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -195,6 +197,7 @@ Partial Public Class Form1
                     '主要繪畫
                     e.Graphics.DrawString(TextBox11.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                 End Using
+                f_shadowBrush2.Dispose()
             End If
 
             ' ------------------------    重新製作圖片的大小.大小會自動配合文字長度.不然無論TEXT長短, 大小是固定圖片大小. 就算細圖片也空白一大片.
@@ -208,6 +211,7 @@ Partial Public Class Form1
             PictureBox23.Width = CInt(textSize.Width + 3)
             PictureBox23.Height = CInt(textSize.Height + 3)
             PictureBox23.BringToFront()
+            gh.Dispose() : bm.Dispose() : f.Dispose() : stringFormat.Dispose() : f_Font.Dispose() : f_SolidBrush.Dispose() : f_shadowBrush.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox23.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -355,6 +359,7 @@ Partial Public Class Form1
                         '主要繪畫
                         e.Graphics.DrawString(TextBox118.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                     End Using
+                    f_shadowBrush2.Dispose()
 
                 End If
 
@@ -369,6 +374,7 @@ Partial Public Class Form1
                 PictureBox24.Width = CInt(textSize.Width + 3)    '不會越來越寬
                 PictureBox24.Height = CInt(textSize.Height + 3)
                 PictureBox24.BringToFront()
+                gh.Dispose() : bm.Dispose() : f.Dispose() : stringFormat.Dispose() : f_Font.Dispose() : f_SolidBrush.Dispose() : f_shadowBrush.Dispose()
 
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox24.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -427,6 +433,7 @@ Partial Public Class Form1
                         '主要繪畫
                         e.Graphics.DrawString(TextBox15.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                     End Using
+                    f_shadowBrush2.Dispose()
 
                 End If
 
@@ -442,6 +449,7 @@ Partial Public Class Form1
                 PictureBox25.Width = CInt(textSize.Width + 10)    '不會越來越寬
                 PictureBox25.Height = CInt(textSize.Height + 3)
                 PictureBox25.BringToFront()
+                gh.Dispose() : bm.Dispose() : f.Dispose() : stringFormat.Dispose() : f_Font.Dispose() : f_SolidBrush.Dispose() : f_shadowBrush.Dispose()
 
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox25.Paint" & vbCrLf & "Error:" & ex.Message)
