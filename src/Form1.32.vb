@@ -128,6 +128,10 @@ Partial Public Class Form1
             ' TextBox15 is drawn at the same two positions as TextBox118, so the two strings
             ' overlap each other on PictureBox24.
             myGraphics.DrawString(TextBox15.Text, newFont, myBrush1, CType(myPositionX, Single), CType(myPositionY, Single))
+            myGraphics.Dispose()
+            myBrush2.Dispose()
+            myBrush1.Dispose()
+            newFont.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles Button56.MouseClick" & vbCrLf & "Error:" & ex.Message)
@@ -519,6 +523,7 @@ Partial Public Class Form1
             myGraphics.DrawString(TextBox118.Text, newFont, myBrush1, CType(myPositionX, Single), CType(myPositionY, Single))
             myGraphics.DrawString(TextBox15.Text, newFont, myBrush2, 0, 0)                                   'Form1のパネルでサイズ確認(記憶、保存)するまで必要
             myGraphics.DrawString(TextBox15.Text, newFont, myBrush1, CType(myPositionX, Single), CType(myPositionY, Single))
+            myGraphics.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles Button56.MouseClick" & vbCrLf & "Error:" & ex.Message)
