@@ -204,9 +204,10 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName_12 As String = Rig_TextBox1.Text
-                ' A size that is not a number throws here. The Catch reports it, and nothing
-                ' further is drawn or resized on this paint.
-                Dim FontSize_12 As Single = Convert.ToSingle(Rig_TextBox2.Text)
+                ' A size that is not a number ends this paint, and nothing
+                ' further is drawn or resized on it.
+                Dim FontSize_12 As Single
+                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
                     (System.Drawing.Color.FromName(Rig_TextBox3.Text))
@@ -249,7 +250,9 @@ Partial Public Class Form1
                                               xxx_x + ddd2, _
                                               xxx_y + ddd2)
                     End Using
+                    pencil2x.Dispose()
                 End If
+                fnt_.Dispose() : pencil_12.Dispose() : pencil2_12.Dispose()
 
                 ' The box is sized from the text measured in the regular style, without Style_, on
                 ' a scratch 580 x 580 bitmap. 580 is also the layout width, so longer text wraps
@@ -261,6 +264,7 @@ Partial Public Class Form1
                 Dim g23 As Graphics = Graphics.FromImage(bmp4_23)
                 g23.DrawString(TextBox114.Text, fnt4_23, Brushes.Black, 0, 0, sf_23)
                 Dim size4_23 As SizeF = g23.MeasureString(TextBox114.Text, fnt4_23, ee4_23, sf_23)
+                g23.Dispose() : bmp4_23.Dispose() : fnt4_23.Dispose() : sf_23.Dispose()
                 ' CInt rounds to the nearest whole number, so a measured 120.4 x 18.2 gives a box
                 ' of 123 x 21.
                 PictureBox26.Width = CInt(size4_23.Width + 3)
@@ -297,7 +301,8 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName_12 As String = Rig_TextBox1.Text
-                Dim FontSize_12 As Single = Convert.ToSingle(Rig_TextBox2.Text)
+                Dim FontSize_12 As Single
+                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
                     (System.Drawing.Color.FromName(Rig_TextBox3.Text))
@@ -344,7 +349,9 @@ Partial Public Class Form1
                                               xxx_x + ddd2, _
                                               xxx_y + ddd2)
                     End Using
+                    pencil2x.Dispose()
                 End If
+                fnt_.Dispose() : pencil_12.Dispose() : pencil2_12.Dispose()
 
                 ' Same sizing as in PictureBox26_Paint, but with 6 pixels of width padding instead
                 ' of 3.
@@ -355,6 +362,7 @@ Partial Public Class Form1
                 Dim g23 As Graphics = Graphics.FromImage(bmp4_23)
                 g23.DrawString(TextBox9.Text, fnt4_23, Brushes.Black, 0, 0, sf_23)
                 Dim size4_23 As SizeF = g23.MeasureString(TextBox9.Text, fnt4_23, ee4_23, sf_23)
+                g23.Dispose() : bmp4_23.Dispose() : fnt4_23.Dispose() : sf_23.Dispose()
                 PictureBox27.Width = CInt(size4_23.Width + 6)
                 PictureBox27.Height = CInt(size4_23.Height + 3)
                 PictureBox27.BringToFront()
@@ -384,6 +392,7 @@ Partial Public Class Form1
             Dim pencil_1 As New System.Drawing.SolidBrush _
                 (System.Drawing.Color.FromName("Red"))
             e.Graphics.DrawString("R", fnt_1, pencil_1, 0, 1)
+            fnt_1.Dispose() : pencil_1.Dispose()
             PictureBox51.BringToFront()
 
         Catch ex As Exception
