@@ -311,10 +311,10 @@ Partial Public Class Form1
 
                 '=========================================================================================================================================================
                 Dim fontFamily As String = Qth_TextBox1.Text
-                ' Text that is not a number makes Convert.ToSingle throw. The Catch below shows a
-                ' message box, and because this runs inside Paint it can come up again on each
-                ' repaint.
-                Dim emSize As Single = Convert.ToSingle(Qth_TextBox2.Text)
+                ' Text that is not a positive number skips this paint, so no message box comes up
+                ' again on each repaint.
+                Dim emSize As Single
+                If Not Single.TryParse(Qth_TextBox2.Text, emSize) OrElse emSize <= 0 Then Exit Sub
                 ' An unknown family name falls back to a default font instead of failing.
                 Dim Fontname As New Font(fontFamily, emSize, fs1)
 
@@ -380,6 +380,8 @@ Partial Public Class Form1
                 Dim gr As Graphics = Graphics.FromImage(img)
                 gr.DrawString(TextBox116.Text, fnt, Brushes.Black, 0, 0, sf)
                 Dim sz As SizeF = gr.MeasureString(TextBox116.Text, fnt, maxWidth, sf)
+                gr.Dispose() : img.Dispose() : sf.Dispose() : fnt.Dispose()
+                Fontname.Dispose() : black.Dispose() : greyColor.Dispose()
                 ' Assigning the Single sum to an Integer property rounds to nearest. Example: a
                 ' measured width of 120.4 gives a box 130 wide.
                 PictureBox28.Width = sz.Width + 10
@@ -490,6 +492,7 @@ Partial Public Class Form1
                 Dim gr As Graphics = Graphics.FromImage(img)
                 gr.DrawString(TextBox9.Text, fnt, Brushes.Black, 0, 0, sf)
                 Dim sz As SizeF = gr.MeasureString(TextBox9.Text, fnt, maxWidth, sf)
+                gr.Dispose() : img.Dispose() : sf.Dispose() : fnt.Dispose()
 
                 ' The side padding here is 6 px, while PictureBox28 uses 10 px.
                 PictureBox29.Width = sz.Width + 6
@@ -525,6 +528,7 @@ Partial Public Class Form1
             ' settings are.
             Dim fontcolor As New SolidBrush(Color.FromName("Red"))
             e.Graphics.DrawString("Q", Fontname, fontcolor, 0, 1)
+            Fontname.Dispose() : fontcolor.Dispose()
 
             PictureBox53.BringToFront()
         Catch ex As Exception
