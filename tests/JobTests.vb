@@ -28,6 +28,11 @@ Public Class JobTests
                        Assert.Equal("JA1TST", F1.MyT_TextBox1.Text)
                        Assert.False(F1.CheckBox6.Checked, "@jarl.com back on after a restart")
                        Assert.False(F1.CheckBox7.Checked, "JARL tiles back on after a restart")
+                       ' A value that does not convert is skipped, and the keys after it still load.
+                       File.WriteAllLines(ini, File.ReadAllLines(ini).Select(Function(l) If(l.StartsWith("Left="), "Left=abc", l)))
+                       F1.TextBox22.Text = ""
+                       Ui.Invoke(F1, "LOAD_ini_File")
+                       Assert.Equal("ja1tst@example.org", F1.TextBox22.Text)
                    Finally
                        File.WriteAllBytes(ini, iniOld) : File.WriteAllBytes(qslp, qslpOld)
                        F1.TextBox22.Text = mailOld : F1.TextBox1.Text = confOld : F1.Free_TextBox1.Text = freeOld
