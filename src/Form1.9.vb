@@ -11,9 +11,8 @@ Partial Public Class Form1
     ' PICTURE LOAD Pic set LOAD
     Private Sub QSLp_LOAD_A()
         ' Positions every card control from the Pic fields, shows the chosen card's five images,
-        ' then copies them beside the program under fixed 1010p names. PictureBox1 must already
-        ' hold an image, or this Dispose call on Nothing throws before anything else runs.
-        PictureBox1.Image.Dispose()
+        ' then copies them beside the program under fixed 1010p names. Each box's previous image
+        ' is disposed only after its new image is in place.
         LOAD_ini_File()
         QSLp_LOAD_ini()
         PictureBox2.Location = New Point(Pic48X, Pic48Y)
@@ -97,25 +96,25 @@ Partial Public Class Form1
             ' The title shows the card file name with its extension.
             Me.Text = ("0928-1010p                    QSLpFile =  " & pFile) ' 视窗档名
             '--------------------------------------------------------------- Screenload 
-            Dim fs_Qs As New FileStream(MyPath_exe + "\QSLp\" + sfname + "M.bmp", FileMode.Open)
-            PictureBox1.Image = Image.FromStream(fs_Qs)
-            fs_Qs.Close()
+            Using fs_Qs As New FileStream(MyPath_exe + "\QSLp\" + sfname + "M.bmp", FileMode.Open)
+                QSLp_SetPic(PictureBox1, fs_Qs)
+            End Using
             '--------------------------------------------------------------- Screenload 
-            Dim fs_Qs2 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "T.bmp", FileMode.Open)
-            PictureBox2.Image = Image.FromStream(fs_Qs2)
-            fs_Qs2.Close()
+            Using fs_Qs2 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "T.bmp", FileMode.Open)
+                QSLp_SetPic(PictureBox2, fs_Qs2)
+            End Using
             '--------------------------------------------------------------- Screenload 
-            Dim fs_Qs3 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "H.bmp", FileMode.Open)
-            PictureBox3.Image = Image.FromStream(fs_Qs3)
-            fs_Qs3.Close()
+            Using fs_Qs3 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "H.bmp", FileMode.Open)
+                QSLp_SetPic(PictureBox3, fs_Qs3)
+            End Using
             '--------------------------------------------------------------- Screenload 
-            Dim fs_Qs4 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "D40.bmp", FileMode.Open)
-            PictureBox40.Image = Image.FromStream(fs_Qs4)
-            fs_Qs4.Close()
+            Using fs_Qs4 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "D40.bmp", FileMode.Open)
+                QSLp_SetPic(PictureBox40, fs_Qs4)
+            End Using
             '--------------------------------------------------------------- Screenload 
-            Dim fs_Qs5 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "D42.bmp", FileMode.Open)
-            PictureBox42.Image = Image.FromStream(fs_Qs5)
-            fs_Qs5.Close()
+            Using fs_Qs5 As New FileStream(MyPath_exe + "\QSLp\" + sfname + "D42.bmp", FileMode.Open)
+                QSLp_SetPic(PictureBox42, fs_Qs5)
+            End Using
         Catch ex As Exception
             MessageBox.Show("QSL_LOAD_A   No1              Error !!           " & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -136,6 +135,14 @@ Partial Public Class Form1
         ' These run whether or not the loads and copies succeeded.
         QSLp_LOAD_ini_SET()
         QSLp_LOAD_FreeRigQthTXT_TxtColor()
+    End Sub
+
+    Private Shared Sub QSLp_SetPic(ByVal pb As PictureBox, ByVal fs As Stream)
+        Dim oldImg As Image = pb.Image
+        Using img As Image = Image.FromStream(fs)
+            pb.Image = New Bitmap(img)
+        End Using
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 #End Region
 End Class
