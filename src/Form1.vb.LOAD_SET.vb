@@ -189,12 +189,12 @@ Partial Public Class Form1
             ' separator.
             If Button14.Text = "K" Then TextBox4.Text = CStr(CDbl(FREQ_Num) * 1000) & " KHz"
             If Button14.Text = "m" Then
-                ' Here the MHz value is rounded to a whole number before dividing. For example,
-                ' 7.1 becomes 7, and 300 / 7 = 42.86 is shown as 43 m. CInt rounds halves to even.
-                ' A value under 0.5 rounds to 0, so the division gives infinity and CInt throws.
+                ' Here 300 is divided by the MHz value and the result is rounded to whole metres.
+                ' For example, 300 / 7.1 = 42.25 is shown as 42 m. CInt rounds halves to even.
+                ' A value of 0 makes the division give infinity, and CInt throws.
                 ' The empty Catch then leaves TextBox4 as it was.
-                Dim FREQ_Int As Integer = CInt(FREQ_Num)
-                Dim Wave_m As Integer = CInt(300 / FREQ_Int)
+                Dim FREQ_MHz As Double = CDbl(FREQ_Num)
+                Dim Wave_m As Integer = CInt(300 / FREQ_MHz)
                 TextBox4.Text = CStr(Wave_m) & " m"
             End If
             Thread.Sleep(THW_Get_CALL)
