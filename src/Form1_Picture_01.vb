@@ -213,11 +213,14 @@ Partial Public Class Form1
             Dim dResult As DialogResult = frmNewFont.ShowDialog()
             ' Cancel leaves every text box and picture as it was.
             If dResult = Windows.Forms.DialogResult.Cancel Then
+                f.Dispose()
+                frmNewFont.Dispose()
                 Return
             End If
 
             ' The text boxes are rewritten from the dialog's font so the next call starts from
             ' this choice.
+            f.Dispose()
             f = frmNewFont.Font
             ALL_TextBox1.Text = f.Name
             ALL_TextBox2.Text = f.Size.ToString
@@ -290,6 +293,7 @@ Partial Public Class Form1
             ' Convert.ToInt32 on a Decimal rounds half to even, so 2.5 gives 2 and 3.5 gives 4.
             Dim intX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
             Dim intY As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+            PictureBox10.Update()
             ' Drawing through CreateGraphics is not kept. It is gone the next time PictureBox10
             ' repaints, for example after Invalidate.
             Dim g As Graphics = PictureBox10.CreateGraphics()
@@ -339,6 +343,12 @@ Partial Public Class Form1
             g.DrawString(TextBox27.Text, f1, b, intX, intY)
             g.DrawString(TextBox26.Text, f1, bb, 0, 0)
             g.DrawString(TextBox26.Text, f1, b, intX, intY)
+            g.Dispose()
+            b.Dispose()
+            bb.Dispose()
+            f1.Dispose()
+            f.Dispose()
+            frmNewFont.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles Button27.MouseClick" & vbNewLine & "Error:" & ex.Message)
