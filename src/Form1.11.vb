@@ -98,94 +98,94 @@ Partial Public Class Form1
             ' Color.FromName returns a colour with all ARGB components 0 for an unknown name. A
             ' TextBox rejects a transparent back colour, so the catch shows the error and the
             ' remaining boxes keep their previous colours.
-            Conf_TextBox8.BackColor = System.Drawing.Color.FromName(Conf_TextBox8.Text)
+            Conf_TextBox8.BackColor = ColorFromText(Conf_TextBox8.Text)
 
             If My_TextBox8.Text = "" Then
                 My_TextBox8.Text = "Yellow"
             End If
-            My_TextBox8.BackColor = System.Drawing.Color.FromName(My_TextBox8.Text)
+            My_TextBox8.BackColor = ColorFromText(My_TextBox8.Text)
 
             If Ur_TextBox8.Text = "" Then
                 Ur_TextBox8.Text = "Yellow"
             End If
-            Ur_TextBox8.BackColor = System.Drawing.Color.FromName(Ur_TextBox8.Text)
+            Ur_TextBox8.BackColor = ColorFromText(Ur_TextBox8.Text)
 
             If ALL_TextBox8.Text = "" Then
                 ALL_TextBox8.Text = "Yellow"
             End If
-            ALL_TextBox8.BackColor = System.Drawing.Color.FromName(ALL_TextBox8.Text)
+            ALL_TextBox8.BackColor = ColorFromText(ALL_TextBox8.Text)
 
             If F1_TextBox8.Text = "" Then
                 F1_TextBox8.Text = "Yellow"
             End If
-            F1_TextBox8.BackColor = System.Drawing.Color.FromName(F1_TextBox8.Text)
+            F1_TextBox8.BackColor = ColorFromText(F1_TextBox8.Text)
 
             If F2_TextBox8.Text = "" Then
                 F2_TextBox8.Text = "Yellow"
             End If
-            F2_TextBox8.BackColor = System.Drawing.Color.FromName(F2_TextBox8.Text)
+            F2_TextBox8.BackColor = ColorFromText(F2_TextBox8.Text)
 
             If Rem_TextBox8.Text = "" Then
                 Rem_TextBox8.Text = "Yellow"
             End If
-            Rem_TextBox8.BackColor = System.Drawing.Color.FromName(Rem_TextBox8.Text)
+            Rem_TextBox8.BackColor = ColorFromText(Rem_TextBox8.Text)
 
             If Rig_TextBox8.Text = "" Then
                 Rig_TextBox8.Text = "Yellow"
             End If
-            Rig_TextBox8.BackColor = System.Drawing.Color.FromName(Rig_TextBox8.Text)
+            Rig_TextBox8.BackColor = ColorFromText(Rig_TextBox8.Text)
 
             If Qth_TextBox8.Text = "" Then
                 Qth_TextBox8.Text = "Yellow"
             End If
-            Qth_TextBox8.BackColor = System.Drawing.Color.FromName(Qth_TextBox8.Text)
+            Qth_TextBox8.BackColor = ColorFromText(Qth_TextBox8.Text)
 
 
             If Conf_TextBox3.Text = "" Then
                 Conf_TextBox3.Text = "Red"
             End If
-            Conf_TextBox3.BackColor = System.Drawing.Color.FromName(Conf_TextBox3.Text)
+            Conf_TextBox3.BackColor = ColorFromText(Conf_TextBox3.Text)
 
             If My_TextBox3.Text = "" Then
                 My_TextBox3.Text = "Red"
             End If
-            My_TextBox3.BackColor = System.Drawing.Color.FromName(My_TextBox3.Text)
+            My_TextBox3.BackColor = ColorFromText(My_TextBox3.Text)
 
             If Ur_TextBox3.Text = "" Then
                 Ur_TextBox3.Text = "Red"
             End If
-            Ur_TextBox3.BackColor = System.Drawing.Color.FromName(Ur_TextBox3.Text)
+            Ur_TextBox3.BackColor = ColorFromText(Ur_TextBox3.Text)
 
             If ALL_TextBox3.Text = "" Then
                 ALL_TextBox3.Text = "Red"
             End If
-            ALL_TextBox3.BackColor = System.Drawing.Color.FromName(ALL_TextBox3.Text)
+            ALL_TextBox3.BackColor = ColorFromText(ALL_TextBox3.Text)
 
             If F1_TextBox3.Text = "" Then
                 F1_TextBox3.Text = "Red"
             End If
-            F1_TextBox3.BackColor = System.Drawing.Color.FromName(F1_TextBox3.Text)
+            F1_TextBox3.BackColor = ColorFromText(F1_TextBox3.Text)
 
             If F2_TextBox3.Text = "" Then
                 F2_TextBox3.Text = "Red"
             End If
-            F2_TextBox3.BackColor = System.Drawing.Color.FromName(F2_TextBox3.Text)
+            F2_TextBox3.BackColor = ColorFromText(F2_TextBox3.Text)
 
             ' Unlike the other "3" boxes, Rem, Rig and Qth default to Yellow, not Red.
             If Rem_TextBox3.Text = "" Then
                 Rem_TextBox3.Text = "Yellow"
             End If
-            Rem_TextBox3.BackColor = System.Drawing.Color.FromName(Rem_TextBox3.Text)
+            Rem_TextBox3.BackColor = ColorFromText(Rem_TextBox3.Text)
 
             If Rig_TextBox3.Text = "" Then
                 Rig_TextBox3.Text = "Yellow"
             End If
-            Rig_TextBox3.BackColor = System.Drawing.Color.FromName(Rig_TextBox3.Text)
+            Rig_TextBox3.BackColor = ColorFromText(Rig_TextBox3.Text)
 
             If Qth_TextBox3.Text = "" Then
                 Qth_TextBox3.Text = "Yellow"
             End If
-            Qth_TextBox3.BackColor = System.Drawing.Color.FromName(Qth_TextBox3.Text)
+            Qth_TextBox3.BackColor = ColorFromText(Qth_TextBox3.Text)
 
         Catch ex As Exception
             MessageBox.Show(" Error !!   QSLp_LOAD_FreeRigQthTXT_TxtColor()      " & vbCrLf & "Error:" & ex.Message)

@@ -95,7 +95,7 @@ Partial Public Class Form1
             ' Color.FromName returns a colour with alpha 0 for a name it does not recognise. A
             ' misspelled colour name therefore draws invisibly instead of raising an error. The
             ' same applies to every colour box read below.
-            Dim TextWaku As New SolidBrush(Color.FromName(TextBox210.Text))
+            Dim TextWaku As New SolidBrush(ColorFromText(TextBox210.Text))
             ' Convert.ToInt32 on a Decimal rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
             ' A NumericUpDown with no decimal places yields whole numbers anyway.
             Dim Pen_tei_Type As Integer = Convert.ToInt32(NumericUpDown1.Value)
@@ -164,7 +164,7 @@ Partial Public Class Form1
         If P2_CheckBox1.Checked Then
             Pic2X = PictureBox2.Location.X
             Pic2Y = PictureBox2.Location.Y
-            Dim TextWaku As New SolidBrush(Color.FromName(TextBox211.Text))
+            Dim TextWaku As New SolidBrush(ColorFromText(TextBox211.Text))
             Dim Pen_tei_Type As Integer = Convert.ToInt32(P2_NumericUpDown1.Value)
             Dim Waku As New Pen(TextWaku, Pen_tei_Type)
             g.DrawRectangle(Waku, Pic2X, Pic2Y, PictureBox2.Width, PictureBox2.Height)
@@ -174,7 +174,7 @@ Partial Public Class Form1
         If P3_CheckBox1.Checked Then
             Pic3X = PictureBox3.Location.X
             Pic3Y = PictureBox3.Location.Y
-            Dim TextWaku As New SolidBrush(Color.FromName(TextBox212.Text))
+            Dim TextWaku As New SolidBrush(ColorFromText(TextBox212.Text))
             Dim Pen_tei_Type As Integer = Convert.ToInt32(P3_NumericUpDown1.Value)
             Dim Waku As New Pen(TextWaku, Pen_tei_Type)
             g.DrawRectangle(Waku, Pic3X, Pic3Y, PictureBox3.Width, PictureBox3.Height)
@@ -245,8 +245,8 @@ Partial Public Class Form1
                 ' is not installed is replaced by a default face rather than rejected, so a
                 ' misspelled name prints in another font with no error.
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Conf_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Conf_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Conf_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Conf_TextBox8.Text))
                 Pic4X = PictureBox4.Location.X
                 Pic4Y = PictureBox4.Location.Y
                 ' There are two text effects, chosen by the second checkbox. When it is unchecked,
@@ -271,7 +271,7 @@ Partial Public Class Form1
                     ' In outline mode the halo colour comes from the ninth box. The eighth box is
                     ' used only as the drop-shadow colour, so changing it has no visible effect
                     ' while the outline is on.
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Conf_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Conf_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Conf_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Conf_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -319,8 +319,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(My_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(My_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(My_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(My_TextBox8.Text))
             Pic5X = PictureBox5.Location.X
             Pic5Y = PictureBox5.Location.Y
             If Not My_CheckBox2.Checked Then
@@ -339,7 +339,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(My_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(My_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(My_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(My_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -389,8 +389,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Ur_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Ur_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Ur_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Ur_TextBox8.Text))
                 Pic6X = PictureBox6.Location.X
                 Pic6Y = PictureBox6.Location.Y
                 If Not Ur_CheckBox2.Checked Then
@@ -409,7 +409,7 @@ Partial Public Class Form1
                 Else
                     Dim MojiX_Kage As Integer = 2 '影の横
                     Dim MojiY_Kage As Integer = 2 '影の縦
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Ur_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Ur_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Ur_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Ur_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -461,8 +461,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic10X = PictureBox10.Location.X
             Pic10Y = PictureBox10.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -474,7 +474,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -513,8 +513,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic11X = PictureBox11.Location.X
             Pic11Y = PictureBox11.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -526,7 +526,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -564,8 +564,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic12X = PictureBox12.Location.X
             Pic12Y = PictureBox12.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -577,7 +577,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -615,8 +615,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic13X = PictureBox13.Location.X
             Pic13Y = PictureBox13.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -628,7 +628,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -666,8 +666,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic14X = PictureBox14.Location.X
             Pic14Y = PictureBox14.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -679,7 +679,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -717,8 +717,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic15X = PictureBox15.Location.X
             Pic15Y = PictureBox15.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -730,7 +730,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -769,8 +769,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic16X = PictureBox16.Location.X
             Pic16Y = PictureBox16.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -782,7 +782,7 @@ Partial Public Class Form1
             Else
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -820,8 +820,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic17X = PictureBox17.Location.X
             Pic17Y = PictureBox17.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -834,7 +834,7 @@ Partial Public Class Form1
                 Dim MojiX_Kage As Integer = 2 '影の横
                 Dim MojiY_Kage As Integer = 2 '影の縦
 
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -873,8 +873,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic20X = PictureBox20.Location.X
             Pic20Y = PictureBox20.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -884,7 +884,7 @@ Partial Public Class Form1
                 g.DrawString(TextBox110.Text, FontA, TextSikisakiKage, Pic20X, Pic20Y)
                 g.DrawString(TextBox110.Text, FontA, TextSikisaki, Pic20X + MojiX, Pic20Y + MojiY)
             Else
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -922,8 +922,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic21X = PictureBox21.Location.X
             Pic21Y = PictureBox21.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -933,7 +933,7 @@ Partial Public Class Form1
                 g.DrawString(TextBox4.Text, FontA, TextSikisakiKage, Pic21X, Pic21Y)
                 g.DrawString(TextBox4.Text, FontA, TextSikisaki, Pic21X + MojiX, Pic21Y + MojiY)
             Else
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -971,8 +971,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic22X = PictureBox22.Location.X
             Pic22Y = PictureBox22.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -982,7 +982,7 @@ Partial Public Class Form1
                 g.DrawString(TextBox112.Text, FontA, TextSikisakiKage, Pic22X, Pic22Y)
                 g.DrawString(TextBox112.Text, FontA, TextSikisaki, Pic22X + MojiX, Pic22Y + MojiY)
             Else
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1020,8 +1020,8 @@ Partial Public Class Form1
                 Font = Font And Not FontStyle.Underline
             End If
             Dim FontA As New Font(FontName, FontSize, Font)
-            Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Pic23X = PictureBox23.Location.X
             Pic23Y = PictureBox23.Location.Y
             If Not ALL_CheckBox2.Checked Then
@@ -1031,7 +1031,7 @@ Partial Public Class Form1
                 g.DrawString(TextBox11.Text, FontA, TextSikisakiKage, Pic23X, Pic23Y)
                 g.DrawString(TextBox11.Text, FontA, TextSikisaki, Pic23X + MojiX, Pic23Y + MojiY)
             Else
-                Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1072,8 +1072,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
                 Pic24X = PictureBox24.Location.X
                 Pic24Y = PictureBox24.Location.Y
                 If Not Rem_CheckBox2.Checked Then
@@ -1083,7 +1083,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox118.Text, FontA, TextSikisakiKage, Pic24X, Pic24Y)
                     g.DrawString(TextBox118.Text, FontA, TextSikisaki, Pic24X + MojiX, Pic24Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Rem_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Rem_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1122,8 +1122,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
                 Pic25X = PictureBox25.Location.X
                 Pic25Y = PictureBox25.Location.Y
                 If Not Rem_CheckBox2.Checked Then
@@ -1133,7 +1133,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox15.Text, FontA, TextSikisakiKage, Pic25X, Pic25Y)
                     g.DrawString(TextBox15.Text, FontA, TextSikisaki, Pic25X + MojiX, Pic25Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Rem_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Rem_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1173,8 +1173,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Rig_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Rig_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Rig_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Rig_TextBox8.Text))
                 Pic26X = PictureBox26.Location.X
                 Pic26Y = PictureBox26.Location.Y
                 If Not Rig_CheckBox2.Checked Then
@@ -1184,7 +1184,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox114.Text, FontA, TextSikisakiKage, Pic26X, Pic26Y)
                     g.DrawString(TextBox114.Text, FontA, TextSikisaki, Pic26X + MojiX, Pic26Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Rig_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Rig_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Rig_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Rig_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1222,8 +1222,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Rig_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Rig_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Rig_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Rig_TextBox8.Text))
                 Pic27X = PictureBox27.Location.X
                 Pic27Y = PictureBox27.Location.Y
                 If Not Rig_CheckBox2.Checked Then
@@ -1262,7 +1262,7 @@ Partial Public Class Form1
                     End If
 
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Rig_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Rig_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Rig_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Rig_NumericUpDown4.Value)
                     Dim TabIndex27 As Integer
@@ -1340,8 +1340,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
                 Pic28X = PictureBox28.Location.X
                 Pic28Y = PictureBox28.Location.Y
                 If Not Qth_CheckBox2.Checked Then
@@ -1351,7 +1351,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox116.Text, FontA, TextSikisakiKage, Pic28X, Pic28Y)
                     g.DrawString(TextBox116.Text, FontA, TextSikisaki, Pic28X + MojiX, Pic28Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1389,8 +1389,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
                 Pic29X = PictureBox29.Location.X
                 Pic29Y = PictureBox29.Location.Y
                 If Not Qth_CheckBox2.Checked Then
@@ -1419,7 +1419,7 @@ Partial Public Class Form1
                         g.DrawString(TextBox57.Text, FontA, TextSikisaki, Pic29X + MojiX, Pic29Y + MojiY)
                     End If
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
                     Dim TabIndex29 As Integer
@@ -1484,8 +1484,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
                 Pic33X = PictureBox33.Location.X
                 Pic33Y = PictureBox33.Location.Y
                 If Not Qth_CheckBox2.Checked Then
@@ -1495,7 +1495,7 @@ Partial Public Class Form1
                     g.DrawString(HQ1_TextBox1.Text, FontA, TextSikisakiKage, Pic33X, Pic33Y)
                     g.DrawString(HQ1_TextBox1.Text, FontA, TextSikisaki, Pic33X + MojiX, Pic33Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1535,8 +1535,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
                 Pic36X = PictureBox36.Location.X
                 Pic36Y = PictureBox36.Location.Y
                 If Not Qth_CheckBox2.Checked Then
@@ -1546,7 +1546,7 @@ Partial Public Class Form1
                     g.DrawString(HQ2_TextBox1.Text, FontA, TextSikisakiKage, Pic36X, Pic36Y)
                     g.DrawString(HQ2_TextBox1.Text, FontA, TextSikisaki, Pic36X + MojiX, Pic36Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1586,8 +1586,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Pic30X = PictureBox30.Location.X
                 Pic30Y = PictureBox30.Location.Y
                 If Not ALL_CheckBox2.Checked Then
@@ -1597,7 +1597,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox122.Text, FontA, TextSikisakiKage, Pic30X, Pic30Y)
                     g.DrawString(TextBox122.Text, FontA, TextSikisaki, Pic30X + MojiX, Pic30Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1635,8 +1635,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Pic31X = PictureBox31.Location.X
                 Pic31Y = PictureBox31.Location.Y
                 If Not ALL_CheckBox2.Checked Then
@@ -1646,7 +1646,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox123.Text, FontA, TextSikisakiKage, Pic31X, Pic31Y)
                     g.DrawString(TextBox123.Text, FontA, TextSikisaki, Pic31X + MojiX, Pic31Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1687,8 +1687,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Pic34X = PictureBox34.Location.X
                 Pic34Y = PictureBox34.Location.Y
                 If Not ALL_CheckBox2.Checked Then
@@ -1698,7 +1698,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox33.Text, FontA, TextSikisakiKage, Pic34X, Pic34Y)
                     g.DrawString(TextBox33.Text, FontA, TextSikisaki, Pic34X + MojiX, Pic34Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1736,8 +1736,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Pic35X = PictureBox35.Location.X
                 Pic35Y = PictureBox35.Location.Y
                 If Not ALL_CheckBox2.Checked Then
@@ -1747,7 +1747,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox26.Text, FontA, TextSikisakiKage, Pic35X, Pic35Y)
                     g.DrawString(TextBox26.Text, FontA, TextSikisaki, Pic35X + MojiX, Pic35Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1787,8 +1787,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Pic37X = PictureBox37.Location.X
                 Pic37Y = PictureBox37.Location.Y
                 If Not ALL_CheckBox2.Checked Then
@@ -1798,7 +1798,7 @@ Partial Public Class Form1
                     g.DrawString("GL: " + TextBox27.Text, FontA, TextSikisakiKage, Pic37X, Pic37Y)
                     g.DrawString("GL: " + TextBox27.Text, FontA, TextSikisaki, Pic37X + MojiX, Pic37Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1838,8 +1838,8 @@ Partial Public Class Form1
                     Font = Font And Not FontStyle.Underline
                 End If
                 Dim FontA As New Font(FontName, FontSize, Font)
-                Dim TextSikisaki As New SolidBrush(Color.FromName(F1_TextBox3.Text))
-                Dim TextSikisakiKage As New SolidBrush(Color.FromName(F1_TextBox8.Text))
+                Dim TextSikisaki As New SolidBrush(ColorFromText(F1_TextBox3.Text))
+                Dim TextSikisakiKage As New SolidBrush(ColorFromText(F1_TextBox8.Text))
                 Pic38X = PictureBox38.Location.X
                 Pic38Y = PictureBox38.Location.Y
                 If Not F1_CheckBox2.Checked Then
@@ -1849,7 +1849,7 @@ Partial Public Class Form1
                     g.DrawString(Free_TextBox1.Text, FontA, TextSikisakiKage, Pic38X, Pic38Y)
                     g.DrawString(Free_TextBox1.Text, FontA, TextSikisaki, Pic38X + MojiX, Pic38Y + MojiY)
                 Else
-                    Dim TextSikisakiKage_Src As New SolidBrush(Color.FromName(F1_TextBox9.Text))
+                    Dim TextSikisakiKage_Src As New SolidBrush(ColorFromText(F1_TextBox9.Text))
                     Dim MojiX As Integer = Convert.ToInt32(F1_NumericUpDown3.Value)
                     Dim MojiY As Integer = Convert.ToInt32(F1_NumericUpDown4.Value)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -1956,7 +1956,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_A" Then
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 ' CInt rounds halves to even, so "2.5" gives 2 and "3.5" gives 4. Empty or
                 ' non-numeric text throws InvalidCastException; the Catch below reports it and
                 ' only the grid is skipped.
@@ -1982,7 +1982,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_B" Then
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 Dim Pen_tei_Type As Integer = CInt(TextBox162.Text)
                 Dim WakuA As New Pen(BrushWaku_A, Pen_tei_Type)
                 ' Type_B is a 200 px line at the top, then a 500 x 60 box starting THW_QSL below
@@ -2005,7 +2005,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_C" Then
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 Dim Pen_tei_Type As Integer = CInt(TextBox162.Text)
                 Dim WakuA As New Pen(BrushWaku_A, Pen_tei_Type)
                 ' Type_C is a 200 x 190 box cut into rows at +40, +70, +THW_Get_CALL, +130 and
@@ -2026,7 +2026,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_D" Then
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 Dim Pen_tei_Type As Integer = CInt(TextBox162.Text)
                 Dim WakuA As New Pen(BrushWaku_A, Pen_tei_Type)
                 g.DrawRectangle(WakuA, Pic47X, Pic47Y + 0, 200, 190)
@@ -2049,7 +2049,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_E" Then
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 Dim Pen_tei_Type As Integer = CInt(TextBox162.Text)
                 Dim WakuA As New Pen(BrushWaku_A, Pen_tei_Type)
                 ' Type_E draws no box, only underlines: a 200 px top line, then pairs of short
@@ -2077,7 +2077,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X
                 Pic47Y = PictureBox47.Location.Y
 
-                Dim BrushWaku_A As New SolidBrush(Color.FromName(TextBox213.Text))
+                Dim BrushWaku_A As New SolidBrush(ColorFromText(TextBox213.Text))
                 Dim Pen_tei_Type As Integer = CInt(TextBox162.Text)
                 Dim WakuF As New Pen(BrushWaku_A, Pen_tei_Type)
                 ' Type_F draws ellipses instead of lines: one 200 x 40 ellipse at the top, then

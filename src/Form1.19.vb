@@ -19,7 +19,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_A" Then
                 ' Color.FromName does not throw on an unknown name. It gives a zero-alpha color,
                 ' so the outline is invisible rather than reported as an error.
-                Dim brs1 As New SolidBrush(Color.FromName(A47C))
+                Dim brs1 As New SolidBrush(ColorFromText(A47C))
                 Dim wk1 As Integer = A47F
                 Dim p1 As New Pen(brs1, wk1)
                 ' All lines are offsets from the anchor A47X, A47Y. Moving the anchor moves the
@@ -38,7 +38,7 @@ Partial Public Class Form1
         End Try
         Try
             If ComboBox3.Text = "Type_B" Then
-                Dim brs2 As New SolidBrush(Color.FromName(B47C))
+                Dim brs2 As New SolidBrush(ColorFromText(B47C))
                 Dim wk2 As Integer = B47F
                 Dim p2 As New Pen(brs2, wk2)
                 e.Graphics.DrawLine(p2, B47X, B47Y, B47X + 200, B47Y)
@@ -55,7 +55,7 @@ Partial Public Class Form1
         End Try
         Try
             If ComboBox3.Text = "Type_C" Then
-                Dim brs3 As New SolidBrush(Color.FromName(C47C))
+                Dim brs3 As New SolidBrush(ColorFromText(C47C))
                 Dim wk3 As Integer = C47F
                 Dim p3 As New Pen(brs3, wk3)
                 e.Graphics.DrawRectangle(p3, C47X, C47Y + 0, 200, 190)
@@ -71,7 +71,7 @@ Partial Public Class Form1
         End Try
         Try
             If ComboBox3.Text = "Type_D" Then
-                Dim brs4 As New SolidBrush(Color.FromName(D47C))
+                Dim brs4 As New SolidBrush(ColorFromText(D47C))
                 Dim wk4 As Integer = D47F
                 Dim p4 As New Pen(brs4, wk4)
                 e.Graphics.DrawRectangle(p4, D47X, D47Y + 0, 200, 190)
@@ -88,7 +88,7 @@ Partial Public Class Form1
         End Try
         Try
             If ComboBox3.Text = "Type_E" Then
-                Dim brs5 As New SolidBrush(Color.FromName(E47C))
+                Dim brs5 As New SolidBrush(ColorFromText(E47C))
                 Dim wk5 As Integer = E47F
                 Dim p5 As New Pen(brs5, wk5)
                 e.Graphics.DrawLine(p5, E47X, E47Y, E47X + 200, E47Y)
@@ -110,7 +110,7 @@ Partial Public Class Form1
         End Try
         Try
             If ComboBox3.Text = "Type_F" Then
-                Dim brs6 As New SolidBrush(Color.FromName(F47C))
+                Dim brs6 As New SolidBrush(ColorFromText(F47C))
                 Dim wk6 As Integer = F47F
                 Dim p6 As New Pen(brs6, wk6)
                 e.Graphics.DrawEllipse(p6, F47X + 0, F47Y + 0, 200, 40)
@@ -133,7 +133,7 @@ Partial Public Class Form1
             If CheckBox18.Checked = True Then
                 Pic1X = 0
                 Pic1Y = 0
-                Dim brs6 As New SolidBrush(Color.FromName(TextBox210.Text))
+                Dim brs6 As New SolidBrush(ColorFromText(TextBox210.Text))
                 Dim wk6 As Integer = Convert.ToInt32(NumericUpDown1.Value)
 
                 Dim p6 As New Pen(brs6, wk6)
@@ -170,7 +170,7 @@ Partial Public Class Form1
                 ' only while both share PictureBox1's coordinate space.
                 Pic2X = PictureBox2.Location.X
                 Pic2Y = PictureBox2.Location.Y
-                Dim brs7 As New SolidBrush(Color.FromName(TextBox211.Text))
+                Dim brs7 As New SolidBrush(ColorFromText(TextBox211.Text))
                 Dim wk7 As Integer = Convert.ToInt32(P2_NumericUpDown1.Value)
 
                 Dim p7 As New Pen(brs7, wk7)
@@ -192,7 +192,7 @@ Partial Public Class Form1
             If P3_CheckBox1.Checked = True Then
                 Pic3X = PictureBox3.Location.X
                 Pic3Y = PictureBox3.Location.Y
-                Dim brs8 As New SolidBrush(Color.FromName(TextBox212.Text))
+                Dim brs8 As New SolidBrush(ColorFromText(TextBox212.Text))
                 Dim wk8 As Integer = Convert.ToInt32(P3_NumericUpDown1.Value)
 
                 Dim p8 As New Pen(brs8, wk8)

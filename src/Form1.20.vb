@@ -57,7 +57,7 @@ Partial Public Class Form1
                 ' Color.FromName does not throw for a name it does not know. It returns a fully
                 ' transparent color, so a mistyped color name makes the frame invisible instead of
                 ' raising an error.
-                Dim kaz1 As New SolidBrush(Color.FromName(TextBox211.Text))         '数字QSO waku　色
+                Dim kaz1 As New SolidBrush(ColorFromText(TextBox211.Text))         '数字QSO waku　色
                 ' NumericUpDown.Value is a Decimal, and Convert.ToInt32 rounds halves to even, so
                 ' 2.5 becomes 2 and 3.5 becomes 4.
                 Dim aaq1 As Integer = Convert.ToInt32(P2_NumericUpDown1.Value)         '数字QSO waku 太さ
@@ -107,7 +107,7 @@ Partial Public Class Form1
                 ' Picture 3 is drawn after picture 2, so where the two overlap, picture 3 and its
                 ' frame are on top.
                 g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, PictureBox3.Width * 1.8600F, PictureBox3.Height * 1.8600F)   'Pic 203
-                Dim kaz2 As New SolidBrush(Color.FromName(TextBox212.Text))         '数字Popsect waku　色
+                Dim kaz2 As New SolidBrush(ColorFromText(TextBox212.Text))         '数字Popsect waku　色
                 Dim aaq2 As Integer = Convert.ToInt32(P3_NumericUpDown1.Value)         '数字Popsect waku 太さ
                 Dim pen2 As New Pen(kaz2, aaq2)
                 If aaq2 = 0 Then                                        ' 0 = "無し" , 1 = "細線" , 2 = "中線" , 3 = "太線" , 4 = "太細線" , 5 = "太太線"
@@ -147,7 +147,7 @@ Partial Public Class Form1
             ' picture 1, not the picture itself.
             Pic1X = PictureBox1.Location.X * 1.8600
             Pic1Y = PictureBox1.Location.Y * 1.8600
-            Dim kaz1 As New SolidBrush(Color.FromName(TextBox210.Text))         '文字QSO waku　色
+            Dim kaz1 As New SolidBrush(ColorFromText(TextBox210.Text))         '文字QSO waku　色
             ' The width setting both picks the rectangle below and sets the pen width. Each branch
             ' uses a pen as wide as its own number.
             Dim aaq1 As Integer = Convert.ToInt32(NumericUpDown1.Value)         '文字QSO waku 太さ
@@ -289,10 +289,10 @@ Partial Public Class Form1
 
                 ' As with frame colors, an unknown color name gives a transparent brush and the
                 ' text does not show.
-                Dim kaz6 As New SolidBrush(Color.FromName(Conf_TextBox3.Text))           '文字色
+                Dim kaz6 As New SolidBrush(ColorFromText(Conf_TextBox3.Text))           '文字色
                 ' The "(3)" brush is the shadow color. It is drawn under the main text in the
                 ' shadow path below.
-                Dim kaz6_3 As New SolidBrush(Color.FromName(Conf_TextBox8.Text))         '文字色  (3)
+                Dim kaz6_3 As New SolidBrush(ColorFromText(Conf_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic4X = PictureBox4.Location.X * 1.8600
@@ -320,7 +320,7 @@ Partial Public Class Form1
                     Dim z2 As Integer = 0                                             '文字タテヨコ　高さ
                     ' The outline color comes from its own box, separate from both the text color
                     ' and the shadow color.
-                    Dim kaz6_k As New SolidBrush(Color.FromName(Conf_TextBox9.Text))   '文字タテヨコ色
+                    Dim kaz6_k As New SolidBrush(ColorFromText(Conf_TextBox9.Text))   '文字タテヨコ色
                     Dim qq1 As Integer = Convert.ToDouble(Conf_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qq2 As Integer = Convert.ToDouble(Conf_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -385,8 +385,8 @@ Partial Public Class Form1
             End If
             Dim My_f7 As New Font(My, Mn, My_z)
 
-            Dim My_kaz7 As New SolidBrush(Color.FromName(My_TextBox3.Text))             '文字色
-            Dim My_kaz7_3 As New SolidBrush(Color.FromName(My_TextBox8.Text))           '文字色  (3)
+            Dim My_kaz7 As New SolidBrush(ColorFromText(My_TextBox3.Text))             '文字色
+            Dim My_kaz7_3 As New SolidBrush(ColorFromText(My_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic5X = PictureBox5.Location.X * 1.8600
@@ -414,7 +414,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim Mz1 As Integer = 2                                             '文字タテヨコ　幅
                 Dim Mz2 As Integer = 2                                             '文字タテヨコ　高さ
-                Dim My_kaz7_k As New SolidBrush(Color.FromName(My_TextBox9.Text))   '文字タテヨコ色
+                Dim My_kaz7_k As New SolidBrush(ColorFromText(My_TextBox9.Text))   '文字タテヨコ色
                 ' The outline square uses the first offset for both axes, so the outline spreads
                 ' the same distance across and down.
                 Dim Mqq1 As Integer = Convert.ToDouble(My_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
@@ -475,8 +475,8 @@ Partial Public Class Form1
                 End If
                 Dim fr As New Font(Ur, nr, z_r)
 
-                Dim kazr6 As New SolidBrush(Color.FromName(Ur_TextBox3.Text))           '文字色
-                Dim kazr6_3 As New SolidBrush(Color.FromName(Ur_TextBox8.Text))         '文字色  (3)
+                Dim kazr6 As New SolidBrush(ColorFromText(Ur_TextBox3.Text))           '文字色
+                Dim kazr6_3 As New SolidBrush(ColorFromText(Ur_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic6X = PictureBox6.Location.X * 1.8600
@@ -501,7 +501,7 @@ Partial Public Class Form1
                     '文字タテヨコ
                     Dim z1r As Integer = 2                                             '文字タテヨコ　幅
                     Dim z2r As Integer = 2                                             '文字タテヨコ　高さ
-                    Dim kazr6_k As New SolidBrush(Color.FromName(Ur_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazr6_k As New SolidBrush(ColorFromText(Ur_TextBox9.Text))   '文字タテヨコ色
                     Dim qqr1 As Integer = Convert.ToDouble(Ur_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqr2 As Integer = Convert.ToDouble(Ur_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -562,8 +562,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f As New Font(ALL, ALLn, ALLz)
 
-            Dim kazALL As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic10X = PictureBox10.Location.X * 1.8600
@@ -586,7 +586,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1 As Integer = 2                                                   '文字タテヨコ　幅
                 Dim ALLz2 As Integer = 2                                                   '文字タテヨコ　高さ
-                Dim kazALL_k As New SolidBrush(Color.FromName(ALL_TextBox9.Text))          '文字タテヨコ色
+                Dim kazALL_k As New SolidBrush(ColorFromText(ALL_TextBox9.Text))          '文字タテヨコ色
                 Dim QQALL As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600    'シャドウー調整　X
                 Dim QQALL2 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600   'シャドウー調整　Y
 
@@ -633,8 +633,8 @@ Partial Public Class Form1
             End If
             Dim ALL_fQ As New Font(ALL_Q, ALLn_Q, ALLz_Q)
 
-            Dim kazALL_Q As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_Q As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_Q As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_Q As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic11X = PictureBox11.Location.X * 1.8600
@@ -655,7 +655,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_Q As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_Q As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_Q As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_Q As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_Q As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_Q As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -701,8 +701,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_J As New Font(ALL_J, ALLn_J, ALLz_J)
 
-            Dim kazALL_J As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_J As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_J As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_J As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic12X = PictureBox12.Location.X * 1.8600
@@ -722,7 +722,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_J As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_J As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_J As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_J As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_J As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_J As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -768,8 +768,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_S As New Font(ALL_S, ALLn_S, ALLz_S)
 
-            Dim kazALL_S As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_S As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_S As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_S As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic13X = PictureBox13.Location.X * 1.8600
@@ -789,7 +789,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_S As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_S As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_S As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_S As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_S As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_S As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -835,8 +835,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P14 As New Font(ALL_P14, ALLn_P14, ALLz_P14)
 
-            Dim kazALL_P14 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P14 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P14 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P14 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic14X = PictureBox14.Location.X * 1.8600
@@ -856,7 +856,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_P14 As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_P14 As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_P14 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P14 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P14 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P14 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -902,8 +902,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P15 As New Font(ALL_P15, ALLn_P15, ALLz_P15)
 
-            Dim kazALL_P15 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P15 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P15 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P15 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic15X = PictureBox15.Location.X * 1.8600
@@ -923,7 +923,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_P15 As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_P15 As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_P15 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P15 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P15 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P15 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -969,8 +969,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P16 As New Font(ALL_P16, ALLn_P16, ALLz_P16)
 
-            Dim kazALL_P16 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P16 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P16 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P16 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic16X = PictureBox16.Location.X * 1.8600
@@ -990,7 +990,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_P16 As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_P16 As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_P16 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P16 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P16 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P16 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1036,8 +1036,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P17 As New Font(ALL_P17, ALLn_P17, ALLz_P17)
 
-            Dim kazALL_P17 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P17 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P17 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P17 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic17X = PictureBox17.Location.X * 1.8600
@@ -1057,7 +1057,7 @@ Partial Public Class Form1
                 '文字タテヨコ
                 Dim ALLz1_P17 As Integer = 2                                             '文字タテヨコ　幅
                 Dim ALLz2_P17 As Integer = 2                                             '文字タテヨコ　高さ
-                Dim kazALL_k_P17 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P17 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P17 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P17 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1103,8 +1103,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P20 As New Font(ALL_P20, ALLn_P20, ALLz_P20)
 
-            Dim kazALL_P20 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P20 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P20 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P20 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic20X = PictureBox20.Location.X * 1.8600
@@ -1122,7 +1122,7 @@ Partial Public Class Form1
 
             Else
                 '文字タテヨコ
-                Dim kazALL_k_P20 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P20 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P20 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P20 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1168,8 +1168,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P21 As New Font(ALL_P21, ALLn_P21, ALLz_P21)
 
-            Dim kazALL_P21 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P21 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P21 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P21 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic21X = PictureBox21.Location.X * 1.8600
@@ -1187,7 +1187,7 @@ Partial Public Class Form1
 
             Else
                 '文字タテヨコ
-                Dim kazALL_k_P21 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P21 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P21 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P21 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1233,8 +1233,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P22 As New Font(ALL_P22, ALLn_P22, ALLz_P22)
 
-            Dim kazALL_P22 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P22 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P22 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P22 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic22X = PictureBox22.Location.X * 1.8600
@@ -1252,7 +1252,7 @@ Partial Public Class Form1
 
             Else
                 '文字タテヨコ
-                Dim kazALL_k_P22 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P22 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P22 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P22 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1298,8 +1298,8 @@ Partial Public Class Form1
             End If
             Dim ALL_f_P23 As New Font(ALL_P23, ALLn_P23, ALLz_P23)
 
-            Dim kazALL_P23 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-            Dim kazALL_3_P23 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+            Dim kazALL_P23 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+            Dim kazALL_3_P23 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
             ' ------
             Pic23X = PictureBox23.Location.X * 1.8600
@@ -1317,7 +1317,7 @@ Partial Public Class Form1
 
             Else
                 '文字タテヨコ
-                Dim kazALL_k_P23 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                Dim kazALL_k_P23 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                 Dim QQALL_P23 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                 Dim QQALL2_P23 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1372,8 +1372,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Rem_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Rem_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Rem_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Rem_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic24X = PictureBox24.Location.X * 1.8600
@@ -1390,7 +1390,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Rem_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Rem_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Rem_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Rem_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1447,8 +1447,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Rem_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Rem_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Rem_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Rem_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic25X = PictureBox25.Location.X * 1.8600
@@ -1464,7 +1464,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Rem_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Rem_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Rem_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Rem_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1521,8 +1521,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Rig_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Rig_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Rig_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Rig_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic26X = PictureBox26.Location.X * 1.8600
@@ -1538,7 +1538,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Rig_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Rig_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Rig_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Rig_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1595,8 +1595,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Rig_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Rig_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Rig_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Rig_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic27X = PictureBox27.Location.X * 1.8600
@@ -1641,7 +1641,7 @@ Partial Public Class Form1
 
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Rig_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Rig_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Rig_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Rig_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1743,8 +1743,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Qth_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Qth_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Qth_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Qth_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic28X = PictureBox28.Location.X * 1.8600
@@ -1761,7 +1761,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Qth_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Qth_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Qth_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Qth_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1816,8 +1816,8 @@ Partial Public Class Form1
 
                 Dim fREMA As New Font(REMA, REMAn, REMAz)
 
-                Dim kazREMA As New SolidBrush(Color.FromName(Qth_TextBox3.Text))           '文字色
-                Dim kazREMA_3 As New SolidBrush(Color.FromName(Qth_TextBox8.Text))         '文字色  (3)
+                Dim kazREMA As New SolidBrush(ColorFromText(Qth_TextBox3.Text))           '文字色
+                Dim kazREMA_3 As New SolidBrush(ColorFromText(Qth_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic29X = PictureBox29.Location.X * 1.8600
@@ -1854,7 +1854,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMA_k As New SolidBrush(Color.FromName(Qth_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMA_k As New SolidBrush(ColorFromText(Qth_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMA1 As Integer = Convert.ToDouble(Qth_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMA2 As Integer = Convert.ToDouble(Qth_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -1938,8 +1938,8 @@ Partial Public Class Form1
                 ' controls.
                 Dim fREMAH1 As New Font(REMAH1, REMAH1n, REMAH1z)
 
-                Dim kazREMAH As New SolidBrush(Color.FromName(H1_TextBox3.Text))           '文字色
-                Dim kazREMAH_3 As New SolidBrush(Color.FromName(H1_TextBox8.Text))         '文字色  (3)
+                Dim kazREMAH As New SolidBrush(ColorFromText(H1_TextBox3.Text))           '文字色
+                Dim kazREMAH_3 As New SolidBrush(ColorFromText(H1_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic33X = PictureBox33.Location.X * 1.8600
@@ -1955,7 +1955,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMAH1_k As New SolidBrush(Color.FromName(H1_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMAH1_k As New SolidBrush(ColorFromText(H1_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMAH1 As Integer = Convert.ToDouble(HQ1_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMAH2 As Integer = Convert.ToDouble(HQ1_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2010,8 +2010,8 @@ Partial Public Class Form1
 
                 Dim fREMAH2 As New Font(REMAH2, REMAH2n, REMAH2z)
 
-                Dim kazREMAH2 As New SolidBrush(Color.FromName(H2_TextBox3.Text))           '文字色
-                Dim kazREMAH2_3 As New SolidBrush(Color.FromName(H2_TextBox8.Text))         '文字色  (3)
+                Dim kazREMAH2 As New SolidBrush(ColorFromText(H2_TextBox3.Text))           '文字色
+                Dim kazREMAH2_3 As New SolidBrush(ColorFromText(H2_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic36X = PictureBox36.Location.X * 1.8600
@@ -2027,7 +2027,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMAH2_k As New SolidBrush(Color.FromName(H2_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMAH2_k As New SolidBrush(ColorFromText(H2_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMAH2 As Integer = Convert.ToDouble(HQ2_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMAH2_2 As Integer = Convert.ToDouble(HQ2_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2078,8 +2078,8 @@ Partial Public Class Form1
                 End If
                 Dim ALL_f_G As New Font(ALL_G, ALLn_G, ALLz_G)
 
-                Dim kazALL_G As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-                Dim kazALL_3_G As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+                Dim kazALL_G As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+                Dim kazALL_3_G As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
                 ' ------
                 Pic30X = PictureBox30.Location.X * 1.8600
@@ -2097,7 +2097,7 @@ Partial Public Class Form1
 
                 Else
                     '文字タテヨコ
-                    Dim kazALL_k_G As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazALL_k_G As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                     Dim QQALL_G As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim QQALL2_G As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2146,8 +2146,8 @@ Partial Public Class Form1
                 End If
                 Dim ALL_f_G2 As New Font(ALL_G2, ALLn_G2, ALLz_G2)
 
-                Dim kazALL_G2 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-                Dim kazALL_3_G2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+                Dim kazALL_G2 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+                Dim kazALL_3_G2 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
                 ' ------
                 Pic31X = PictureBox31.Location.X * 1.8600
@@ -2165,7 +2165,7 @@ Partial Public Class Form1
 
                 Else
                     '文字タテヨコ
-                    Dim kazALL_k_G2 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazALL_k_G2 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                     Dim QQALL_G2 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim QQALL2_G2 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2214,8 +2214,8 @@ Partial Public Class Form1
                 End If
                 Dim ALL_f_JCC As New Font(ALL_JCC, ALLn_JCC, ALLz_JCC)
 
-                Dim kazALL_JCC As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-                Dim kazALL_3_JCC As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+                Dim kazALL_JCC As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+                Dim kazALL_3_JCC As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
                 ' ------
                 Pic34X = PictureBox34.Location.X * 1.8600
@@ -2233,7 +2233,7 @@ Partial Public Class Form1
 
                 Else
                     '文字タテヨコ
-                    Dim kazALL_k_JCC As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazALL_k_JCC As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                     Dim QQALL_JCC As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim QQALL2_JCC As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2282,8 +2282,8 @@ Partial Public Class Form1
                 End If
                 Dim ALL_f_JCC2 As New Font(ALL_JCC2, ALLn_JCC2, ALLz_JCC2)
 
-                Dim kazALL_JCC2 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))             '文字色
-                Dim kazALL_3_JCC2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))           '文字色  (3)
+                Dim kazALL_JCC2 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))             '文字色
+                Dim kazALL_3_JCC2 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))           '文字色  (3)
 
                 ' ------
                 Pic35X = PictureBox35.Location.X * 1.8600
@@ -2301,7 +2301,7 @@ Partial Public Class Form1
 
                 Else
                     '文字タテヨコ
-                    Dim kazALL_k_JCC2 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazALL_k_JCC2 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                     Dim QQALL_JCC2 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim QQALL2_JCC2 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2354,8 +2354,8 @@ Partial Public Class Form1
 
                 Dim fREMAH2 As New Font(REMAH2, REMAH2n, REMAH2z)
 
-                Dim kazREMAH2 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))           '文字色
-                Dim kazREMAH2_3 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))         '文字色  (3)
+                Dim kazREMAH2 As New SolidBrush(ColorFromText(ALL_TextBox3.Text))           '文字色
+                Dim kazREMAH2_3 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic37X = PictureBox37.Location.X * 1.8600
@@ -2371,7 +2371,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazREMAH2_k As New SolidBrush(Color.FromName(ALL_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazREMAH2_k As New SolidBrush(ColorFromText(ALL_TextBox9.Text))   '文字タテヨコ色
                     Dim qqREMAH2 As Integer = Convert.ToDouble(ALL_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqREMAH2_2 As Integer = Convert.ToDouble(ALL_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2428,8 +2428,8 @@ Partial Public Class Form1
 
                 Dim fHQ1 As New Font(HQ1, HQ1n, HQ1z)
 
-                Dim kazHQ1 As New SolidBrush(Color.FromName(F1_TextBox3.Text))           '文字色
-                Dim kazHQ1_3 As New SolidBrush(Color.FromName(F1_TextBox8.Text))         '文字色  (3)
+                Dim kazHQ1 As New SolidBrush(ColorFromText(F1_TextBox3.Text))           '文字色
+                Dim kazHQ1_3 As New SolidBrush(ColorFromText(F1_TextBox8.Text))         '文字色  (3)
 
                 ' ------
                 Pic38X = PictureBox38.Location.X * 1.8600
@@ -2446,7 +2446,7 @@ Partial Public Class Form1
                     ''--------
                 Else
                     '文字タテヨコ
-                    Dim kazHQ1_k As New SolidBrush(Color.FromName(F1_TextBox9.Text))   '文字タテヨコ色
+                    Dim kazHQ1_k As New SolidBrush(ColorFromText(F1_TextBox9.Text))   '文字タテヨコ色
                     Dim qqHQ1 As Integer = Convert.ToDouble(F1_NumericUpDown3.Value) * 1.8600  'シャドウー調整　X
                     Dim qqHQ1_2 As Integer = Convert.ToDouble(F1_NumericUpDown4.Value) * 1.8600  'シャドウー調整　Y
 
@@ -2571,7 +2571,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_A  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_A  Y
 
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_A  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_A  OK        waku  sen      iro 
                 ' CInt on text throws for anything that is not a number. The Catch below reports
                 ' it, and no table is drawn.
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_A  OK        waku  sen  futasa 
@@ -2610,7 +2610,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_B  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_B  Y
 
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_B  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_B  OK        waku  sen      iro 
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_B  OK        waku  sen  futasa 
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
@@ -2646,7 +2646,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_C  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_C  Y
 
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_C  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_C  OK        waku  sen      iro 
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_C  OK        waku  sen  futasa 
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
@@ -2673,7 +2673,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_D  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_D  Y
 
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_D  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_D  OK        waku  sen      iro 
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_D  OK        waku  sen  futasa 
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
@@ -2702,7 +2702,7 @@ Partial Public Class Form1
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_E  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_E  Y
 
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_E  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_E  OK        waku  sen      iro 
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_E  OK        waku  sen  futasa 
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 
@@ -2740,7 +2740,7 @@ Partial Public Class Form1
             If ComboBox3.Text = "Type_F" Then                     '   QSO  Data  Waku_F 
                 Pic47X = PictureBox47.Location.X * 1.8600        'QSO  Data  Waku_F  X 
                 Pic47Y = PictureBox47.Location.Y * 1.8600        'QSO  Data  Waku_F  Y
-                Dim kaz47 As New SolidBrush(Color.FromName(TextBox213.Text))             '  QSO  Data  Waku_F  OK        waku  sen      iro 
+                Dim kaz47 As New SolidBrush(ColorFromText(TextBox213.Text))             '  QSO  Data  Waku_F  OK        waku  sen      iro 
                 Dim aaq47 As Integer = CInt(TextBox162.Text)                  '  QSO  Data  Waku_F  OK        waku  sen  futasa 
                 Dim pen47 As New Pen(kaz47, CInt(aaq47 * 1.8600))
 

@@ -67,7 +67,7 @@ Partial Public Class Form1
 
                 ' Color.FromName gives a fully transparent colour for a name it does not know. A
                 ' misspelt colour therefore hides the frame instead of raising an error.
-                Dim Sb_1 As New SolidBrush(Color.FromName(Me.TextBox211.Text))
+                Dim Sb_1 As New SolidBrush(ColorFromText(Me.TextBox211.Text))
                 ' CInt rounds the spinner's decimal value. Only widths 0 to 5 match a branch
                 ' below; any other width draws no frame.
                 Dim n4_Line As Integer = CInt(Me.P2_NumericUpDown1.Value)
@@ -122,7 +122,7 @@ Partial Public Class Form1
 
                 ' The colour name from TextBox212 follows the same transparent-on-unknown rule as
                 ' the band frame.
-                Dim Sb_3 As New SolidBrush(Color.FromName(Me.TextBox212.Text))
+                Dim Sb_3 As New SolidBrush(ColorFromText(Me.TextBox212.Text))
                 Dim n4_Line3 As Integer = CInt(Me.P3_NumericUpDown1.Value)
                 Dim Pn_3 As New Pen(Sb_3, n4_Line3)
 
@@ -169,7 +169,7 @@ Partial Public Class Form1
             Pic1X = CInt(Me.PictureBox1.Location.X * 1.37) '並べ換え元のレイヤー 左上座標
             Pic1Y = CInt(Me.PictureBox1.Location.Y * 1.37)
 
-            Dim Sb_0 As New SolidBrush(Color.FromName(Me.TextBox210.Text))
+            Dim Sb_0 As New SolidBrush(ColorFromText(Me.TextBox210.Text))
             ' CInt rounds the spinner value to a whole pen width.
             Dim n4_Line1 As Integer = CInt(Me.NumericUpDown1.Value)
             Dim Pn_0 As New Pen(Sb_0, n4_Line1)
@@ -299,10 +299,10 @@ Partial Public Class Form1
 
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
 
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.Conf_TextBox3.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.Conf_TextBox3.Text))    'Color
                 ' This second brush is the shadow colour. An unknown name gives a transparent
                 ' colour, as with the frames.
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.Conf_TextBox8.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.Conf_TextBox8.Text))    'Color
 
                 ' Only the layout position of PictureBox4 is used; its image is not drawn here.
                 Pic4X = CInt(Me.PictureBox4.Location.X * 1.37) '表示位置
@@ -331,7 +331,7 @@ Partial Public Class Form1
                     Dim k_size As Integer = 3
                     Dim k_size2 As Integer = 0
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.Conf_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.Conf_TextBox9.Text))    'Color
 
                     ' This is the outline radius r in card pixels, and the loops below draw the
                     ' text (2r+1)² times. A spinner value of 2 gives r = 3 and 49 draws for this
@@ -396,8 +396,8 @@ Partial Public Class Form1
 
             Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
 
-            Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.My_TextBox3.Text))    'Color
-            Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.My_TextBox8.Text))    'Color
+            Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.My_TextBox3.Text))    'Color
+            Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.My_TextBox8.Text))    'Color
 
             Pic5X = CInt(Me.PictureBox5.Location.X * 1.37) '表示位置
             Pic5Y = CInt(Me.PictureBox5.Location.Y * 1.37)
@@ -422,7 +422,7 @@ Partial Public Class Form1
 
             Else                                                                            '黒る有り
 
-                Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.My_TextBox9.Text))    'Color
+                Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.My_TextBox9.Text))    'Color
 
                 Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.My_NumericUpDown3.Value) * 1.37)
                 Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.My_NumericUpDown4.Value) * 1.37)
@@ -483,8 +483,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.Rem_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.Rem_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.Rem_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.Rem_TextBox8.Text))    'Color
 
                 Pic24X = CInt(Me.PictureBox24.Location.X * 1.37) '表示位置
                 Pic24Y = CInt(Me.PictureBox24.Location.Y * 1.37)
@@ -501,7 +501,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.Rem_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.Rem_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.Rem_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.Rem_NumericUpDown4.Value) * 1.37)
 
@@ -554,8 +554,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.Rem_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.Rem_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.Rem_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.Rem_TextBox8.Text))    'Color
 
                 Pic25X = CInt(Me.PictureBox25.Location.X * 1.37) '表示位置
                 Pic25Y = CInt(Me.PictureBox25.Location.Y * 1.37)
@@ -571,7 +571,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.Rem_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.Rem_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.Rem_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.Rem_NumericUpDown4.Value) * 1.37)
 
@@ -620,8 +620,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.Qth_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.Qth_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.Qth_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.Qth_TextBox8.Text))    'Color
 
                 Pic28X = CInt(Me.PictureBox28.Location.X * 1.37) '表示位置
                 Pic28Y = CInt(Me.PictureBox28.Location.Y * 1.37)
@@ -637,7 +637,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.Qth_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.Qth_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.Qth_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.Qth_NumericUpDown4.Value) * 1.37)
 
@@ -685,8 +685,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.Qth_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.Qth_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.Qth_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.Qth_TextBox8.Text))    'Color
 
                 Pic29X = CInt(Me.PictureBox29.Location.X * 1.37) '表示位置
                 Pic29Y = CInt(Me.PictureBox29.Location.Y * 1.37)
@@ -726,7 +726,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.Qth_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.Qth_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.Qth_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.Qth_NumericUpDown4.Value) * 1.37)
 
@@ -801,8 +801,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.H1_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.H1_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.H1_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.H1_TextBox8.Text))    'Color
 
                 Pic33X = CInt(Me.PictureBox33.Location.X * 1.37) '表示位置
                 Pic33Y = CInt(Me.PictureBox33.Location.Y * 1.37)
@@ -819,7 +819,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.H1_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.H1_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.HQ1_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.HQ1_NumericUpDown4.Value) * 1.37)
 
@@ -868,8 +868,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.ALL_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.ALL_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.ALL_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.ALL_TextBox8.Text))    'Color
 
                 Pic34X = CInt(Me.PictureBox34.Location.X * 1.37) '表示位置
                 Pic34Y = CInt(Me.PictureBox34.Location.Y * 1.37)
@@ -886,7 +886,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.ALL_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.ALL_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown4.Value) * 1.37)
 
@@ -935,8 +935,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.ALL_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.ALL_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.ALL_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.ALL_TextBox8.Text))    'Color
 
                 Pic35X = CInt(Me.PictureBox35.Location.X * 1.37) '表示位置
                 Pic35Y = CInt(Me.PictureBox35.Location.Y * 1.37)
@@ -952,7 +952,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.ALL_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.ALL_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown4.Value) * 1.37)
 
@@ -999,8 +999,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.H2_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.H2_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.H2_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.H2_TextBox8.Text))    'Color
 
                 Pic36X = CInt(Me.PictureBox36.Location.X * 1.37) '表示位置
                 Pic36Y = CInt(Me.PictureBox36.Location.Y * 1.37)
@@ -1017,7 +1017,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.H2_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.H2_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.HQ2_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.HQ2_NumericUpDown4.Value) * 1.37)
 
@@ -1068,8 +1068,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.ALL_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.ALL_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.ALL_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.ALL_TextBox8.Text))    'Color
 
                 Pic37X = CInt(Me.PictureBox37.Location.X * 1.37) '表示位置
                 Pic37Y = CInt(Me.PictureBox37.Location.Y * 1.37)
@@ -1088,7 +1088,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.ALL_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.ALL_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.ALL_NumericUpDown4.Value) * 1.37)
 
@@ -1137,8 +1137,8 @@ Partial Public Class Form1
                     Sn_Font_Style = Sn_Font_Style And Not FontStyle.Underline
                 End If
                 Dim Sn_Font_1 As New Font(Sn_Font, Sn_Font_Size, Sn_Font_Style)     'Bold
-                Dim Sn_Font_Color As New SolidBrush(Color.FromName(Me.F1_TextBox3.Text))    'Color
-                Dim Sn_Font_Color_haikei As New SolidBrush(Color.FromName(Me.F1_TextBox8.Text))    'Color
+                Dim Sn_Font_Color As New SolidBrush(ColorFromText(Me.F1_TextBox3.Text))    'Color
+                Dim Sn_Font_Color_haikei As New SolidBrush(ColorFromText(Me.F1_TextBox8.Text))    'Color
 
                 Pic38X = CInt(Me.PictureBox38.Location.X * 1.37) '表示位置
                 Pic38Y = CInt(Me.PictureBox38.Location.Y * 1.37)
@@ -1155,7 +1155,7 @@ Partial Public Class Form1
 
                 Else                                                                            '黒る有り
 
-                    Dim Sn_Font_Color_2 As New SolidBrush(Color.FromName(Me.F1_TextBox9.Text))    'Color
+                    Dim Sn_Font_Color_2 As New SolidBrush(ColorFromText(Me.F1_TextBox9.Text))    'Color
                     Dim k_size3 As Integer = CInt(Convert.ToDouble(Me.F1_NumericUpDown3.Value) * 1.37)
                     Dim k_size4 As Integer = CInt(Convert.ToDouble(Me.F1_NumericUpDown4.Value) * 1.37)
 

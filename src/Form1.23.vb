@@ -77,7 +77,7 @@ Partial Public Class Form1
                 Pic2Y = PictureBox2.Location.Y * 0.9
                 g.DrawImage(PictureBox2.Image, Pic2X, Pic2Y, (PictureBox2.Width * 0.9F), (PictureBox2.Height * 0.9F))
 
-                Dim myBrush As New SolidBrush(Color.FromName(TextBox211.Text))
+                Dim myBrush As New SolidBrush(ColorFromText(TextBox211.Text))
                 Dim PenW As Integer = P2_NumericUpDown1.Value
                 Dim myPen = New Pen(myBrush, PenW)
                 If PenW = 0 Then g.DrawRectangle(myPen, 0, 0, 0, 0)
@@ -105,7 +105,7 @@ Partial Public Class Form1
                 Pic3Y = PictureBox3.Location.Y * 0.9
                 g.DrawImage(PictureBox3.Image, Pic3X, Pic3Y, (PictureBox3.Width * 0.9F), (PictureBox3.Height * 0.9F))
 
-                Dim myBrush As New SolidBrush(Color.FromName(TextBox212.Text))
+                Dim myBrush As New SolidBrush(ColorFromText(TextBox212.Text))
                 Dim PenW As Integer = P3_NumericUpDown1.Value
                 Dim myPen = New Pen(myBrush, PenW)
                 If PenW = 0 Then g.DrawRectangle(myPen, 0, 0, 0, 0)
@@ -132,7 +132,7 @@ Partial Public Class Form1
             Pic1X = PictureBox1.Location.X * 0.9
             Pic1Y = PictureBox1.Location.Y * 0.9
 
-            Dim myBrush As New SolidBrush(Color.FromName(TextBox210.Text))
+            Dim myBrush As New SolidBrush(ColorFromText(TextBox210.Text))
             Dim PenW As Integer = NumericUpDown1.Value
             Dim myPen = New Pen(myBrush, PenW)
 
@@ -275,8 +275,8 @@ Partial Public Class Form1
                 ' Color.FromName with a name that is not a known color gives a Color whose ARGB
                 ' parts are all zero. That color is fully transparent, so text drawn with it does
                 ' not show.
-                Dim br As New SolidBrush(Color.FromName(Conf_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(Conf_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(Conf_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(Conf_TextBox8.Text))
 
                 Pic4X = PictureBox4.Location.X * 0.9
                 Pic4Y = PictureBox4.Location.Y * 0.9
@@ -295,7 +295,7 @@ Partial Public Class Form1
                 Else
                     Dim sa As Integer = 3
                     Dim sb As Integer = 0
-                    Dim br9 As New SolidBrush(Color.FromName(Conf_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(Conf_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(Conf_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(Conf_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -343,8 +343,8 @@ Partial Public Class Form1
             End If
             ' object
             Dim fhont As New Font(fname, fsize, fstyle)
-            Dim br As New SolidBrush(Color.FromName(My_TextBox3.Text))
-            Dim br2 As New SolidBrush(Color.FromName(My_TextBox8.Text))
+            Dim br As New SolidBrush(ColorFromText(My_TextBox3.Text))
+            Dim br2 As New SolidBrush(ColorFromText(My_TextBox8.Text))
 
             Pic5X = PictureBox5.Location.X * 0.9
             Pic5Y = PictureBox5.Location.Y * 0.9
@@ -365,7 +365,7 @@ Partial Public Class Form1
                 End If
 
             Else
-                Dim br9 As New SolidBrush(Color.FromName(My_TextBox9.Text))
+                Dim br9 As New SolidBrush(ColorFromText(My_TextBox9.Text))
                 Dim X As Integer = (Convert.ToDouble(My_NumericUpDown3.Value) * 0.9)
                 Dim Y As Integer = (Convert.ToDouble(My_NumericUpDown4.Value) * 0.9)
                 g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -424,8 +424,8 @@ Partial Public Class Form1
 
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
 
                 Pic24X = PictureBox24.Location.X * 0.9
                 Pic24Y = PictureBox24.Location.Y * 0.9
@@ -438,7 +438,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox118.Text, fhont, br, Pic24X + X, Pic24Y + Y)
                 Else
 
-                    Dim br9 As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(Rem_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(Rem_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -483,8 +483,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
 
                 Pic25X = PictureBox25.Location.X * 0.9
                 Pic25Y = PictureBox25.Location.Y * 0.9
@@ -497,7 +497,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox15.Text, fhont, br, Pic25X + X, Pic25Y + Y)
                 Else
 
-                    Dim br9 As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(Rem_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(Rem_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -548,8 +548,8 @@ Partial Public Class Form1
 
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
                 Pic28X = PictureBox28.Location.X * 0.9
                 Pic28Y = PictureBox28.Location.Y * 0.9
@@ -562,7 +562,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox116.Text, fhont, br, Pic28X + X, Pic28Y + Y)
                 Else
 
-                    Dim br9 As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(Qth_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(Qth_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -610,8 +610,8 @@ Partial Public Class Form1
 
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
                 Pic29X = PictureBox29.Location.X * 0.9
                 Pic29Y = PictureBox29.Location.Y * 0.9
@@ -642,7 +642,7 @@ Partial Public Class Form1
 
                 Else
 
-                    Dim br9 As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(Qth_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(Qth_NumericUpDown4.Value) * 0.9)
                     ' The tab index is read once, so every outline pass and the final draw use the
@@ -713,8 +713,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(H1_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(H1_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(H1_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(H1_TextBox8.Text))
 
                 Pic33X = PictureBox33.Location.X * 0.9
                 Pic33Y = PictureBox33.Location.Y * 0.9
@@ -728,7 +728,7 @@ Partial Public Class Form1
                 Else
                     Dim sa As Integer = 2
                     Dim sb As Integer = 2
-                    Dim br9 As New SolidBrush(Color.FromName(H1_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(H1_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(HQ1_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(HQ1_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -773,8 +773,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
                 Pic34X = PictureBox34.Location.X * 0.9
                 Pic34Y = PictureBox34.Location.Y * 0.9
@@ -786,7 +786,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox33.Text, fhont, br2, Pic34X, Pic34Y)
                     g.DrawString(TextBox33.Text, fhont, br, Pic34X + X, Pic34Y + Y)
                 Else
-                    Dim br9 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(ALL_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(ALL_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -828,8 +828,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
                 Pic35X = PictureBox35.Location.X * 0.9
                 Pic35Y = PictureBox35.Location.Y * 0.9
@@ -841,7 +841,7 @@ Partial Public Class Form1
                     g.DrawString(TextBox26.Text, fhont, br2, Pic35X, Pic35Y)
                     g.DrawString(TextBox26.Text, fhont, br, Pic35X + X, Pic35Y + Y)
                 Else
-                    Dim br9 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(ALL_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(ALL_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -883,8 +883,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(H2_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(H2_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(H2_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(H2_TextBox8.Text))
 
                 Pic36X = PictureBox36.Location.X * 0.9
                 Pic36Y = PictureBox36.Location.Y * 0.9
@@ -898,7 +898,7 @@ Partial Public Class Form1
                 Else
                     Dim sa As Integer = 2
                     Dim sb As Integer = 2
-                    Dim br9 As New SolidBrush(Color.FromName(H2_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(H2_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(HQ2_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(HQ2_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -941,8 +941,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
                 Pic37X = PictureBox37.Location.X * 0.9
                 Pic37Y = PictureBox37.Location.Y * 0.9
@@ -956,7 +956,7 @@ Partial Public Class Form1
                     g.DrawString("GL: " + TextBox27.Text, fhont, br2, Pic37X, Pic37Y)
                     g.DrawString("GL: " + TextBox27.Text, fhont, br, Pic37X + X, Pic37Y + Y)
                 Else
-                    Dim br9 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(ALL_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(ALL_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -998,8 +998,8 @@ Partial Public Class Form1
                 End If
                 ' object
                 Dim fhont As New Font(fname, fsize, fstyle)
-                Dim br As New SolidBrush(Color.FromName(F1_TextBox3.Text))
-                Dim br2 As New SolidBrush(Color.FromName(F1_TextBox8.Text))
+                Dim br As New SolidBrush(ColorFromText(F1_TextBox3.Text))
+                Dim br2 As New SolidBrush(ColorFromText(F1_TextBox8.Text))
 
                 Pic38X = PictureBox38.Location.X * 0.9
                 Pic38Y = PictureBox38.Location.Y * 0.9
@@ -1012,7 +1012,7 @@ Partial Public Class Form1
                     g.DrawString(Free_TextBox1.Text, fhont, br, Pic38X + X, Pic38Y + Y)
                 Else
 
-                    Dim br9 As New SolidBrush(Color.FromName(F1_TextBox9.Text))
+                    Dim br9 As New SolidBrush(ColorFromText(F1_TextBox9.Text))
                     Dim X As Integer = (Convert.ToDouble(F1_NumericUpDown3.Value) * 0.9)
                     Dim Y As Integer = (Convert.ToDouble(F1_NumericUpDown4.Value) * 0.9)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias

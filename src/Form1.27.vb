@@ -397,8 +397,8 @@ Partial Public Class Form1
             Dim drawFont As New Font(ED_FontName, ED_FontSize, EDFontStyle)
             ' An unknown colour name yields a colour with all ARGB zero, so that text layer draws
             ' nothing.
-            Dim drawBrush As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox3.Text)) '內文顏色
-            Dim drawBrush2 As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox8.Text)) '打底顏色
+            Dim drawBrush As New SolidBrush(ColorFromText(Conf_TextBox3.Text)) '內文顏色
+            Dim drawBrush2 As New SolidBrush(ColorFromText(Conf_TextBox8.Text)) '打底顏色
             '          Google textbox 新增-字型/大小/顏色
             If Conf_CheckBox2.Checked = False Then
                 Dim X4 As Integer = Convert.ToInt32(Conf_NumericUpDown1.Value)
@@ -411,7 +411,7 @@ Partial Public Class Form1
             Else 'Pic4_ADD_MS_Paint()
                 Dim ADD_X4 As Integer = 2
                 Dim ADD_Y4 As Integer = 2
-                Dim ADD_DrawBrush As New SolidBrush(System.Drawing.Color.FromName(Conf_TextBox9.Text)) '內文顏色
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(Conf_TextBox9.Text)) '內文顏色
                 Dim X4 = Convert.ToInt32(Conf_NumericUpDown3.Value)  '四周-字型加粗++++++***
                 Dim Y4 = Convert.ToInt32(Conf_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias '有效
@@ -492,15 +492,15 @@ Partial Public Class Form1
             If My_TextBox5.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Italic
             If My_TextBox6.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Underline
             Dim drawFont As New Font(My_TextBox1.Text, Convert.ToSingle(My_TextBox2.Text), Pic5FontStyle)
-            Dim drawBrush As New SolidBrush(Color.FromName(My_TextBox3.Text))
+            Dim drawBrush As New SolidBrush(ColorFromText(My_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If My_CheckBox2.Checked = False Then
-                e.Graphics.DrawString(Pic5Text, drawFont, New SolidBrush(Color.FromName(My_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic5Text, drawFont, New SolidBrush(ColorFromText(My_TextBox8.Text)), 0, 0)
                 e.Graphics.DrawString(Pic5Text, drawFont, drawBrush, Convert.ToInt32(My_NumericUpDown1.Value), Convert.ToInt32(My_NumericUpDown2.Value))
             Else
                 Dim X5 As Integer = Convert.ToInt32(My_NumericUpDown3.Value)
                 Dim Y5 As Integer = Convert.ToInt32(My_NumericUpDown4.Value)
-                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(My_TextBox9.Text))
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(My_TextBox9.Text))
                 For j As Integer = -X5 To X5
                     For j2 As Integer = -X5 To X5
                         e.Graphics.DrawString(Pic5Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
@@ -554,15 +554,15 @@ Partial Public Class Form1
             If Ur_TextBox5.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Italic
             If Ur_TextBox6.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Underline
             Dim drawFont As New Font(Ur_TextBox1.Text, Convert.ToSingle(Ur_TextBox2.Text), Pic6FontStyle)
-            Dim drawBrush As New SolidBrush(Color.FromName(Ur_TextBox3.Text))
+            Dim drawBrush As New SolidBrush(ColorFromText(Ur_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If Ur_CheckBox2.Checked = False Then
-                e.Graphics.DrawString(Pic6Text, drawFont, New SolidBrush(Color.FromName(Ur_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic6Text, drawFont, New SolidBrush(ColorFromText(Ur_TextBox8.Text)), 0, 0)
                 e.Graphics.DrawString(Pic6Text, drawFont, drawBrush, Convert.ToInt32(Ur_NumericUpDown1.Value), Convert.ToInt32(Ur_NumericUpDown2.Value))
             Else
                 Dim X6 As Integer = Convert.ToInt32(Ur_NumericUpDown3.Value)
                 Dim Y6 As Integer = Convert.ToInt32(Ur_NumericUpDown4.Value)
-                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(Ur_TextBox9.Text))
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(Ur_TextBox9.Text))
                 For j As Integer = -X6 To X6
                     For j2 As Integer = -X6 To X6
                         e.Graphics.DrawString(Pic6Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
@@ -618,7 +618,7 @@ Partial Public Class Form1
             If Conf_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If Conf_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(Conf_TextBox1.Text, Convert.ToSingle(Conf_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(Conf_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(Conf_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             Conf_TextBox1.Text = FontDialog1.Font.Name
             Conf_TextBox2.Text = FontDialog1.Font.Size.ToString
@@ -730,7 +730,7 @@ Partial Public Class Form1
             If My_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If My_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(My_TextBox1.Text, Convert.ToSingle(My_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(My_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(My_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             My_TextBox1.Text = FontDialog1.Font.Name
             My_TextBox2.Text = FontDialog1.Font.Size.ToString
@@ -842,7 +842,7 @@ Partial Public Class Form1
             If Ur_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If Ur_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(Ur_TextBox1.Text, Convert.ToSingle(Ur_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(Ur_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(Ur_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             Ur_TextBox1.Text = FontDialog1.Font.Name
             Ur_TextBox2.Text = FontDialog1.Font.Size.ToString

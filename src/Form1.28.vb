@@ -21,8 +21,8 @@ Partial Public Class Form1
             ' and ends in the Catch below.
             Dim aa2 As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim bb As Font = New Font(aa1, aa2, aa)
-            Dim aa3 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim aa8 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
             If ALL_CheckBox2.Checked = False Then
                 ' Convert.ToInt32 rounds a decimal to the nearest integer with halves going to
@@ -39,7 +39,7 @@ Partial Public Class Form1
             Else
                 Dim x2 As Integer = 2
                 Dim y2 As Integer = 2
-                Dim aa9 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim aa9 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim x3 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim y3 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -91,8 +91,8 @@ Partial Public Class Form1
             Dim aa1 As String = ALL_TextBox1.Text
             Dim aa2 As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim bb As Font = New Font(aa1, aa2, aa)
-            Dim aa3 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim aa8 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
             If ALL_CheckBox2.Checked = False Then
                 Dim x2 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
@@ -103,7 +103,7 @@ Partial Public Class Form1
             Else
                 Dim x2 As Integer = 2
                 Dim y2 As Integer = 2
-                Dim aa9 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim aa9 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim x3 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim y3 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -245,7 +245,7 @@ Partial Public Class Form1
             ' dialog change the colour kept in ALL_TextBox3.
             Dim fontDialog1 As New FontDialog() With {
                 .Font = font1,
-                .Color = Color.FromName(aa3),
+                .Color = ColorFromText(aa3),
                 .ShowColor = True
             }
             ' Cancel leaves every setting unchanged.
@@ -305,8 +305,8 @@ Partial Public Class Form1
                 aa1 = ALL_TextBox1.Text
                 aa2 = Convert.ToSingle(ALL_TextBox2.Text)
                 Dim font21 As Font = New Font(aa1, aa2, aa)
-                Dim aa5 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim aa8 As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim aa5 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+                Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 Dim aa6 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim aa7 As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 ' Drawing through CreateGraphics is not kept. The next Paint of PictureBox10 draws
@@ -364,9 +364,9 @@ Partial Public Class Form1
                 ALL_TextBox8.BackColor = ColorDialog1.Color
                 ALL_TextBox8.Text = ColorDialog1.Color.Name
                 ' ColorDialog gives a colour with no known name its ARGB as hex text in
-                ' Color.Name, and Color.FromName in the paint handlers only resolves known names.
-                ' Each listed hex value is therefore swapped for a named colour, and any other
-                ' pick keeps its hex text. The BackColor set above keeps the exact picked colour.
+                ' Color.Name. Each listed hex value is swapped for a named colour, and any other
+                ' pick keeps its hex text, which ColorFromText reads back as that ARGB colour.
+                ' The BackColor set above keeps the exact picked colour.
                 If ALL_TextBox8.Text = "ffff8080" Then ALL_TextBox8.Text = "Orange"
                 If ALL_TextBox8.Text = "ff804040" Then ALL_TextBox8.Text = "SaddleBrown"
                 If ALL_TextBox8.Text = "ff400000" Then ALL_TextBox8.Text = "Brown"

@@ -15,10 +15,8 @@ Partial Public Class Form1
                 ALL_TextBox9.Text = ColorDialog1.Color.Name
 
                 ' ColorDialog1.Color.Name gives a hex ARGB string for a colour that has no known
-                ' name. The paint handlers read this box through Color.FromName, which recognises
-                ' only known names, so these checks put a known name in place of some hex values.
-                ' A value left as hex makes Color.FromName return a colour with every component
-                ' zero.
+                ' name. These checks put a known name in place of some hex values; a value left
+                ' as hex is read back by ColorFromText as that ARGB colour.
                 If ALL_TextBox9.Text = "ffff8080" Then ALL_TextBox9.Text = "Orange"
                 ' Each check tests the current text, so once a name has replaced the hex value, no
                 ' later check matches it.
@@ -247,8 +245,8 @@ Partial Public Class Form1
             ' message box, and the caption is not drawn.
             Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim FF As Font = New Font(FName, FSize, FS)
-            Dim sb As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim sbB As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -269,7 +267,7 @@ Partial Public Class Form1
                 ' outline starts at negative coordinates and is cut off.
                 Dim x As Integer = 2
                 Dim y As Integer = 2
-                Dim sbC As SolidBrush = New SolidBrush(OutlineColorFromText(ALL_TextBox9.Text))
+                Dim sbC As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim bi As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim ad As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
 
@@ -325,7 +323,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox12.Paint" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Function OutlineColorFromText(text As String) As Color
+    Private Function ColorFromText(text As String) As Color
         Dim c As Color = Color.FromName(text)
         Dim argb As Integer
         If Not c.IsKnownColor AndAlso Integer.TryParse(text, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, argb) Then c = Color.FromArgb(argb)
@@ -342,8 +340,8 @@ Partial Public Class Form1
             Dim FName As String = ALL_TextBox1.Text
             Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim FF As Font = New Font(FName, FSize, FS)
-            Dim sb As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim sbB As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -358,7 +356,7 @@ Partial Public Class Form1
             Else
                 Dim x As Integer = 2
                 Dim y As Integer = 2
-                Dim sbC As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim sbC As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim bi As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim ad As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
 
@@ -486,8 +484,8 @@ Partial Public Class Form1
             Dim FName As String = ALL_TextBox1.Text
             Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim FF As Font = New Font(FName, FSize, FS)
-            Dim sb As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim sbB As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -502,7 +500,7 @@ Partial Public Class Form1
             Else
                 Dim x As Integer = 2
                 Dim y As Integer = 2
-                Dim sbC As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim sbC As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim bi As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim ad As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
 

@@ -41,8 +41,8 @@ Partial Public Class Form1
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             ' Color.FromName returns a fully transparent color (all ARGB components zero) for any
             ' name it does not know, so a mistyped color draws nothing instead of failing.
-            Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Dim ExtraX As Integer = 0
             Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
@@ -63,7 +63,7 @@ Partial Public Class Form1
                 ' below -2 fall outside the box's top or left edge.
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
-                Dim BacColor As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim BacColor As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -225,8 +225,8 @@ Partial Public Class Form1
             Dim DrawString As String = ALL_TextBox1.Text
             Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
-            Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -236,7 +236,7 @@ Partial Public Class Form1
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
-                Dim BacColor As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim BacColor As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -288,8 +288,8 @@ Partial Public Class Form1
             Dim DrawString As String = ALL_TextBox1.Text
             Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
-            Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -299,7 +299,7 @@ Partial Public Class Form1
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
-                Dim BacColor As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim BacColor As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -425,8 +425,8 @@ Partial Public Class Form1
             Dim DrawString As String = ALL_TextBox1.Text
             Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
-            Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -436,7 +436,7 @@ Partial Public Class Form1
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
-                Dim BacColor As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim BacColor As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -489,8 +489,8 @@ Partial Public Class Form1
             Dim DrawString As String = ALL_TextBox1.Text
             Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
-            Dim myColor As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
-            Dim BacColor1 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -500,7 +500,7 @@ Partial Public Class Form1
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
-                Dim BacColor As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim BacColor As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias

@@ -88,8 +88,8 @@ Partial Public Class Form1
             Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_Styles)
             ' Color.FromName returns a colour with all channels zero for a name it does not know.
             ' Such a colour draws nothing, so a misspelt colour leaves the text invisible.
-            Dim f_SolidBrush As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox3.Text))
-            Dim f_shadowBrush As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox8.Text))
+            Dim f_SolidBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim f_shadowBrush As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then ' TRUE Shadow CheckBox ---------------------------------------------------
                 Dim f_xValue As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim f_yValue As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -103,7 +103,7 @@ Partial Public Class Form1
             Else
                 Dim basechanges1 As Integer = 2 '修正描畫點
                 Dim basechanges2 As Integer = 2
-                Dim f_shadowBrush2 As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox9.Text))
+                Dim f_shadowBrush2 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim count1 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim count2 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -172,8 +172,8 @@ Partial Public Class Form1
             Dim f_FontName As String = ALL_TextBox1.Text
             Dim f_SizeInPoint As Single = Convert.ToSingle(ALL_TextBox2.Text)
             Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_Styles)
-            Dim f_SolidBrush As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox3.Text))
-            Dim f_shadowBrush As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox8.Text))
+            Dim f_SolidBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
+            Dim f_shadowBrush As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             If ALL_CheckBox2.Checked = False Then ' TRUE Shadow CheckBox ---------------------------------------------------
                 Dim f_xValue As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim f_yValue As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
@@ -183,7 +183,7 @@ Partial Public Class Form1
             Else
                 Dim basechanges1 As Integer = 2 '修正描畫點
                 Dim basechanges2 As Integer = 2
-                Dim f_shadowBrush2 As New SolidBrush(System.Drawing.Color.FromName(ALL_TextBox9.Text))
+                Dim f_shadowBrush2 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 Dim count1 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim count2 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -334,8 +334,8 @@ Partial Public Class Form1
                 Dim f_FontName As String = Rem_TextBox1.Text
                 Dim f_SizeInPoint As Single = Convert.ToSingle(Rem_TextBox2.Text)
                 Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_styles)
-                Dim f_SolidBrush As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim f_shadowBrush As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim f_SolidBrush As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim f_shadowBrush As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
                 If Rem_CheckBox2.Checked = False Then
                     Dim f_xValue As Integer = Convert.ToInt32(Rem_NumericUpDown1.Value)
                     Dim f_yValue As Integer = Convert.ToInt32(Rem_NumericUpDown2.Value)
@@ -345,7 +345,7 @@ Partial Public Class Form1
                 Else
                     Dim basechanges1 As Integer = 2     '修正描畫點
                     Dim basechanges2 As Integer = 2
-                    Dim f_shadowBrush2 As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim f_shadowBrush2 As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim count1 As Integer = Convert.ToInt32(Rem_NumericUpDown3.Value)
                     Dim count2 As Integer = Convert.ToInt32(Rem_NumericUpDown4.Value)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -408,8 +408,8 @@ Partial Public Class Form1
                 Dim f_FontName As String = Rem_TextBox1.Text
                 Dim f_SizeInPoint As Single = Convert.ToSingle(Rem_TextBox2.Text)
                 Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_styles)
-                Dim f_SolidBrush As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
-                Dim f_shadowBrush As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim f_SolidBrush As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+                Dim f_shadowBrush As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
                 If Rem_CheckBox2.Checked = False Then
                     Dim f_xValue As Integer = Convert.ToInt32(Rem_NumericUpDown1.Value)
                     Dim f_yValue As Integer = Convert.ToInt32(Rem_NumericUpDown2.Value)
@@ -419,7 +419,7 @@ Partial Public Class Form1
                 Else
                     Dim basechanges1 As Integer = 2     '修正描畫點
                     Dim basechanges2 As Integer = 2
-                    Dim f_shadowBrush2 As New SolidBrush(Color.FromName(Rem_TextBox9.Text))
+                    Dim f_shadowBrush2 As New SolidBrush(ColorFromText(Rem_TextBox9.Text))
                     Dim count1 As Integer = Convert.ToInt32(Rem_NumericUpDown3.Value)
                     Dim count2 As Integer = Convert.ToInt32(Rem_NumericUpDown4.Value)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias

@@ -50,7 +50,7 @@ Partial Public Class Form1
             getfontDlg.Font = DefFont
             ' FontDialog only reports a colour when ShowColor is set. Its Color is seeded from the
             ' name in Rem_TextBox3 so the dialog opens on the current text colour.
-            getfontDlg.Color = System.Drawing.Color.FromName(fColorName)
+            getfontDlg.Color = ColorFromText(fColorName)
             getfontDlg.ShowColor = True                          '色設定コントロールを表示
 
             ' Cancel leaves every box and both pictures exactly as they were; any other result
@@ -90,9 +90,8 @@ Partial Public Class Form1
             ' FontStyle is a flags enum, so Bold (1) Or Italic (2) = 3 is shown as "Bold, Italic",
             ' and no flags at all is shown as "Regular".
             Rem_TextBox7.Text = fs.ToString
-            ' For a colour without a predefined name, Color.Name is a hex ARGB string.
-            ' Color.FromName cannot turn that back into the colour, so myBrush1 below would then
-            ' get an ARGB value of 0.
+            ' For a colour without a predefined name, Color.Name is a hex ARGB string, which
+            ' ColorFromText turns back into the colour for myBrush1 below.
             Rem_TextBox3.Text = getfontDlg.Color.Name
             Rem_TextBox3.BackColor = getfontDlg.Color
 
@@ -107,10 +106,10 @@ Partial Public Class Form1
             Dim newFont As New Font(strFontname, fSize, fs)
 
             'ブラシの色を定義
-            Dim myBrush1 As SolidBrush = New SolidBrush(System.Drawing.Color.FromName(Rem_TextBox3.Text))
-            ' Rem_TextBox8 holds the shadow colour, which is why the colour handlers turn its hex
-            ' codes into names Color.FromName can read.
-            Dim myBrush2 As SolidBrush = New SolidBrush(System.Drawing.Color.FromName(Rem_TextBox8.Text))
+            Dim myBrush1 As SolidBrush = New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+            ' Rem_TextBox8 holds the shadow colour, which the colour handlers fill with a name or
+            ' hex code.
+            Dim myBrush2 As SolidBrush = New SolidBrush(ColorFromText(Rem_TextBox8.Text))
             '文字列を描く座標を定義
             Dim myPositionX As Integer = Convert.ToInt32(Rem_NumericUpDown1.Value)
             ' Convert.ToInt32 on a Decimal rounds half to even, so an offset of 2.5 becomes 2 and
@@ -460,7 +459,7 @@ Partial Public Class Form1
             'デフォルトフォントをFontDialog1に設定
             Dim getfontDlg As New FontDialog()
             getfontDlg.Font = DefFont
-            getfontDlg.Color = System.Drawing.Color.FromName(fColorName)
+            getfontDlg.Color = ColorFromText(fColorName)
             getfontDlg.ShowColor = True                          '色設定コントロールを表示
 
             ' Cancel exits with nothing changed.
@@ -511,8 +510,8 @@ Partial Public Class Form1
             Dim newFont As New Font(strFontname, fSize, fs)
 
             'ブラシの色を定義
-            Dim myBrush1 As SolidBrush = New SolidBrush(System.Drawing.Color.FromName(Rem_TextBox3.Text))
-            Dim myBrush2 As SolidBrush = New SolidBrush(System.Drawing.Color.FromName(Rem_TextBox8.Text))
+            Dim myBrush1 As SolidBrush = New SolidBrush(ColorFromText(Rem_TextBox3.Text))
+            Dim myBrush2 As SolidBrush = New SolidBrush(ColorFromText(Rem_TextBox8.Text))
             '文字列を描く座標を定義
             Dim myPositionX As Integer = Convert.ToInt32(Rem_NumericUpDown1.Value)
             Dim myPositionY As Integer = Convert.ToInt32(Rem_NumericUpDown2.Value)

@@ -210,9 +210,9 @@ Partial Public Class Form1
                 If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
-                    (System.Drawing.Color.FromName(Rig_TextBox3.Text))
+                    (ColorFromText(Rig_TextBox3.Text))
                 Dim pencil2_12 As New System.Drawing.SolidBrush _
-                    (System.Drawing.Color.FromName(Rig_TextBox8.Text))
+                    (ColorFromText(Rig_TextBox8.Text))
 
                 If Rig_CheckBox2.Checked = False Then
                     Dim xxx_x As Integer = Convert.ToInt32(Rig_NumericUpDown1.Value)
@@ -227,7 +227,7 @@ Partial Public Class Form1
                     Dim xxx_x As Integer = 2
                     Dim xxx_y As Integer = 2
                     Dim pencil2x As New System.Drawing.SolidBrush _
-                        (System.Drawing.Color.FromName(Rig_TextBox9.Text))
+                        (ColorFromText(Rig_TextBox9.Text))
                     ' ddd1 is the outline reach and ddd2 the fill offset. The loops draw the
                     ' outline copy at every offset from -ddd1 to ddd1 on both axes, which is (2 *
                     ' ddd1 + 1) squared calls. With ddd1 = 2 that is 25 calls, spanning (0,0) to
@@ -305,9 +305,9 @@ Partial Public Class Form1
                 If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
-                    (System.Drawing.Color.FromName(Rig_TextBox3.Text))
+                    (ColorFromText(Rig_TextBox3.Text))
                 Dim pencil2_12 As New System.Drawing.SolidBrush _
-                    (System.Drawing.Color.FromName(Rig_TextBox8.Text))
+                    (ColorFromText(Rig_TextBox8.Text))
 
                 ' Copies the rig text of the selected tab into TextBox9. An index outside 0 to 5
                 ' leaves the previous text in place.
@@ -329,7 +329,7 @@ Partial Public Class Form1
                     Dim xxx_x As Integer = 2
                     Dim xxx_y As Integer = 2
                     Dim pencil2x As New System.Drawing.SolidBrush _
-                        (System.Drawing.Color.FromName(Rig_TextBox9.Text))
+                        (ColorFromText(Rig_TextBox9.Text))
                     ' Same outline drawing as in PictureBox26_Paint: (2 * ddd1 + 1) squared
                     ' outline copies around (2,2), then the fill text at 2 + ddd2 on both axes.
                     Dim ddd1 As Integer = Convert.ToInt32(Rig_NumericUpDown3.Value)
@@ -577,7 +577,7 @@ Partial Public Class Form1
             If Rig_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If Rig_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(Rig_TextBox1.Text, Convert.ToSingle(Rig_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(Rig_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(Rig_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             Rig_TextBox1.Text = FontDialog1.Font.Name
             Rig_TextBox2.Text = FontDialog1.Font.Size.ToString

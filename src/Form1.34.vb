@@ -320,8 +320,8 @@ Partial Public Class Form1
 
                 ' A colour name that Color.FromName does not recognise gives a fully transparent
                 ' colour, so that layer draws nothing visible.
-                Dim black As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim greyColor As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim black As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim greyColor As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
                 ' In plain mode the grey copy stays at 0,0 and the main text is shifted by the two
                 ' spinners, so the grey copy shows as a shadow. Example: q5 = 2 and q6 = 3 puts
@@ -343,7 +343,7 @@ Partial Public Class Form1
                     ' draws covering x and y from 0 to 4, and textWidth 1 puts the text at (3, 3).
                     Dim offsetX As Integer = 2
                     Dim offsetY As Integer = 2
-                    Dim shadowText As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim shadowText As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
 
                     Dim shadowWidth As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim textWidth As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
@@ -432,8 +432,8 @@ Partial Public Class Form1
                 Dim emSize As Single = Convert.ToSingle(Qth_TextBox2.Text)
                 Dim Fontname As New Font(fontFamily, emSize, fs1)
 
-                Dim black As New SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim greyColor As New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim black As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim greyColor As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
 
                 ' TabControl5 tabs 0 to 3 take their text from TextBox54 to TextBox57. Any other
@@ -460,7 +460,7 @@ Partial Public Class Form1
                 Else
                     Dim offsetX As Integer = 2
                     Dim offsetY As Integer = 2
-                    Dim shadowText As New SolidBrush(Color.FromName(Qth_TextBox9.Text))
+                    Dim shadowText As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
 
                     Dim shadowWidth As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim textWidth As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
@@ -692,7 +692,7 @@ Partial Public Class Form1
             If Qth_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If Qth_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(Qth_TextBox1.Text, Convert.ToSingle(Qth_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(Qth_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(Qth_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             Qth_TextBox1.Text = FontDialog1.Font.Name
             Qth_TextBox2.Text = FontDialog1.Font.Size.ToString

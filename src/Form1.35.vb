@@ -148,15 +148,15 @@ Partial Public Class Form1
         If ALL_TextBox6.Text = "True" Then QslStyle = QslStyle Or FontStyle.Underline
         Dim QslSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
         Dim drawFont As New Font(ALL_TextBox1.Text, QslSize, QslStyle)
-        Dim drawBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
+        Dim drawBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
         Gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         If ALL_CheckBox2.Checked = False Then
-            Gr.DrawString(QslText, drawFont, New SolidBrush(Color.FromName(ALL_TextBox8.Text)), 0, 0)
+            Gr.DrawString(QslText, drawFont, New SolidBrush(ColorFromText(ALL_TextBox8.Text)), 0, 0)
             Gr.DrawString(QslText, drawFont, drawBrush, Convert.ToInt32(ALL_NumericUpDown1.Value), Convert.ToInt32(ALL_NumericUpDown2.Value))
         Else
             Dim Outline As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
             Dim Shift As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
-            Dim ADD_DrawBrush As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+            Dim ADD_DrawBrush As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
             For x As Integer = -Outline To Outline
                 For y As Integer = -Outline To Outline
                     Gr.DrawString(QslText, drawFont, ADD_DrawBrush, 2 + x, 2 + y)
@@ -218,8 +218,8 @@ Partial Public Class Form1
                 Dim Pic34_fnt As New Font(Pic34_fontnm, Pic34_fontsz, Pic34_fontst)
                 ' Color.FromName with an unrecognised name gives a colour whose components are all
                 ' zero, so that brush draws nothing visible.
-                Dim myBrushbk34 As New SolidBrush(Color.FromName(ALL_TextBox3.Text)) '背景
-                Dim myBrushhw34 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim myBrushbk34 As New SolidBrush(ColorFromText(ALL_TextBox3.Text)) '背景
+                Dim myBrushhw34 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 ' Offset-shadow mode draws ALL_TextBox8's colour at the origin first, then the
                 ' text colour at the offset. Order matters because the later draw covers the
                 ' earlier one.
@@ -237,7 +237,7 @@ Partial Public Class Form1
                     ' top edges. A negative n leaves the loop empty and draws no outline.
                     Dim baseX_Pic34 As Integer = 2
                     Dim baseY_Pic34 As Integer = 2
-                    Dim myBrush_Pic34 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim myBrush_Pic34 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim shadowOffset_Pic34 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim fontOffset_Pic34 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -318,8 +318,8 @@ Partial Public Class Form1
                 Dim Pic35_fontsz As Single = Convert.ToSingle(ALL_TextBox2.Text)
                 Dim Pic35_fnt As New Font(Pic35_fontnm, Pic35_fontsz, Pic35_fontst)
 
-                Dim myBrushbk35 As New SolidBrush(Color.FromName(ALL_TextBox3.Text)) '背景
-                Dim myBrushhw35 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim myBrushbk35 As New SolidBrush(ColorFromText(ALL_TextBox3.Text)) '背景
+                Dim myBrushhw35 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
                 If ALL_CheckBox2.Checked = False Then
 
                     Dim offsetX_Pic35 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
@@ -332,7 +332,7 @@ Partial Public Class Form1
 
                     Dim baseX_Pic35 As Integer = 2
                     Dim baseY_Pic35 As Integer = 2
-                    Dim myBrush_Pic35 As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                    Dim myBrush_Pic35 As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                     Dim shadowOffset_Pic35 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                     Dim fontOffset_Pic35 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -584,8 +584,8 @@ Partial Public Class Form1
                 Dim Pic33_fontnm As String = H1_TextBox1.Text
                 Dim Pic33_fontsz As Single = Convert.ToSingle(H1_TextBox2.Text)
                 Dim Pic33_fnt As New Font(Pic33_fontnm, Pic33_fontsz, Pic33_fontst)
-                Dim myBrushbk33 As New SolidBrush(Color.FromName(H1_TextBox3.Text)) '背景
-                Dim myBrushhw33 As New SolidBrush(Color.FromName(H1_TextBox8.Text))
+                Dim myBrushbk33 As New SolidBrush(ColorFromText(H1_TextBox3.Text)) '背景
+                Dim myBrushhw33 As New SolidBrush(ColorFromText(H1_TextBox8.Text))
                 ' Uses the same two drawing modes as PictureBox34, driven here by HQ1_CheckBox2.
                 If HQ1_CheckBox2.Checked = False Then
                     Dim offsetX_Pic33 As Integer = Convert.ToInt32(HQ1_NumericUpDown1.Value)
@@ -596,7 +596,7 @@ Partial Public Class Form1
                 Else
                     Dim baseX_Pic33 As Integer = 2
                     Dim baseY_Pic33 As Integer = 2
-                    Dim myBrush_Pic33 As New SolidBrush(Color.FromName(H1_TextBox9.Text))
+                    Dim myBrush_Pic33 As New SolidBrush(ColorFromText(H1_TextBox9.Text))
                     Dim shadowOffset_Pic33 As Integer = Convert.ToInt32(HQ1_NumericUpDown3.Value)
                     Dim fontOffset_Pic33 As Integer = Convert.ToInt32(HQ1_NumericUpDown4.Value)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -682,15 +682,15 @@ Partial Public Class Form1
             If H2_TextBox5.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Italic
             If H2_TextBox6.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Underline
             Dim drawFont As New Font(H2_TextBox1.Text, Convert.ToSingle(H2_TextBox2.Text), Pic36FontStyle)
-            Dim drawBrush As New SolidBrush(Color.FromName(H2_TextBox3.Text))
+            Dim drawBrush As New SolidBrush(ColorFromText(H2_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If HQ2_CheckBox2.Checked = False Then
-                e.Graphics.DrawString(Pic36Text, drawFont, New SolidBrush(Color.FromName(H2_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic36Text, drawFont, New SolidBrush(ColorFromText(H2_TextBox8.Text)), 0, 0)
                 e.Graphics.DrawString(Pic36Text, drawFont, drawBrush, Convert.ToInt32(HQ2_NumericUpDown1.Value), Convert.ToInt32(HQ2_NumericUpDown2.Value))
             Else
                 Dim X36 As Integer = Convert.ToInt32(HQ2_NumericUpDown3.Value)
                 Dim Y36 As Integer = Convert.ToInt32(HQ2_NumericUpDown4.Value)
-                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(H2_TextBox9.Text))
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(H2_TextBox9.Text))
                 For j As Integer = -X36 To X36
                     For j2 As Integer = -X36 To X36
                         e.Graphics.DrawString(Pic36Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
@@ -744,15 +744,15 @@ Partial Public Class Form1
             If ALL_TextBox5.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Italic
             If ALL_TextBox6.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Underline
             Dim drawFont As New Font(ALL_TextBox1.Text, Convert.ToSingle(ALL_TextBox2.Text), Pic37FontStyle)
-            Dim drawBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
+            Dim drawBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If ALL_CheckBox2.Checked = False Then
-                e.Graphics.DrawString(Pic37Text, drawFont, New SolidBrush(Color.FromName(ALL_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic37Text, drawFont, New SolidBrush(ColorFromText(ALL_TextBox8.Text)), 0, 0)
                 e.Graphics.DrawString(Pic37Text, drawFont, drawBrush, Convert.ToInt32(ALL_NumericUpDown1.Value), Convert.ToInt32(ALL_NumericUpDown2.Value))
             Else
                 Dim X37 As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim Y37 As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
-                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(ALL_TextBox9.Text))
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(ALL_TextBox9.Text))
                 For j As Integer = -X37 To X37
                     For j2 As Integer = -X37 To X37
                         e.Graphics.DrawString(Pic37Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
@@ -806,15 +806,15 @@ Partial Public Class Form1
             If F1_TextBox5.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Italic
             If F1_TextBox6.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Underline
             Dim drawFont As New Font(F1_TextBox1.Text, Convert.ToSingle(F1_TextBox2.Text), Pic38FontStyle)
-            Dim drawBrush As New SolidBrush(Color.FromName(F1_TextBox3.Text))
+            Dim drawBrush As New SolidBrush(ColorFromText(F1_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If F1_CheckBox2.Checked = False Then
-                e.Graphics.DrawString(Pic38Text, drawFont, New SolidBrush(Color.FromName(F1_TextBox8.Text)), 0, 0)
+                e.Graphics.DrawString(Pic38Text, drawFont, New SolidBrush(ColorFromText(F1_TextBox8.Text)), 0, 0)
                 e.Graphics.DrawString(Pic38Text, drawFont, drawBrush, Convert.ToInt32(F1_NumericUpDown1.Value), Convert.ToInt32(F1_NumericUpDown2.Value))
             Else
                 Dim X38 As Integer = Convert.ToInt32(F1_NumericUpDown3.Value)
                 Dim Y38 As Integer = Convert.ToInt32(F1_NumericUpDown4.Value)
-                Dim ADD_DrawBrush As New SolidBrush(Color.FromName(F1_TextBox9.Text))
+                Dim ADD_DrawBrush As New SolidBrush(ColorFromText(F1_TextBox9.Text))
                 For j As Integer = -X38 To X38
                     For j2 As Integer = -X38 To X38
                         e.Graphics.DrawString(Pic38Text, drawFont, ADD_DrawBrush, 2 + j, 2 + j2)
@@ -909,7 +909,7 @@ Partial Public Class Form1
             If H1_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If H1_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(H1_TextBox1.Text, Convert.ToSingle(H1_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(H1_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(H1_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             H1_TextBox1.Text = FontDialog1.Font.Name
             H1_TextBox2.Text = FontDialog1.Font.Size.ToString
@@ -1021,7 +1021,7 @@ Partial Public Class Form1
             If H2_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If H2_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(H2_TextBox1.Text, Convert.ToSingle(H2_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(H2_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(H2_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             H2_TextBox1.Text = FontDialog1.Font.Name
             H2_TextBox2.Text = FontDialog1.Font.Size.ToString
@@ -1137,7 +1137,7 @@ Partial Public Class Form1
             If F1_TextBox5.Text = "True" Then fs = fs Or FontStyle.Italic
             If F1_TextBox6.Text = "True" Then fs = fs Or FontStyle.Underline
             FontDialog1.Font = New Font(F1_TextBox1.Text, Convert.ToSingle(F1_TextBox2.Text), fs)
-            FontDialog1.Color = Color.FromName(F1_TextBox3.Text)
+            FontDialog1.Color = ColorFromText(F1_TextBox3.Text)
             If FontDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
             F1_TextBox1.Text = FontDialog1.Font.Name
             F1_TextBox2.Text = FontDialog1.Font.Size.ToString

@@ -207,7 +207,7 @@ Partial Public Class Form1
 
             ' Color.FromName only resolves known names, which is why the colour pickers map hex
             ' names to names first.
-            frmNewFont.Color = Color.FromName(ftColor)
+            frmNewFont.Color = ColorFromText(ftColor)
             frmNewFont.ShowColor = True
 
             Dim dResult As DialogResult = frmNewFont.ShowDialog()
@@ -284,11 +284,11 @@ Partial Public Class Form1
             Dim f1 As Font = New Font(ftName, ftSize, fs)
 
             ftColor = ALL_TextBox3.Text
-            Dim b As SolidBrush = New SolidBrush(Color.FromName(ftColor))
+            Dim b As SolidBrush = New SolidBrush(ColorFromText(ftColor))
             ' ALL_TextBox8 holds the shadow colour set through Button26. ALL_TextBox3 holds the
             ' text colour.
             ftColor = ALL_TextBox8.Text
-            Dim bb As SolidBrush = New SolidBrush(Color.FromName(ftColor))
+            Dim bb As SolidBrush = New SolidBrush(ColorFromText(ftColor))
             ' Offsets always come from NumericUpDown1/2, even while ALL_CheckBox2 shows set 3/4.
             ' Convert.ToInt32 on a Decimal rounds half to even, so 2.5 gives 2 and 3.5 gives 4.
             Dim intX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
