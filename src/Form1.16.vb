@@ -87,7 +87,7 @@ Partial Public Class Form1
                     TextBox213.Text = "Skyblue"
                 End If
                 If TextBox213.Text = "ff004080" Then
-                    TextBox213.Text = "DarkBlue"
+                    TextBox213.Text = "Navy"
                 End If
                 If TextBox213.Text = "ff408080" Then
                     TextBox213.Text = "DarkOliveGreen"

@@ -28,7 +28,7 @@ Partial Public Class Form1
                 If TextBox211.Text = "ff008040" Then TextBox211.Text = "Teal" 'Teal
                 If TextBox211.Text = "ff004040" Then TextBox211.Text = "Black"
                 If TextBox211.Text = "ff80ffff" Then TextBox211.Text = "Skyblue"
-                If TextBox211.Text = "ff004080" Then TextBox211.Text = "DarkGreen"
+                If TextBox211.Text = "ff004080" Then TextBox211.Text = "Navy"
                 If TextBox211.Text = "ff408080" Then TextBox211.Text = "DarkOliveGreen" 'DarkOliveGreen
                 If TextBox211.Text = "ff0080ff" Then TextBox211.Text = "Blue"
                 If TextBox211.Text = "ff0080c0" Then TextBox211.Text = "DeepSkyBlue" 'DeepSkyBlue
@@ -439,7 +439,7 @@ Partial Public Class Form1
                 If TextBox212.Text = "ff008040" Then TextBox212.Text = "Teal" 'Teal
                 If TextBox212.Text = "ff004040" Then TextBox212.Text = "Black"
                 If TextBox212.Text = "ff80ffff" Then TextBox212.Text = "Skyblue"
-                If TextBox212.Text = "ff004080" Then TextBox212.Text = "DarkGreen"
+                If TextBox212.Text = "ff004080" Then TextBox212.Text = "Navy"
                 If TextBox212.Text = "ff408080" Then TextBox212.Text = "DarkOliveGreen" 'DarkOliveGreen
                 If TextBox212.Text = "ff0080ff" Then TextBox212.Text = "Blue"
                 If TextBox212.Text = "ff0080c0" Then TextBox212.Text = "DeepSkyBlue" 'DeepSkyBlue

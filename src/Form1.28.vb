@@ -383,7 +383,7 @@ Partial Public Class Form1
                 If ALL_TextBox8.Text = "ff008040" Then ALL_TextBox8.Text = "Teal"
                 If ALL_TextBox8.Text = "ff004040" Then ALL_TextBox8.Text = "Black"
                 If ALL_TextBox8.Text = "ff80ffff" Then ALL_TextBox8.Text = "Skyblue"
-                If ALL_TextBox8.Text = "ff004080" Then ALL_TextBox8.Text = "DarkGreen"
+                If ALL_TextBox8.Text = "ff004080" Then ALL_TextBox8.Text = "Navy"
                 If ALL_TextBox8.Text = "ff408080" Then ALL_TextBox8.Text = "DarkOliveGreen"
                 If ALL_TextBox8.Text = "ff0080ff" Then ALL_TextBox8.Text = "Blue"
                 If ALL_TextBox8.Text = "ff0080c0" Then ALL_TextBox8.Text = "DeepSkyBlue"

@@ -206,7 +206,7 @@ Partial Public Class Form1
                     Rem_TextBox8.Text = "Skyblue"
                 End If
                 If Rem_TextBox8.Text = "ff004080" Then
-                    Rem_TextBox8.Text = "DarkGreen"
+                    Rem_TextBox8.Text = "Navy"
                 End If
                 If Rem_TextBox8.Text = "ff408080" Then
                     Rem_TextBox8.Text = "DarkOliveGreen"
@@ -329,7 +329,7 @@ Partial Public Class Form1
                     Rem_TextBox9.Text = "Skyblue"
                 End If
                 If Rem_TextBox9.Text = "ff004080" Then
-                    Rem_TextBox9.Text = "DarkGreen"
+                    Rem_TextBox9.Text = "Navy"
                 End If
                 If Rem_TextBox9.Text = "ff408080" Then
                     Rem_TextBox9.Text = "DarkOliveGreen"
@@ -592,7 +592,7 @@ Partial Public Class Form1
                     Rem_TextBox8.Text = "Skyblue"
                 End If
                 If Rem_TextBox8.Text = "ff004080" Then
-                    Rem_TextBox8.Text = "DarkGreen"
+                    Rem_TextBox8.Text = "Navy"
                 End If
                 If Rem_TextBox8.Text = "ff408080" Then
                     Rem_TextBox8.Text = "DarkOliveGreen"

@@ -39,7 +39,7 @@ Partial Public Class Form1
 
                 If Rem_TextBox9.Text = "ff80ffff" Then Rem_TextBox9.Text = "Skyblue"
 
-                If Rem_TextBox9.Text = "ff004080" Then Rem_TextBox9.Text = "DarkGreen"
+                If Rem_TextBox9.Text = "ff004080" Then Rem_TextBox9.Text = "Navy"
                 If Rem_TextBox9.Text = "ff408080" Then Rem_TextBox9.Text = "DarkOliveGreen"
 
                 If Rem_TextBox9.Text = "ff0080ff" Then Rem_TextBox9.Text = "Blue"
@@ -614,7 +614,7 @@ Partial Public Class Form1
                 If Rig_TextBox8.Text = "ff008040" Then Rig_TextBox8.Text = "Teal"
                 If Rig_TextBox8.Text = "ff004040" Then Rig_TextBox8.Text = "Black"
                 If Rig_TextBox8.Text = "ff80ffff" Then Rig_TextBox8.Text = "Skyblue"
-                If Rig_TextBox8.Text = "ff004080" Then Rig_TextBox8.Text = "DarkGreen"
+                If Rig_TextBox8.Text = "ff004080" Then Rig_TextBox8.Text = "Navy"
                 If Rig_TextBox8.Text = "ff408080" Then Rig_TextBox8.Text = "DarkOliveGreen"
                 If Rig_TextBox8.Text = "ff0080ff" Then Rig_TextBox8.Text = "Blue"
                 If Rig_TextBox8.Text = "ff0080c0" Then Rig_TextBox8.Text = "DeepSkyBlue"
@@ -657,7 +657,7 @@ Partial Public Class Form1
                 If Rig_TextBox9.Text = "ff008040" Then Rig_TextBox9.Text = "Teal"
                 If Rig_TextBox9.Text = "ff004040" Then Rig_TextBox9.Text = "Black"
                 If Rig_TextBox9.Text = "ff80ffff" Then Rig_TextBox9.Text = "Skyblue"
-                If Rig_TextBox9.Text = "ff004080" Then Rig_TextBox9.Text = "DarkGreen"
+                If Rig_TextBox9.Text = "ff004080" Then Rig_TextBox9.Text = "Navy"
                 If Rig_TextBox9.Text = "ff408080" Then Rig_TextBox9.Text = "DarkOliveGreen"
                 If Rig_TextBox9.Text = "ff0080ff" Then Rig_TextBox9.Text = "Blue"
                 If Rig_TextBox9.Text = "ff0080c0" Then Rig_TextBox9.Text = "DeepSkyBlue"

@@ -32,7 +32,7 @@ Partial Public Class Form1
                 If ALL_TextBox9.Text = "ff008040" Then ALL_TextBox9.Text = "Teal"                       '0_128_64
                 If ALL_TextBox9.Text = "ff004040" Then ALL_TextBox9.Text = "Black"                      '0_64_64
                 If ALL_TextBox9.Text = "ff80ffff" Then ALL_TextBox9.Text = "Skyblue"                    '128_255_255
-                If ALL_TextBox9.Text = "ff004080" Then ALL_TextBox9.Text = "DarkGreen"                  '0_64_128 
+                If ALL_TextBox9.Text = "ff004080" Then ALL_TextBox9.Text = "Navy"                  '0_64_128 
                 If ALL_TextBox9.Text = "ff408080" Then ALL_TextBox9.Text = "DarkOliveGreen"             '64_128_128
                 If ALL_TextBox9.Text = "ff0080ff" Then ALL_TextBox9.Text = "Blue"                       '0_128_255  
                 If ALL_TextBox9.Text = "ff0080c0" Then ALL_TextBox9.Text = "DeepSkyBlue"                '0_128_192
@@ -387,7 +387,7 @@ Partial Public Class Form1
                 If ALL_TextBox8.Text = "ff008040" Then ALL_TextBox8.Text = "Teal"                       '0_128_64
                 If ALL_TextBox8.Text = "ff004040" Then ALL_TextBox8.Text = "Black"                      '0_64_64
                 If ALL_TextBox8.Text = "ff80ffff" Then ALL_TextBox8.Text = "Skyblue"                    '128_255_255
-                If ALL_TextBox8.Text = "ff004080" Then ALL_TextBox8.Text = "DarkGreen"                  '0_64_128 
+                If ALL_TextBox8.Text = "ff004080" Then ALL_TextBox8.Text = "Navy"                  '0_64_128 
                 If ALL_TextBox8.Text = "ff408080" Then ALL_TextBox8.Text = "DarkOliveGreen"             '64_128_128
                 If ALL_TextBox8.Text = "ff0080ff" Then ALL_TextBox8.Text = "Blue"                       '0_128_255  
                 If ALL_TextBox8.Text = "ff0080c0" Then ALL_TextBox8.Text = "DeepSkyBlue"                '0_128_192
