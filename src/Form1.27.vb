@@ -391,9 +391,9 @@ Partial Public Class Form1
             If Conf_TextBox6.Text = "True" Then EDFontStyle = EDFontStyle Or FontStyle.Underline Else EDFontStyle = EDFontStyle And Not FontStyle.Underline '底限 Or+Not -Delete
 
             Dim ED_FontName As String = Conf_TextBox1.Text '字型名稱
-            ' Empty or non-numeric size text throws, and the catch shows a message on every
-            ' repaint.
-            Dim ED_FontSize As Single = Convert.ToSingle(Conf_TextBox2.Text) '字型大小() 導入值-Conf_TextBox2
+            ' Empty, non-numeric or non-positive size text ends this paint without a message.
+            Dim ED_FontSize As Single '字型大小() 導入值-Conf_TextBox2
+            If Not Single.TryParse(Conf_TextBox2.Text, ED_FontSize) OrElse ED_FontSize <= 0 Then Exit Sub
             Dim drawFont As New Font(ED_FontName, ED_FontSize, EDFontStyle)
             ' An unknown colour name yields a colour with all ARGB zero, so that text layer draws
             ' nothing.
@@ -491,7 +491,9 @@ Partial Public Class Form1
             If My_TextBox4.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Bold
             If My_TextBox5.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Italic
             If My_TextBox6.Text = "True" Then Pic5FontStyle = Pic5FontStyle Or FontStyle.Underline
-            Dim drawFont As New Font(My_TextBox1.Text, Convert.ToSingle(My_TextBox2.Text), Pic5FontStyle)
+            Dim fontSize As Single
+            If Not Single.TryParse(My_TextBox2.Text, fontSize) OrElse fontSize <= 0 Then Exit Sub
+            Dim drawFont As New Font(My_TextBox1.Text, fontSize, Pic5FontStyle)
             Dim drawBrush As New SolidBrush(ColorFromText(My_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If My_CheckBox2.Checked = False Then
@@ -553,7 +555,9 @@ Partial Public Class Form1
             If Ur_TextBox4.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Bold
             If Ur_TextBox5.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Italic
             If Ur_TextBox6.Text = "True" Then Pic6FontStyle = Pic6FontStyle Or FontStyle.Underline
-            Dim drawFont As New Font(Ur_TextBox1.Text, Convert.ToSingle(Ur_TextBox2.Text), Pic6FontStyle)
+            Dim fontSize As Single
+            If Not Single.TryParse(Ur_TextBox2.Text, fontSize) OrElse fontSize <= 0 Then Exit Sub
+            Dim drawFont As New Font(Ur_TextBox1.Text, fontSize, Pic6FontStyle)
             Dim drawBrush As New SolidBrush(ColorFromText(Ur_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If Ur_CheckBox2.Checked = False Then

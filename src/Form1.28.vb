@@ -17,9 +17,10 @@ Partial Public Class Form1
 
             Dim aa1 As String = ALL_TextBox1.Text
             ' The size text is parsed with the current culture, the same way Pic10b_Click writes
-            ' it with Size.ToString. Empty or non-numeric text, or a size of zero or less, throws
-            ' and ends in the Catch below.
-            Dim aa2 As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            ' it with Size.ToString. Empty or non-numeric text, or a size of zero or less, ends
+            ' this paint without a message.
+            Dim aa2 As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, aa2) OrElse aa2 <= 0 Then Exit Sub
             Dim bb As Font = New Font(aa1, aa2, aa)
             Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -89,7 +90,8 @@ Partial Public Class Form1
             If ALL_TextBox6.Text = "True" Then aa = aa Or FontStyle.Underline Else aa = aa And Not (FontStyle.Underline)
 
             Dim aa1 As String = ALL_TextBox1.Text
-            Dim aa2 As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim aa2 As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, aa2) OrElse aa2 <= 0 Then Exit Sub
             Dim bb As Font = New Font(aa1, aa2, aa)
             Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))

@@ -241,9 +241,10 @@ Partial Public Class Form1
             If ALL_TextBox6.Text = "True" Then FS = FS Or FontStyle.Underline Else FS = FS And Not FontStyle.Underline
 
             Dim FName As String = ALL_TextBox1.Text
-            ' An empty or non-numeric size text throws here. The catch below then reports it in a
-            ' message box, and the caption is not drawn.
-            Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            ' An empty, non-numeric or non-positive size ends this paint here, without a message
+            ' box, and the caption is not drawn.
+            Dim FSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FSize) OrElse FSize <= 0 Then Exit Sub
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -338,7 +339,8 @@ Partial Public Class Form1
             If ALL_TextBox6.Text = "True" Then FS = FS Or FontStyle.Underline Else FS = FS And Not FontStyle.Underline
 
             Dim FName As String = ALL_TextBox1.Text
-            Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FSize) OrElse FSize <= 0 Then Exit Sub
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -482,7 +484,8 @@ Partial Public Class Form1
             If ALL_TextBox6.Text = "True" Then FS = FS Or FontStyle.Underline Else FS = FS And Not FontStyle.Underline
 
             Dim FName As String = ALL_TextBox1.Text
-            Dim FSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FSize) OrElse FSize <= 0 Then Exit Sub
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))

@@ -34,10 +34,10 @@ Partial Public Class Form1
             ' Despite its name, this holds the font family name. The caption itself comes from
             ' TextBox7.
             Dim DrawString As String = ALL_TextBox1.Text
-            ' Empty or non-numeric size text throws here, and a size of zero or less throws in the
-            ' Font constructor. Either way the catch below skips both the drawing and the
-            ' resizing.
-            Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            ' Empty or non-numeric size text, or a size of zero or less, ends this paint here,
+            ' which skips both the drawing and the resizing.
+            Dim DrawSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             ' Color.FromName returns a fully transparent color (all ARGB components zero) for any
             ' name it does not know, so a mistyped color draws nothing instead of failing.
@@ -223,7 +223,8 @@ Partial Public Class Form1
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
             Dim DrawString As String = ALL_TextBox1.Text
-            Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim DrawSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -286,7 +287,8 @@ Partial Public Class Form1
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
             Dim DrawString As String = ALL_TextBox1.Text
-            Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim DrawSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -423,7 +425,8 @@ Partial Public Class Form1
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
             Dim DrawString As String = ALL_TextBox1.Text
-            Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim DrawSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -487,7 +490,8 @@ Partial Public Class Form1
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
             Dim DrawString As String = ALL_TextBox1.Text
-            Dim DrawSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim DrawSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))

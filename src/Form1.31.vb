@@ -82,9 +82,10 @@ Partial Public Class Form1
                 f_Styles = f_Styles And Not FontStyle.Underline
             End If
             Dim f_FontName As String = ALL_TextBox1.Text
-            ' An empty or non-numeric size throws here. The catch then ends this paint, so nothing
+            ' An empty, non-numeric or non-positive size ends this paint here, so nothing
             ' is drawn and the box keeps its old size.
-            Dim f_SizeInPoint As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim f_SizeInPoint As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, f_SizeInPoint) OrElse f_SizeInPoint <= 0 Then Exit Sub
             Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_Styles)
             ' Color.FromName returns a colour with all channels zero for a name it does not know.
             ' Such a colour draws nothing, so a misspelt colour leaves the text invisible.
@@ -170,7 +171,8 @@ Partial Public Class Form1
                 f_Styles = f_Styles And Not FontStyle.Underline
             End If
             Dim f_FontName As String = ALL_TextBox1.Text
-            Dim f_SizeInPoint As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim f_SizeInPoint As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, f_SizeInPoint) OrElse f_SizeInPoint <= 0 Then Exit Sub
             Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_Styles)
             Dim f_SolidBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim f_shadowBrush As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
@@ -332,7 +334,8 @@ Partial Public Class Form1
                     f_styles = f_styles And Not FontStyle.Underline
                 End If
                 Dim f_FontName As String = Rem_TextBox1.Text
-                Dim f_SizeInPoint As Single = Convert.ToSingle(Rem_TextBox2.Text)
+                Dim f_SizeInPoint As Single
+                If Not Single.TryParse(Rem_TextBox2.Text, f_SizeInPoint) OrElse f_SizeInPoint <= 0 Then Exit Sub
                 Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_styles)
                 Dim f_SolidBrush As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
                 Dim f_shadowBrush As New SolidBrush(ColorFromText(Rem_TextBox8.Text))
@@ -406,7 +409,8 @@ Partial Public Class Form1
                     f_styles = f_styles And Not FontStyle.Underline
                 End If
                 Dim f_FontName As String = Rem_TextBox1.Text
-                Dim f_SizeInPoint As Single = Convert.ToSingle(Rem_TextBox2.Text)
+                Dim f_SizeInPoint As Single
+                If Not Single.TryParse(Rem_TextBox2.Text, f_SizeInPoint) OrElse f_SizeInPoint <= 0 Then Exit Sub
                 Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_styles)
                 Dim f_SolidBrush As New SolidBrush(ColorFromText(Rem_TextBox3.Text))
                 Dim f_shadowBrush As New SolidBrush(ColorFromText(Rem_TextBox8.Text))

@@ -204,10 +204,10 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName_12 As String = Rig_TextBox1.Text
-                ' A size that is not a number ends this paint, and nothing
+                ' A size that is not a positive number ends this paint, and nothing
                 ' further is drawn or resized on it.
                 Dim FontSize_12 As Single
-                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
+                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) OrElse FontSize_12 <= 0 Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
                     (ColorFromText(Rig_TextBox3.Text))
@@ -302,7 +302,7 @@ Partial Public Class Form1
 
                 Dim FontName_12 As String = Rig_TextBox1.Text
                 Dim FontSize_12 As Single
-                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) Then Exit Sub
+                If Not Single.TryParse(Rig_TextBox2.Text, FontSize_12) OrElse FontSize_12 <= 0 Then Exit Sub
                 Dim fnt_ As New Font(FontName_12, FontSize_12, Style_)
                 Dim pencil_12 As New System.Drawing.SolidBrush _
                     (ColorFromText(Rig_TextBox3.Text))

@@ -429,7 +429,8 @@ Partial Public Class Form1
 
                 '=========================================================================================================================================================
                 Dim fontFamily As String = Qth_TextBox1.Text
-                Dim emSize As Single = Convert.ToSingle(Qth_TextBox2.Text)
+                Dim emSize As Single
+                If Not Single.TryParse(Qth_TextBox2.Text, emSize) OrElse emSize <= 0 Then Exit Sub
                 Dim Fontname As New Font(fontFamily, emSize, fs1)
 
                 Dim black As New SolidBrush(ColorFromText(Qth_TextBox3.Text))

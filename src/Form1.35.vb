@@ -146,7 +146,8 @@ Partial Public Class Form1
         If ALL_TextBox4.Text = "True" Then QslStyle = QslStyle Or FontStyle.Bold
         If ALL_TextBox5.Text = "True" Then QslStyle = QslStyle Or FontStyle.Italic
         If ALL_TextBox6.Text = "True" Then QslStyle = QslStyle Or FontStyle.Underline
-        Dim QslSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+        Dim QslSize As Single
+        If Not Single.TryParse(ALL_TextBox2.Text, QslSize) OrElse QslSize <= 0 Then Exit Sub
         Dim drawFont As New Font(ALL_TextBox1.Text, QslSize, QslStyle)
         Dim drawBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
         Gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -212,9 +213,10 @@ Partial Public Class Form1
 
 
                 Dim Pic34_fontnm As String = ALL_TextBox1.Text
-                ' Non-numeric or empty size text makes Convert.ToSingle throw. The Catch below
-                ' then reports it, and nothing more is drawn in this paint.
-                Dim Pic34_fontsz As Single = Convert.ToSingle(ALL_TextBox2.Text)
+                ' Non-numeric, empty or non-positive size text ends this paint here, and
+                ' nothing more is drawn in it.
+                Dim Pic34_fontsz As Single
+                If Not Single.TryParse(ALL_TextBox2.Text, Pic34_fontsz) OrElse Pic34_fontsz <= 0 Then Exit Sub
                 Dim Pic34_fnt As New Font(Pic34_fontnm, Pic34_fontsz, Pic34_fontst)
                 ' Color.FromName with an unrecognised name gives a colour whose components are all
                 ' zero, so that brush draws nothing visible.
@@ -315,7 +317,8 @@ Partial Public Class Form1
 
 
                 Dim Pic35_fontnm As String = ALL_TextBox1.Text
-                Dim Pic35_fontsz As Single = Convert.ToSingle(ALL_TextBox2.Text)
+                Dim Pic35_fontsz As Single
+                If Not Single.TryParse(ALL_TextBox2.Text, Pic35_fontsz) OrElse Pic35_fontsz <= 0 Then Exit Sub
                 Dim Pic35_fnt As New Font(Pic35_fontnm, Pic35_fontsz, Pic35_fontst)
 
                 Dim myBrushbk35 As New SolidBrush(ColorFromText(ALL_TextBox3.Text)) '背景
@@ -582,7 +585,8 @@ Partial Public Class Form1
 
 
                 Dim Pic33_fontnm As String = H1_TextBox1.Text
-                Dim Pic33_fontsz As Single = Convert.ToSingle(H1_TextBox2.Text)
+                Dim Pic33_fontsz As Single
+                If Not Single.TryParse(H1_TextBox2.Text, Pic33_fontsz) OrElse Pic33_fontsz <= 0 Then Exit Sub
                 Dim Pic33_fnt As New Font(Pic33_fontnm, Pic33_fontsz, Pic33_fontst)
                 Dim myBrushbk33 As New SolidBrush(ColorFromText(H1_TextBox3.Text)) '背景
                 Dim myBrushhw33 As New SolidBrush(ColorFromText(H1_TextBox8.Text))
@@ -681,7 +685,9 @@ Partial Public Class Form1
             If H2_TextBox4.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Bold
             If H2_TextBox5.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Italic
             If H2_TextBox6.Text = "True" Then Pic36FontStyle = Pic36FontStyle Or FontStyle.Underline
-            Dim drawFont As New Font(H2_TextBox1.Text, Convert.ToSingle(H2_TextBox2.Text), Pic36FontStyle)
+            Dim fontSize As Single
+            If Not Single.TryParse(H2_TextBox2.Text, fontSize) OrElse fontSize <= 0 Then Exit Sub
+            Dim drawFont As New Font(H2_TextBox1.Text, fontSize, Pic36FontStyle)
             Dim drawBrush As New SolidBrush(ColorFromText(H2_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If HQ2_CheckBox2.Checked = False Then
@@ -743,7 +749,9 @@ Partial Public Class Form1
             If ALL_TextBox4.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Bold
             If ALL_TextBox5.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Italic
             If ALL_TextBox6.Text = "True" Then Pic37FontStyle = Pic37FontStyle Or FontStyle.Underline
-            Dim drawFont As New Font(ALL_TextBox1.Text, Convert.ToSingle(ALL_TextBox2.Text), Pic37FontStyle)
+            Dim fontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, fontSize) OrElse fontSize <= 0 Then Exit Sub
+            Dim drawFont As New Font(ALL_TextBox1.Text, fontSize, Pic37FontStyle)
             Dim drawBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If ALL_CheckBox2.Checked = False Then
@@ -805,7 +813,9 @@ Partial Public Class Form1
             If F1_TextBox4.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Bold
             If F1_TextBox5.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Italic
             If F1_TextBox6.Text = "True" Then Pic38FontStyle = Pic38FontStyle Or FontStyle.Underline
-            Dim drawFont As New Font(F1_TextBox1.Text, Convert.ToSingle(F1_TextBox2.Text), Pic38FontStyle)
+            Dim fontSize As Single
+            If Not Single.TryParse(F1_TextBox2.Text, fontSize) OrElse fontSize <= 0 Then Exit Sub
+            Dim drawFont As New Font(F1_TextBox1.Text, fontSize, Pic38FontStyle)
             Dim drawBrush As New SolidBrush(ColorFromText(F1_TextBox3.Text))
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             If F1_CheckBox2.Checked = False Then

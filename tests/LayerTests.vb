@@ -142,6 +142,13 @@ Public Class LayerTests
                            Assert.InRange(F1.PictureBox31.Width, CInt(g.MeasureString("1234567", fnt).Width + 3) - 2, CInt(g.MeasureString("1234567", fnt).Width + 3) + 2)
                        End Using
                        Assert.True(F1.PictureBox31.Width > F1.PictureBox30.Width, "the box does not follow its text")
+                       ' An emptied size box ends the paint quietly, with no message box on each repaint.
+                       F1.ALL_TextBox2.Text = ""
+                       For Each p In {F1.PictureBox31, F1.PictureBox22}
+                           Using bmp As New Bitmap(600, 100)
+                               p.DrawToBitmap(bmp, New Rectangle(0, 0, 600, 100))
+                           End Using
+                       Next
                    Finally
                        F1.ALL_TextBox1.Text = old(0) : F1.ALL_TextBox2.Text = old(1) : F1.ALL_TextBox3.Text = old(2)
                        F1.TextBox122.Text = old(3) : F1.TextBox123.Text = old(4)
