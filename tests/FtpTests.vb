@@ -1,4 +1,4 @@
-' Issue 9: the FTP upload (Button51) and Form2's MyQSL list/save/delete against the FTP server on
+' The FTP upload (Button51) and Form2's MyQSL list/save/delete against the FTP server on
 ' 127.0.0.1:2121 (user/password qslp, root FTP_DIR or /tmp/ftproot) that .ci/run starts.
 Imports System.Reflection
 

@@ -1,4 +1,4 @@
-' Issue 7: the jobs that the restored Handles clauses make reachable, each run as a user runs it.
+' The jobs that Form1's buttons, timers and handlers start, each run as a user runs it.
 Public Class JobTests
     Private Shared ReadOnly Release As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
 
