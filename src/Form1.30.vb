@@ -228,12 +228,16 @@ Partial Public Class Form1
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0
+            Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox106.Text, myFont, BacColor1, 0, 0)
                 e.Graphics.DrawString(TextBox106.Text, myFont, myColor, CSng(xx), CSng(yy))
+                ExtraX = Math.Max(xx, 0)
+                ExtraY = Math.Max(yy, 0)
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
@@ -249,16 +253,26 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox106.Text, myFont1, myColor, CSng(xx + BigZ), CSng(yy + BigZ))
                 End Using
+                BacColor.Dispose()
+                ExtraX = xx + Math.Max(Math.Max(BigM, BigZ), 0)
+                ExtraY = yy + Math.Max(Math.Max(BigM, BigZ), 0)
             End If
-            Dim Test As New Font(DrawString, DrawSize)
+            myFont.Dispose()
+            myColor.Dispose()
+            BacColor1.Dispose()
+            Dim Test As New Font(DrawString, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
             Dim gggg As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
             g.DrawString(TextBox106.Text, Test, Brushes.Black, 0, 0, gggg)
             Dim s0 As SizeF = g.MeasureString(TextBox106.Text, Test, myWidth, gggg)
-            PictureBox16.Width = s0.Width + 3
-            PictureBox16.Height = s0.Height + 3
+            Test.Dispose()
+            g.Dispose()
+            img0.Dispose()
+            gggg.Dispose()
+            PictureBox16.Width = s0.Width + 3 + ExtraX
+            PictureBox16.Height = s0.Height + 3 + ExtraY
             PictureBox16.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox16.Paint" + vbCrLf + "Error:" + ex.Message)
@@ -292,12 +306,16 @@ Partial Public Class Form1
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0
+            Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox8.Text, myFont, BacColor1, 0, 0)
                 e.Graphics.DrawString(TextBox8.Text, myFont, myColor, CSng(xx), CSng(yy))
+                ExtraX = Math.Max(xx, 0)
+                ExtraY = Math.Max(yy, 0)
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
@@ -313,16 +331,26 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox8.Text, myFont1, myColor, CSng(xx + BigZ), CSng(yy + BigZ))
                 End Using
+                BacColor.Dispose()
+                ExtraX = xx + Math.Max(Math.Max(BigM, BigZ), 0)
+                ExtraY = yy + Math.Max(Math.Max(BigM, BigZ), 0)
             End If
-            Dim Test As New Font(DrawString, DrawSize)
+            myFont.Dispose()
+            myColor.Dispose()
+            BacColor1.Dispose()
+            Dim Test As New Font(DrawString, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
             Dim gggg As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
             g.DrawString(TextBox8.Text, Test, Brushes.Black, 0, 0, gggg)
             Dim s0 As SizeF = g.MeasureString(TextBox8.Text, Test, myWidth, gggg)
-            PictureBox17.Width = s0.Width + 3
-            PictureBox17.Height = s0.Height + 3
+            Test.Dispose()
+            g.Dispose()
+            img0.Dispose()
+            gggg.Dispose()
+            PictureBox17.Width = s0.Width + 3 + ExtraX
+            PictureBox17.Height = s0.Height + 3 + ExtraY
             PictureBox17.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox17.Paint" + vbCrLf + "Error:" + ex.Message)
@@ -430,12 +458,16 @@ Partial Public Class Form1
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0
+            Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox110.Text, myFont, BacColor1, 0, 0)
                 e.Graphics.DrawString(TextBox110.Text, myFont, myColor, CSng(xx), CSng(yy))
+                ExtraX = Math.Max(xx, 0)
+                ExtraY = Math.Max(yy, 0)
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
@@ -451,16 +483,26 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox110.Text, myFont1, myColor, CSng(xx + BigZ), CSng(yy + BigZ))
                 End Using
+                BacColor.Dispose()
+                ExtraX = xx + Math.Max(Math.Max(BigM, BigZ), 0)
+                ExtraY = yy + Math.Max(Math.Max(BigM, BigZ), 0)
             End If
-            Dim Test As New Font(DrawString, DrawSize)
+            myFont.Dispose()
+            myColor.Dispose()
+            BacColor1.Dispose()
+            Dim Test As New Font(DrawString, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
             Dim gggg As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
             g.DrawString(TextBox110.Text, Test, Brushes.Black, 0, 0, gggg)
             Dim s0 As SizeF = g.MeasureString(TextBox110.Text, Test, myWidth, gggg)
-            PictureBox20.Width = s0.Width + 3
-            PictureBox20.Height = s0.Height + 3
+            Test.Dispose()
+            g.Dispose()
+            img0.Dispose()
+            gggg.Dispose()
+            PictureBox20.Width = s0.Width + 3 + ExtraX
+            PictureBox20.Height = s0.Height + 3 + ExtraY
             PictureBox20.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox20.Paint" + vbCrLf + "Error:" + ex.Message)
@@ -495,12 +537,16 @@ Partial Public Class Form1
             Dim myFont As New Font(DrawString, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0
+            Dim ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim xx As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim yy As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox4.Text, myFont, BacColor1, 0, 0)
                 e.Graphics.DrawString(TextBox4.Text, myFont, myColor, CSng(xx), CSng(yy))
+                ExtraX = Math.Max(xx, 0)
+                ExtraY = Math.Max(yy, 0)
             Else
                 Dim xx As Integer = 2
                 Dim yy As Integer = 2
@@ -516,18 +562,28 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox4.Text, myFont1, myColor, CSng(xx + BigZ), CSng(yy + BigZ))
                 End Using
+                BacColor.Dispose()
+                ExtraX = xx + Math.Max(Math.Max(BigM, BigZ), 0)
+                ExtraY = yy + Math.Max(Math.Max(BigM, BigZ), 0)
             End If
-            Dim Test As New Font(DrawString, DrawSize)
+            myFont.Dispose()
+            myColor.Dispose()
+            BacColor1.Dispose()
+            Dim Test As New Font(DrawString, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
             Dim gggg As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
             g.DrawString(TextBox4.Text, Test, Brushes.Black, 0, 0, gggg)
             Dim s0 As SizeF = g.MeasureString(TextBox4.Text, Test, myWidth, gggg)
+            Test.Dispose()
+            g.Dispose()
+            img0.Dispose()
+            gggg.Dispose()
             ' The width margin is 10 px here, against 3 px in the other labels. The height margin
             ' stays at 3.
-            PictureBox21.Width = s0.Width + 10
-            PictureBox21.Height = s0.Height + 3
+            PictureBox21.Width = s0.Width + 10 + ExtraX
+            PictureBox21.Height = s0.Height + 3 + ExtraY
             PictureBox21.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox21.Paint" + vbCrLf + "Error:" + ex.Message)
