@@ -31,14 +31,13 @@ Partial Public Class Form1
             Else
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
-            ' Despite its name, this holds the font family name. The caption itself comes from
-            ' TextBox7.
-            Dim DrawString As String = ALL_TextBox1.Text
+            ' The caption itself comes from TextBox7.
+            Dim FontName As String = ALL_TextBox1.Text
             ' Empty or non-numeric size text, or a size of zero or less, ends this paint here,
             ' which skips both the drawing and the resizing.
             Dim DrawSize As Single
             If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
-            Dim myFont As New Font(DrawString, DrawSize, Font_Style)
+            Dim myFont As New Font(FontName, DrawSize, Font_Style)
             ' Color.FromName returns a fully transparent color (all ARGB components zero) for any
             ' name it does not know, so a mistyped color draws nothing instead of failing.
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
@@ -67,7 +66,7 @@ Partial Public Class Form1
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                Using myFont1 As New Font(DrawString, DrawSize, Font_Style)
+                Using myFont1 As New Font(FontName, DrawSize, Font_Style)
                     ' Outline pass: the caption is stamped in the outline color at every offset in
                     ' a square of side 2*BigM+1 around (2, 2), and the fill is drawn on top. BigM
                     ' = 2 means 25 draws, so the cost grows with the square of the width. A
@@ -88,19 +87,19 @@ Partial Public Class Form1
             myFont.Dispose()
             myColor.Dispose()
             BacColor1.Dispose()
-            Dim Test As New Font(DrawString, DrawSize, Font_Style)
+            Dim MeasureFont As New Font(FontName, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
-            Dim gggg As New System.Drawing.StringFormat
+            Dim MeasureFormat As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
-            g.DrawString(TextBox7.Text, Test, Brushes.Black, 0, 0, gggg)
+            g.DrawString(TextBox7.Text, MeasureFont, Brushes.Black, 0, 0, MeasureFormat)
             ' Measured with the family, size and style, inside a 580 px layout width. A caption
             ' wider than 580 px wraps, and the box grows in height instead of width.
-            Dim s0 As SizeF = g.MeasureString(TextBox7.Text, Test, myWidth, gggg)
-            Test.Dispose()
+            Dim s0 As SizeF = g.MeasureString(TextBox7.Text, MeasureFont, myWidth, MeasureFormat)
+            MeasureFont.Dispose()
             g.Dispose()
             img0.Dispose()
-            gggg.Dispose()
+            MeasureFormat.Dispose()
             ' Assigning a Single to Width rounds half to even. A measured width of 97.5 plus 3
             ' and no offset gives 100.5, which is stored as 100.
             PictureBox15.Width = s0.Width + 3 + ExtraX
@@ -222,10 +221,10 @@ Partial Public Class Form1
             Else
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
-            Dim DrawString As String = ALL_TextBox1.Text
+            Dim FontName As String = ALL_TextBox1.Text
             Dim DrawSize As Single
             If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
-            Dim myFont As New Font(DrawString, DrawSize, Font_Style)
+            Dim myFont As New Font(FontName, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Dim ExtraX As Integer = 0
@@ -245,7 +244,7 @@ Partial Public Class Form1
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                Using myFont1 As New Font(DrawString, DrawSize, Font_Style)
+                Using myFont1 As New Font(FontName, DrawSize, Font_Style)
                     For myW As Integer = -BigM To BigM
                         For myZ As Integer = -BigM To BigM
                             e.Graphics.DrawString(TextBox106.Text, myFont1, BacColor, CSng(xx + myW), CSng(yy + myZ))
@@ -260,17 +259,17 @@ Partial Public Class Form1
             myFont.Dispose()
             myColor.Dispose()
             BacColor1.Dispose()
-            Dim Test As New Font(DrawString, DrawSize, Font_Style)
+            Dim MeasureFont As New Font(FontName, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
-            Dim gggg As New System.Drawing.StringFormat
+            Dim MeasureFormat As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
-            g.DrawString(TextBox106.Text, Test, Brushes.Black, 0, 0, gggg)
-            Dim s0 As SizeF = g.MeasureString(TextBox106.Text, Test, myWidth, gggg)
-            Test.Dispose()
+            g.DrawString(TextBox106.Text, MeasureFont, Brushes.Black, 0, 0, MeasureFormat)
+            Dim s0 As SizeF = g.MeasureString(TextBox106.Text, MeasureFont, myWidth, MeasureFormat)
+            MeasureFont.Dispose()
             g.Dispose()
             img0.Dispose()
-            gggg.Dispose()
+            MeasureFormat.Dispose()
             PictureBox16.Width = s0.Width + 3 + ExtraX
             PictureBox16.Height = s0.Height + 3 + ExtraY
             PictureBox16.BringToFront()
@@ -300,10 +299,10 @@ Partial Public Class Form1
             Else
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
-            Dim DrawString As String = ALL_TextBox1.Text
+            Dim FontName As String = ALL_TextBox1.Text
             Dim DrawSize As Single
             If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
-            Dim myFont As New Font(DrawString, DrawSize, Font_Style)
+            Dim myFont As New Font(FontName, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Dim ExtraX As Integer = 0
@@ -323,7 +322,7 @@ Partial Public Class Form1
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                Using myFont1 As New Font(DrawString, DrawSize, Font_Style)
+                Using myFont1 As New Font(FontName, DrawSize, Font_Style)
                     For myW As Integer = -BigM To BigM
                         For myZ As Integer = -BigM To BigM
                             e.Graphics.DrawString(TextBox8.Text, myFont1, BacColor, CSng(xx + myW), CSng(yy + myZ))
@@ -338,17 +337,17 @@ Partial Public Class Form1
             myFont.Dispose()
             myColor.Dispose()
             BacColor1.Dispose()
-            Dim Test As New Font(DrawString, DrawSize, Font_Style)
+            Dim MeasureFont As New Font(FontName, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
-            Dim gggg As New System.Drawing.StringFormat
+            Dim MeasureFormat As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
-            g.DrawString(TextBox8.Text, Test, Brushes.Black, 0, 0, gggg)
-            Dim s0 As SizeF = g.MeasureString(TextBox8.Text, Test, myWidth, gggg)
-            Test.Dispose()
+            g.DrawString(TextBox8.Text, MeasureFont, Brushes.Black, 0, 0, MeasureFormat)
+            Dim s0 As SizeF = g.MeasureString(TextBox8.Text, MeasureFont, myWidth, MeasureFormat)
+            MeasureFont.Dispose()
             g.Dispose()
             img0.Dispose()
-            gggg.Dispose()
+            MeasureFormat.Dispose()
             PictureBox17.Width = s0.Width + 3 + ExtraX
             PictureBox17.Height = s0.Height + 3 + ExtraY
             PictureBox17.BringToFront()
@@ -452,10 +451,10 @@ Partial Public Class Form1
             Else
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
-            Dim DrawString As String = ALL_TextBox1.Text
+            Dim FontName As String = ALL_TextBox1.Text
             Dim DrawSize As Single
             If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
-            Dim myFont As New Font(DrawString, DrawSize, Font_Style)
+            Dim myFont As New Font(FontName, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Dim ExtraX As Integer = 0
@@ -475,7 +474,7 @@ Partial Public Class Form1
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                Using myFont1 As New Font(DrawString, DrawSize, Font_Style)
+                Using myFont1 As New Font(FontName, DrawSize, Font_Style)
                     For myW As Integer = -BigM To BigM
                         For myZ As Integer = -BigM To BigM
                             e.Graphics.DrawString(TextBox110.Text, myFont1, BacColor, CSng(xx + myW), CSng(yy + myZ))
@@ -490,17 +489,17 @@ Partial Public Class Form1
             myFont.Dispose()
             myColor.Dispose()
             BacColor1.Dispose()
-            Dim Test As New Font(DrawString, DrawSize, Font_Style)
+            Dim MeasureFont As New Font(FontName, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
-            Dim gggg As New System.Drawing.StringFormat
+            Dim MeasureFormat As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
-            g.DrawString(TextBox110.Text, Test, Brushes.Black, 0, 0, gggg)
-            Dim s0 As SizeF = g.MeasureString(TextBox110.Text, Test, myWidth, gggg)
-            Test.Dispose()
+            g.DrawString(TextBox110.Text, MeasureFont, Brushes.Black, 0, 0, MeasureFormat)
+            Dim s0 As SizeF = g.MeasureString(TextBox110.Text, MeasureFont, myWidth, MeasureFormat)
+            MeasureFont.Dispose()
             g.Dispose()
             img0.Dispose()
-            gggg.Dispose()
+            MeasureFormat.Dispose()
             PictureBox20.Width = s0.Width + 3 + ExtraX
             PictureBox20.Height = s0.Height + 3 + ExtraY
             PictureBox20.BringToFront()
@@ -531,10 +530,10 @@ Partial Public Class Form1
             Else
                 Font_Style = Font_Style And Not FontStyle.Underline
             End If
-            Dim DrawString As String = ALL_TextBox1.Text
+            Dim FontName As String = ALL_TextBox1.Text
             Dim DrawSize As Single
             If Not Single.TryParse(ALL_TextBox2.Text, DrawSize) OrElse DrawSize <= 0 Then Exit Sub
-            Dim myFont As New Font(DrawString, DrawSize, Font_Style)
+            Dim myFont As New Font(FontName, DrawSize, Font_Style)
             Dim myColor As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim BacColor1 As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
             Dim ExtraX As Integer = 0
@@ -554,7 +553,7 @@ Partial Public Class Form1
                 Dim BigM As Integer = Convert.ToInt32(ALL_NumericUpDown3.Value)
                 Dim BigZ As Integer = Convert.ToInt32(ALL_NumericUpDown4.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                Using myFont1 As New Font(DrawString, DrawSize, Font_Style)
+                Using myFont1 As New Font(FontName, DrawSize, Font_Style)
                     For myW As Integer = -BigM To BigM
                         For myZ As Integer = -BigM To BigM
                             e.Graphics.DrawString(TextBox4.Text, myFont1, BacColor, CSng(xx + myW), CSng(yy + myZ))
@@ -569,17 +568,17 @@ Partial Public Class Form1
             myFont.Dispose()
             myColor.Dispose()
             BacColor1.Dispose()
-            Dim Test As New Font(DrawString, DrawSize, Font_Style)
+            Dim MeasureFont As New Font(FontName, DrawSize, Font_Style)
             Dim img0 As New Bitmap(580, 580)
-            Dim gggg As New System.Drawing.StringFormat
+            Dim MeasureFormat As New System.Drawing.StringFormat
             Dim myWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img0)
-            g.DrawString(TextBox4.Text, Test, Brushes.Black, 0, 0, gggg)
-            Dim s0 As SizeF = g.MeasureString(TextBox4.Text, Test, myWidth, gggg)
-            Test.Dispose()
+            g.DrawString(TextBox4.Text, MeasureFont, Brushes.Black, 0, 0, MeasureFormat)
+            Dim s0 As SizeF = g.MeasureString(TextBox4.Text, MeasureFont, myWidth, MeasureFormat)
+            MeasureFont.Dispose()
             g.Dispose()
             img0.Dispose()
-            gggg.Dispose()
+            MeasureFormat.Dispose()
             ' The width margin is 10 px here, against 3 px in the other labels. The height margin
             ' stays at 3.
             PictureBox21.Width = s0.Width + 10 + ExtraX
