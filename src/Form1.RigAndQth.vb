@@ -316,16 +316,16 @@ Partial Public Class Form1
                 Dim emSize As Single
                 If Not Single.TryParse(Qth_TextBox2.Text, emSize) OrElse emSize <= 0 Then Exit Sub
                 ' An unknown family name falls back to a default font instead of failing.
-                Dim Fontname As New Font(fontFamily, emSize, fs1)
+                Dim drawFont As New Font(fontFamily, emSize, fs1)
 
                 ' A colour name that Color.FromName does not recognise gives a fully transparent
                 ' colour, so that layer draws nothing visible.
-                Dim black As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
-                Dim greyColor As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
+                Dim textBrush As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim shadowBrush As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
-                ' In plain mode the grey copy stays at 0,0 and the main text is shifted by the two
-                ' spinners, so the grey copy shows as a shadow. Example: q5 = 2 and q6 = 3 puts
-                ' the text 2 px right of and 3 px below the grey copy.
+                ' In plain mode the shadow copy stays at 0,0 and the main text is shifted by the two
+                ' spinners, so that copy shows as a shadow. Example: q5 = 2 and q6 = 3 puts
+                ' the text 2 px right of and 3 px below the shadow copy.
                 If Qth_CheckBox2.Checked = False Then
 
 
@@ -334,8 +334,8 @@ Partial Public Class Form1
 
                     e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
-                    e.Graphics.DrawString(TextBox116.Text, Fontname, greyColor, 0, 0)
-                    e.Graphics.DrawString(TextBox116.Text, Fontname, black, q5, q6)
+                    e.Graphics.DrawString(TextBox116.Text, drawFont, shadowBrush, 0, 0)
+                    e.Graphics.DrawString(TextBox116.Text, drawFont, textBrush, q5, q6)
 
                 Else
                     ' Outline mode draws the shadow once at every offset in a square around (2,
@@ -343,7 +343,7 @@ Partial Public Class Form1
                     ' draws covering x and y from 0 to 4, and textWidth 1 puts the text at (3, 3).
                     Dim offsetX As Integer = 2
                     Dim offsetY As Integer = 2
-                    Dim shadowText As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
+                    Dim outlineBrush As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
 
                     Dim shadowWidth As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim textWidth As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
@@ -361,11 +361,11 @@ Partial Public Class Form1
                             ' The draw count grows as (2 * shadowWidth + 1) squared. A negative
                             ' shadowWidth makes both loops empty, so no shadow is drawn.
                             For y As Integer = -shadowWidth To shadowWidth
-                                e.Graphics.DrawString(TextBox116.Text, font, shadowText, offsetX + x, offsetY + y)
+                                e.Graphics.DrawString(TextBox116.Text, font, outlineBrush, offsetX + x, offsetY + y)
 
                             Next
                         Next
-                        e.Graphics.DrawString(TextBox116.Text, font, black, offsetX + textWidth, offsetY + textWidth)
+                        e.Graphics.DrawString(TextBox116.Text, font, textBrush, offsetX + textWidth, offsetY + textWidth)
 
                     End Using
                 End If '== if Qth_CheckBox2.Checked = False Then
@@ -381,7 +381,7 @@ Partial Public Class Form1
                 gr.DrawString(TextBox116.Text, fnt, Brushes.Black, 0, 0, sf)
                 Dim sz As SizeF = gr.MeasureString(TextBox116.Text, fnt, maxWidth, sf)
                 gr.Dispose() : img.Dispose() : sf.Dispose() : fnt.Dispose()
-                Fontname.Dispose() : black.Dispose() : greyColor.Dispose()
+                drawFont.Dispose() : textBrush.Dispose() : shadowBrush.Dispose()
                 ' Assigning the Single sum to an Integer property rounds to nearest. Example: a
                 ' measured width of 120.4 gives a box 130 wide.
                 PictureBox28.Width = sz.Width + 10
@@ -431,10 +431,10 @@ Partial Public Class Form1
                 Dim fontFamily As String = Qth_TextBox1.Text
                 Dim emSize As Single
                 If Not Single.TryParse(Qth_TextBox2.Text, emSize) OrElse emSize <= 0 Then Exit Sub
-                Dim Fontname As New Font(fontFamily, emSize, fs1)
+                Dim drawFont As New Font(fontFamily, emSize, fs1)
 
-                Dim black As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
-                Dim greyColor As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
+                Dim textBrush As New SolidBrush(ColorFromText(Qth_TextBox3.Text))
+                Dim shadowBrush As New SolidBrush(ColorFromText(Qth_TextBox8.Text))
 
 
                 ' TabControl5 tabs 0 to 3 take their text from TextBox54 to TextBox57. Any other
@@ -455,13 +455,13 @@ Partial Public Class Form1
 
                     e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
-                    e.Graphics.DrawString(TextBox9.Text, Fontname, greyColor, 0, 0)
-                    e.Graphics.DrawString(TextBox9.Text, Fontname, black, q5, q6)
+                    e.Graphics.DrawString(TextBox9.Text, drawFont, shadowBrush, 0, 0)
+                    e.Graphics.DrawString(TextBox9.Text, drawFont, textBrush, q5, q6)
 
                 Else
                     Dim offsetX As Integer = 2
                     Dim offsetY As Integer = 2
-                    Dim shadowText As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
+                    Dim outlineBrush As New SolidBrush(ColorFromText(Qth_TextBox9.Text))
 
                     Dim shadowWidth As Integer = Convert.ToInt32(Qth_NumericUpDown3.Value)
                     Dim textWidth As Integer = Convert.ToInt32(Qth_NumericUpDown4.Value)
@@ -477,11 +477,11 @@ Partial Public Class Form1
                         ' Draw shadow text at various offsets
                         For x As Integer = -shadowWidth To shadowWidth
                             For y As Integer = -shadowWidth To shadowWidth
-                                e.Graphics.DrawString(TextBox9.Text, font, shadowText, offsetX + x, offsetY + y)
+                                e.Graphics.DrawString(TextBox9.Text, font, outlineBrush, offsetX + x, offsetY + y)
 
                             Next
                         Next
-                        e.Graphics.DrawString(TextBox9.Text, font, black, offsetX + textWidth, offsetY + textWidth)
+                        e.Graphics.DrawString(TextBox9.Text, font, textBrush, offsetX + textWidth, offsetY + textWidth)
 
                     End Using
                 End If '== if Qth_CheckBox2.Checked = False Then
@@ -524,12 +524,12 @@ Partial Public Class Form1
             PictureBox53.Location = New Point(Pic53X, Pic53Y)
 
             Dim fs1 As FontStyle = FontStyle.Regular
-            Dim Fontname As New Font("Arial", 9.75F, fs1)
+            Dim drawFont As New Font("Arial", 9.75F, fs1)
             ' The "Q" marker always uses fixed red 9.75 pt Arial at (0, 1), whatever the Qth
             ' settings are.
             Dim fontcolor As New SolidBrush(Color.FromName("Red"))
-            e.Graphics.DrawString("Q", Fontname, fontcolor, 0, 1)
-            Fontname.Dispose() : fontcolor.Dispose()
+            e.Graphics.DrawString("Q", drawFont, fontcolor, 0, 1)
+            drawFont.Dispose() : fontcolor.Dispose()
 
             PictureBox53.BringToFront()
         Catch ex As Exception
