@@ -556,35 +556,31 @@ Partial Public Class Form1
     End Function
 
     Private Sub UploadFtpFile(ByVal upfilePath As String, ByVal fileUri As String)
-        Try
-            Dim ftpReq As FtpWebRequest
-            ftpReq = CType(FtpWebRequest.Create(fileUri), FtpWebRequest)
-            If Not (ftpCredential Is Nothing) Then
-                ftpReq.Credentials = ftpCredential
-            End If
-            ftpReq.Method = WebRequestMethods.Ftp.UploadFile
-            Using reqStream As Stream = ftpReq.GetRequestStream()
+        Dim ftpReq As FtpWebRequest
+        ftpReq = CType(FtpWebRequest.Create(fileUri), FtpWebRequest)
+        If Not (ftpCredential Is Nothing) Then
+            ftpReq.Credentials = ftpCredential
+        End If
+        ftpReq.Method = WebRequestMethods.Ftp.UploadFile
+        Using reqStream As Stream = ftpReq.GetRequestStream()
             Using readStream As New FileStream(upfilePath, FileMode.Open, FileAccess.Read)
-            ' The file is copied in 1024-byte chunks. For example, a 2500-byte file goes out as
-            ' 1024, 1024 and 452 bytes, and a read of 0 ends the loop.
-            Dim buff(1023) As Byte
-            Dim readLength As Integer
-            Do
-                readLength = readStream.Read(buff, 0, buff.Length)
-                If readLength = 0 Then
-                    Exit Do
-                End If
-                reqStream.Write(buff, 0, readLength)
-            Loop
+                ' The file is copied in 1024-byte chunks. For example, a 2500-byte file goes out as
+                ' 1024, 1024 and 452 bytes, and a read of 0 ends the loop.
+                Dim buff(1023) As Byte
+                Dim readLength As Integer
+                Do
+                    readLength = readStream.Read(buff, 0, buff.Length)
+                    If readLength = 0 Then
+                        Exit Do
+                    End If
+                    reqStream.Write(buff, 0, readLength)
+                Loop
             End Using
-            End Using
-            ' The upload only completes, and the server's status is only read, when GetResponse is
-            ' called after the request stream is closed. Errors are passed on to the caller.
-            Using ftpRes As FtpWebResponse = CType(ftpReq.GetResponse(), FtpWebResponse)
-            End Using
-        Catch ex As Exception
-            Throw
-        End Try
+        End Using
+        ' The upload only completes, and the server's status is only read, when GetResponse is
+        ' called after the request stream is closed. Errors are passed on to the caller.
+        Using ftpRes As FtpWebResponse = CType(ftpReq.GetResponse(), FtpWebResponse)
+        End Using
     End Sub
 
     Private Sub DisconnectFtp(ByVal uri As String)
