@@ -56,6 +56,11 @@ Public Class FtpTests
                        Dim sent = File.ReadAllBytes(Path.Combine(ServerDir, name))
                        Assert.Equal(File.ReadAllBytes(Path.Combine(Ui.Dir, "QSLpSave", name)), sent)
                        Assert.Equal({&HFF, &HD8}, sent.Take(2).Select(Function(b) CInt(b)).ToArray())
+                       ' A refused login is reported, not taken for a sent card.
+                       F1.FtpPassword = "wrong"
+                       ClickAt(F1.Button51)
+                       Assert.Contains(Ui.Dialogs, Function(d) d.Contains("FTP_QSLpUP"))
+                       Ui.Dialogs.Clear()
                    Finally
                        File.WriteAllText(ini, iniText)
                        For i = 0 To boxes.Length - 1 : boxes(i).Text = texts(i) : Next
