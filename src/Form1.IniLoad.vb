@@ -313,7 +313,7 @@ Partial Public Class Form1
 
                                 Amoji = Amoji + TextLine + vbCrLf
                         End Select
-                    Catch exLine As System.Exception
+                    Catch ex As System.Exception
                         ' A value that does not convert or fit is skipped, and loading goes on.
                     End Try
                 End If

@@ -324,13 +324,6 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox12.Paint" & vbNewLine & "Error:" & ex.Message) : End Try
     End Sub
 
-    Private Function ColorFromText(text As String) As Color
-        Dim c As Color = Color.FromName(text)
-        Dim argb As Integer
-        If Not c.IsKnownColor AndAlso Integer.TryParse(text, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, argb) Then c = Color.FromArgb(argb)
-        Return c
-    End Function
-
     Private Sub PictureBox13_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox13.Paint
         Try
             Dim FS = FontStyle.Regular

@@ -886,4 +886,14 @@ Partial Public Class Form1
     ''' </summary>
     Public Declare Function SetForegroundWindow Lib "user32.dll" (ByVal wnd As Integer) As Integer
 
+    ''' <summary>
+    ''' Reads a colour box: a known colour name, or the hex ARGB text that Color.Name gives a
+    ''' colour without a name. An unknown name gives a transparent colour, as Color.FromName does.
+    ''' </summary>
+    Private Function ColorFromText(text As String) As Color
+        Dim c As Color = Color.FromName(text)
+        Dim argb As Integer
+        If Not c.IsKnownColor AndAlso Integer.TryParse(text, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, argb) Then c = Color.FromArgb(argb)
+        Return c
+    End Function
 End Class
