@@ -179,7 +179,7 @@ Partial Public Class Form1
             client.Host = TextBox21.Text
             client.Port = ComboBox2.Text
             client.Credentials = New System.Net.NetworkCredential(TextBox28.Text, TextBox23.Text)
-            client.EnableSsl = False
+            client.EnableSsl = True
             client.Timeout = 20000
             Try
                 client.Send(message)
@@ -220,7 +220,7 @@ Partial Public Class Form1
             client.Host = TextBox21.Text
             client.Port = ComboBox2.Text
             client.Credentials = New System.Net.NetworkCredential(TextBox28.Text, TextBox23.Text)
-            client.EnableSsl = False
+            client.EnableSsl = True
             client.Timeout = 30000
             Try
                 client.Send(_message)

@@ -1,13 +1,17 @@
 ' Issues 4 and 7: Button50 "Email_UP" mails the saved card to the test's own SMTP server on 127.0.0.1,
 ' after a POP3 login on the test's own POP3 server when CheckBox31 (POP before SMTP) is on.
+' The SMTP server offers STARTTLS with its own self-signed certificate, SmtpServer.pfx, which the test trusts.
 Imports System.Net
+Imports System.Net.Security
 Imports System.Net.Sockets
+Imports System.Security.Cryptography.X509Certificates
 Imports System.Text
 Imports System.Threading
 
 Public Class MailTests
     ' What the servers received, in order: "POP <line>", "SMTP <line>", and "MAIL <message>" for each DATA.
     Private ReadOnly Log As New List(Of String)
+    Private Shared ReadOnly Cert As New X509Certificate2(Path.Combine(AppContext.BaseDirectory, "SmtpServer.pfx"), "")
 
     Private Function Listen(pop As Boolean) As TcpListener
         Dim l As New TcpListener(IPAddress.Loopback, 0)
@@ -27,7 +31,8 @@ Public Class MailTests
 
     Private Sub Talk(c As TcpClient, pop As Boolean)
         Using c
-            Dim r As New StreamReader(c.GetStream()), w As New StreamWriter(c.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+            Dim s As Stream = c.GetStream()
+            Dim r As New StreamReader(s), w As New StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
             w.WriteLine(If(pop, "+OK POP3 ready", "220 SMTP ready"))
             Dim line = r.ReadLine()
             Do While line IsNot Nothing
@@ -49,6 +54,13 @@ Public Class MailTests
                         Log.Add("MAIL " & data.ToString())
                     End SyncLock
                     w.WriteLine("250 queued")
+                ElseIf cmd = "EHLO" Then
+                    w.WriteLine("250-localhost" & vbCrLf & "250 STARTTLS")
+                ElseIf cmd = "STARTTLS" Then
+                    w.WriteLine("220 go ahead")
+                    Dim ssl As New SslStream(s)
+                    ssl.AuthenticateAsServer(Cert)
+                    r = New StreamReader(ssl) : w = New StreamWriter(ssl) With {.AutoFlush = True, .NewLine = vbCrLf}
                 Else
                     w.WriteLine(If(cmd = "QUIT", "221 bye", "250 ok"))
                 End If
@@ -67,6 +79,7 @@ Public Class MailTests
         Dim oldChecks = checks.Select(Function(b) b.Checked).ToArray(), oldCount = F1.NumericUpDown11.Value
         Dim b50 = {F1.Button50.BackColor, F1.Button50.ForeColor}, b50On = F1.Button50.Enabled
         Dim saveDir = Path.Combine(Ui.Dir, "QSLpSave"), oldFiles = Directory.GetFiles(saveDir)
+        ServicePointManager.ServerCertificateValidationCallback = Function(sender, crt, chain, errors) crt.GetCertHashString() = Cert.GetCertHashString()
         Try
             F1.TextBox21.Text = "127.0.0.1" : F1.ComboBox2.Text = CStr(CType(smtp.LocalEndpoint, IPEndPoint).Port)
             F1.TextBox169.Text = "127.0.0.1" : F1.ComboBox9.Text = CStr(CType(pop3.LocalEndpoint, IPEndPoint).Port)
@@ -77,6 +90,8 @@ Public Class MailTests
             F1.CheckBox10.Checked = False : F1.CheckBox28.Checked = True : F1.CheckBox29.Checked = False
             Ui.Pump(1100) ' Timer1 has ticked, as before any user's click: it sets the date in the file names
             Ui.Click(F1.Button50)
+            ' The mail and the login go over TLS, started before MAIL FROM.
+            Assert.InRange(Log.IndexOf("SMTP STARTTLS"), 0, Log.FindIndex(Function(x) x.StartsWith("SMTP MAIL FROM")))
             Dim card = Path.Combine(saveDir, F1.TextBox214.Text & ".jpg"), kept = Path.Combine(saveDir, F1.TextBox216.Text & ".jpg")
             Assert.False(File.Exists(card), card) ' the mailed copy goes once sent; the timestamped one stays
             Dim mails = Log.Where(Function(x) x.StartsWith("MAIL ")).
@@ -92,6 +107,7 @@ Public Class MailTests
             Next
             Return mails
         Finally
+            ServicePointManager.ServerCertificateValidationCallback = Nothing
             smtp.Stop() : pop3.Stop()
             For Each f In Directory.GetFiles(saveDir).Except(oldFiles)
                 File.Delete(f)
