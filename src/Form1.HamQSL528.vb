@@ -48,7 +48,7 @@ Partial Public Class Form1
         Try
             With PictureBox1
 
-                ' Only this branch binds g to a new bitmap. Every later step draws through g, and
+                ' Both branches bind g to a new bitmap. Every later step draws through g, and
                 ' the file saved is whatever PictureBox1.Image holds at that point.
                 If CheckBox13.Checked = True Then  ''pictureBox12  WallpaperON
 
@@ -62,6 +62,9 @@ Partial Public Class Form1
                     g.DrawImage(PictureBox1.Image, Pic1X, Pic1Y, W1, H1)
 
                 Else
+                    ' A portrait card gets the same canvas turned, 336 by 528.
+                    .Image = New Bitmap(PictureBox1.Image, 336, 528)
+                    g = Graphics.FromImage(.Image)
                 End If
 
             End With

@@ -35,13 +35,14 @@ Partial Public Class Form1
                     ' This Bitmap constructor stretches the source to exactly 800 by 509, whatever
                     ' its aspect ratio, and PictureBox1 now shows that new bitmap.
                     .Image = New Bitmap(Me.PictureBox1.Image, n1_x, n1_y)
-                    ' g is the shared canvas for every later draw in this method. This is the only
-                    ' line in the method that assigns it, and it is released after the version
-                    ' stamp.
+                    ' g is the shared canvas for every later draw in this method. It is released
+                    ' after the version stamp.
                     g = Graphics.FromImage(.Image)
                     g.DrawImage(Me.PictureBox1.Image, Pic1X, Pic1Y, n1_x, n1_y)
                 Else
-
+                    ' A portrait card gets the same canvas turned, 509 by 800.
+                    .Image = New Bitmap(Me.PictureBox1.Image, 509, 800)
+                    g = Graphics.FromImage(.Image)
                 End If
 
             End With

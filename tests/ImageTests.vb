@@ -3,18 +3,23 @@ Public Class ImageTests
     Public Sub HamQSLItemsSaveTheirCardSizeInTheHamQSLFolder()
         Ui.Run(Sub()
                    Dim n = CInt(Ui.Field(F1, "eQSL_No"))
-                   For Each size In {New Size(528, 336), New Size(800, 509)}
-                       Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL" & size.Width & "_" & n & ".jpg")
-                       If File.Exists(jpg) Then File.Delete(jpg)
-                       Try
-                           CType(Ui.Field(F1, "HamQSL_" & size.Width & "x" & size.Height), ToolStripMenuItem).PerformClick()
-                           Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
-                               Assert.Equal(size, img.Size)
-                           End Using
-                       Finally
-                           Ui.SetField(F1, "eQSL_No", n)
+                   ' A second round with a portrait card (CheckBox14 instead of CheckBox13) saves the size turned.
+                   For Each portrait In {False, True}
+                       For Each size In {New Size(528, 336), New Size(800, 509)}
+                           Dim jpg = Path.Combine(Ui.Dir, "HamQSL", "HamQSL" & size.Width & "_" & n & ".jpg")
                            If File.Exists(jpg) Then File.Delete(jpg)
-                       End Try
+                           Try
+                               F1.CheckBox13.Checked = Not portrait : F1.CheckBox14.Checked = portrait
+                               CType(Ui.Field(F1, "HamQSL_" & size.Width & "x" & size.Height), ToolStripMenuItem).PerformClick()
+                               Using fs = File.OpenRead(jpg), img = Image.FromStream(fs)
+                                   Assert.Equal(If(portrait, New Size(size.Height, size.Width), size), img.Size)
+                               End Using
+                           Finally
+                               F1.CheckBox13.Checked = True : F1.CheckBox14.Checked = False
+                               Ui.SetField(F1, "eQSL_No", n)
+                               If File.Exists(jpg) Then File.Delete(jpg)
+                           End Try
+                       Next
                    Next
                End Sub)
     End Sub
