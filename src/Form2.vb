@@ -178,6 +178,7 @@ Public Class Form2
             Dim Files() As String = GetFtpDirectoryList(Form1.FtpUrl & Form1.FtpDir)
 
             TextBox1.Text = ""
+            ListBox1.Items.Clear()
 
             ProgressBar1.Value = 5
             ProgressBar1.Invalidate()

@@ -77,6 +77,7 @@ Public Class FtpTests
                    Dim left = F1.TextBox170.Text, top = F1.TextBox171.Text
                    Try
                        Dim f2 = ListedForm2(names)
+                       ClickAt(f2.Button1) ' a second listing replaces the first
                        Assert.Equal({"JA1TST-JA2AAA_QSLp.jpg", "JA1TST-JA3BBB_QSLp.bmp"},
                                     f2.ListBox1.Items.Cast(Of String).OrderBy(Function(s) s).ToArray())
                    Finally
