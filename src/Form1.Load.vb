@@ -166,54 +166,58 @@ Partial Public Class Form1
             ' Each step still checks for existence first, so anything already created by the first
             ' pass is skipped.
             MessageBox.Show("Form1_Load      1_Try_2       SetUP Error ! !  If you see this message,please close this software once " & vbCrLf & " Next, restart in administrator     " & vbCrLf & vbCrLf & "基本設定②で Error !! が出ました。基本画像の転送 Error !!です。" & vbCrLf & "１度SOFTを終了して「 管理者の権限 」で起動してみて下さい。" & vbCrLf & "Error:" & ex.Message)
+            Try
 
-            ''INIファイル設定組
-            Dim lod1 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSLp")      ''BMP NAME REN Default
-            If lod1 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSLp")            '' 無ければ空Directory 作成
-                My.Computer.FileSystem.MoveDirectory(MyPath_BMP & "\QSLp", MyPath_exe & "\QSLp", True)
-            End If
+                ''INIファイル設定組
+                Dim lod1 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSLp")      ''BMP NAME REN Default
+                If lod1 = False Then
+                    My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSLp")            '' 無ければ空Directory 作成
+                    My.Computer.FileSystem.MoveDirectory(MyPath_BMP & "\QSLp", MyPath_exe & "\QSLp", True)
+                End If
 
-            Dim lod2 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSLpSave")
-            If lod2 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSLpSave")        ''無ければ空Directory 作成
-            End If
+                Dim lod2 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSLpSave")
+                If lod2 = False Then
+                    My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSLpSave")        ''無ければ空Directory 作成
+                End If
 
-            Dim lod6 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\Email_AD")
-            If lod6 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\Email_AD")
-            End If
+                Dim lod6 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\Email_AD")
+                If lod6 = False Then
+                    My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\Email_AD")
+                End If
 
-            Dim lod7 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\MyQSL")
-            If lod7 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\MyQSL")
-            End If
+                Dim lod7 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\MyQSL")
+                If lod7 = False Then
+                    My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\MyQSL")
+                End If
 
-            ''定型QSLPファイルの無ければ書き込み
-            Dim Lod10 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010p.QSLp")    ''QSLPファイル定型番号の無ければDL書込
-            If Lod10 = False Then
-                My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010p.QSLp", MyPath_exe & "\1010p.QSLp", True)
-            End If
+                ''定型QSLPファイルの無ければ書き込み
+                Dim Lod10 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010p.QSLp")    ''QSLPファイル定型番号の無ければDL書込
+                If Lod10 = False Then
+                    My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010p.QSLp", MyPath_exe & "\1010p.QSLp", True)
+                End If
 
-            ''基本 QSLp
-            Dim LodM As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pM.bmp")     ''Exe上にDLファイルの無ければDL
-            If LodM = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pM.bmp", MyPath_exe & "\1010pM.bmp", True) '' 無ければDL
+                ''基本 QSLp
+                Dim LodM As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pM.bmp")     ''Exe上にDLファイルの無ければDL
+                If LodM = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pM.bmp", MyPath_exe & "\1010pM.bmp", True) '' 無ければDL
 
-            ''基本 ICONファイル
-            Dim LodT As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pT.bmp")     ''Exe上にDLファイルの無ければDL
-            If LodT = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pT.bmp", MyPath_exe & "\1010pT.bmp", True) '' 無ければDL
+                ''基本 ICONファイル
+                Dim LodT As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pT.bmp")     ''Exe上にDLファイルの無ければDL
+                If LodT = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pT.bmp", MyPath_exe & "\1010pT.bmp", True) '' 無ければDL
 
-            Dim Lod11 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pH.bmp")    ''Exe上にDLファイルの無ければDL
-            If Lod11 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pH.bmp", MyPath_exe & "\1010pH.bmp", True) '' 無ければDL
+                Dim Lod11 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pH.bmp")    ''Exe上にDLファイルの無ければDL
+                If Lod11 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pH.bmp", MyPath_exe & "\1010pH.bmp", True) '' 無ければDL
 
-            ''基本METER₁ICONファイル
-            Dim Lod3 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pD40.bmp")   ''Exe上にDLファイルの無ければDL
-            If Lod3 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pD40.bmp", MyPath_exe & "\1010pD40.bmp", True) '' 無ければDL
+                ''基本METER₁ICONファイル
+                Dim Lod3 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pD40.bmp")   ''Exe上にDLファイルの無ければDL
+                If Lod3 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pD40.bmp", MyPath_exe & "\1010pD40.bmp", True) '' 無ければDL
 
-            ''基本METER2 ICONファイル
-            Dim Lod4 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pD42.bmp")   ''Exe上にDLファイルの無ければDL
-            If Lod4 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pD42.bmp", MyPath_exe & "\1010pD42.bmp", True) '' 無ければDL
-
+                ''基本METER2 ICONファイル
+                Dim Lod4 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010pD42.bmp")   ''Exe上にDLファイルの無ければDL
+                If Lod4 = False Then My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pD42.bmp", MyPath_exe & "\1010pD42.bmp", True) '' 無ければDL
+            Catch ex2 As Exception
+                ' A second failure is not reported again. Form1_Load goes on with the ini and the
+                ' layout, as after the first message.
+            End Try
         End Try
 
     ''人別QSLp定型
