@@ -132,9 +132,11 @@ Partial Public Class Form1
             MessageBox.Show("QSL_LOAD_A      No2            Error ! !         " & vbCrLf & "Error:" & ex.Message)
         End Try
 
-        ' These run whether or not the loads and copies succeeded.
+        ' These run whether or not the loads and copies succeeded. The texts read back with
+        ' "≒" show "=" again, as after Form1_Load.
         QSLp_LOAD_ini_SET()
         QSLp_LOAD_FreeRigQthTXT_TxtColor()
+        Text_SearchB()
     End Sub
 
     Private Shared Sub QSLp_SetPic(ByVal pb As PictureBox, ByVal fs As Stream)

@@ -406,8 +406,9 @@ Partial Public Class Form1
 
             sw.WriteLine("[FreeTMsg_1]")
             ' As with the RIG_ANT sections, a trailing "#" closes this value, so multi-line free
-            ' text stays within one section.
-            sw.WriteLine("FreeTMsg_1=" & Me.Free_TextBox1.Text & "#")
+            ' text stays within one section. "=" is written as "≒", as Text_SearchA does, so the
+            ' loader does not cut the text there.
+            sw.WriteLine("FreeTMsg_1=" & Me.Free_TextBox1.Text.Replace("=", "≒") & "#")
             sw.WriteLine("[EOF]")
 
             '--------------------------

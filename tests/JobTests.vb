@@ -48,22 +48,23 @@ Public Class JobTests
                    Dim baseName = Path.Combine(Ui.Dir, "QSLp", "JobTest_Yoko")
                    Dim parts = {".QSLp", "M.bmp", "T.bmp", "H.bmp", "D40.bmp", "D42.bmp"}
                    Dim loadOld = Ui.Field(F1, "QSLpLoadAD"), saveOld = Ui.Field(F1, "QSLpSaveAD"), titleOld = F1.Text
-                   Dim pos = F1.PictureBox4.Location, confOld = F1.TextBox1.Text
+                   Dim pos = F1.PictureBox4.Location, confOld = F1.TextBox1.Text, freeOld = F1.Free_TextBox1.Text
                    Try
                        ' What SaveDialog sets after its dialog returns OK for <QSLp>\JobTest_Yoko.QSLp.
                        Ui.SetField(F1, "QSLpSaveAD", baseName & ".QSLp")
                        Ui.SetField(F1, "QSLpFileName", baseName)
-                       F1.TextBox1.Text = "Design test"
+                       F1.TextBox1.Text = "Design test" : F1.Free_TextBox1.Text = "5=9"
                        Ui.Invoke(F1, "QSLp_SAVE_A")
                        For Each p In parts
                            Assert.True(File.Exists(baseName & p), baseName & p)
                        Next
-                       F1.PictureBox4.Location = pos + New Size(7, 5) : F1.TextBox1.Text = "moved"
+                       F1.PictureBox4.Location = pos + New Size(7, 5) : F1.TextBox1.Text = "moved" : F1.Free_TextBox1.Text = ""
                        ' Button5 after its dialog returned OK for that file.
                        Ui.SetField(F1, "QSLpLoadAD", baseName & ".QSLp")
                        Ui.Invoke(F1, "QSLp_LOAD_A")
                        Assert.Equal(pos, F1.PictureBox4.Location)
                        Assert.Equal("Design test", F1.TextBox1.Text)
+                       Assert.Equal("5=9", F1.Free_TextBox1.Text)
                        Assert.Contains("JobTest_Yoko.QSLp", F1.Text)
                        Using m = Image.FromFile(baseName & "M.bmp")
                            Assert.Equal(m.Size, F1.PictureBox1.Image.Size)
@@ -73,7 +74,7 @@ Public Class JobTests
                            File.Delete(baseName & p)
                        Next
                        Ui.SetField(F1, "QSLpLoadAD", loadOld) : Ui.SetField(F1, "QSLpSaveAD", saveOld)
-                       F1.Text = titleOld : F1.TextBox1.Text = confOld
+                       F1.Text = titleOld : F1.TextBox1.Text = confOld : F1.Free_TextBox1.Text = freeOld
                    End Try
                End Sub)
     End Sub
