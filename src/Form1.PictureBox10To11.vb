@@ -24,6 +24,7 @@ Partial Public Class Form1
             Dim bb As Font = New Font(aa1, aa2, aa)
             Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 ' Convert.ToInt32 rounds a decimal to the nearest integer with halves going to
@@ -37,6 +38,7 @@ Partial Public Class Form1
                 ' front text.
                 e.Graphics.DrawString(TextBox100.Text, bb, aa8, 0, 0)
                 e.Graphics.DrawString(TextBox100.Text, bb, aa3, x2, y2)
+                ExtraX = Math.Max(x2, 0) : ExtraY = Math.Max(y2, 0)
             Else
                 Dim x2 As Integer = 2
                 Dim y2 As Integer = 2
@@ -58,22 +60,26 @@ Partial Public Class Form1
                     ' diagonally by y3 from the outline origin, so y3 = 1 puts it at (3,3).
                     e.Graphics.DrawString(TextBox100.Text, dd, aa3, x2 + y3, y2 + y3)
                 End Using
+                aa9.Dispose()
+                ExtraX = x2 + Math.Max(Math.Max(x3, y3), 0) : ExtraY = y2 + Math.Max(Math.Max(x3, y3), 0)
 
             End If
 
-            ' The box size comes from measuring the text in regular style of the same family and
-            ' size, wrapped at 580 pixels. It does not come from the styled or offset drawing
-            ' above. A measured 120.4 × 18.6 gives a box of 123 × 22 after CInt rounding.
-            Dim font1 As Font = New Font(aa1, aa2)
+            ' The box size comes from measuring the text in the drawn family, size and style,
+            ' wrapped at 580 pixels, plus 3 and the shadow or outline offsets of the drawing
+            ' above. A measured 120.4 × 18.6 with no offset gives a box of 123 × 22 after CInt
+            ' rounding.
+            Dim font1 As Font = New Font(aa1, aa2, aa)
             Dim bmp1 As Bitmap = New Bitmap(580, 580)
             Dim sf1 As StringFormat = New StringFormat()
             Dim width1 As Integer = 580
             Dim g1 As Graphics = Graphics.FromImage(bmp1)
             g1.DrawString(TextBox100.Text, font1, Brushes.Black, 0, 0, sf1)
             Dim size1 As SizeF = g1.MeasureString(TextBox100.Text, font1, width1, sf1)
-            PictureBox10.Width = CInt(size1.Width + 3)
-            PictureBox10.Height = CInt(size1.Height + 3)
+            PictureBox10.Width = CInt(size1.Width + 3 + ExtraX)
+            PictureBox10.Height = CInt(size1.Height + 3 + ExtraY)
             PictureBox10.BringToFront()
+            g1.Dispose() : bmp1.Dispose() : font1.Dispose() : sf1.Dispose() : bb.Dispose() : aa3.Dispose() : aa8.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox10.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -95,6 +101,7 @@ Partial Public Class Form1
             Dim bb As Font = New Font(aa1, aa2, aa)
             Dim aa3 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim aa8 As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 Dim x2 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
@@ -102,6 +109,7 @@ Partial Public Class Form1
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox5.Text, bb, aa8, 0, 0)
                 e.Graphics.DrawString(TextBox5.Text, bb, aa3, x2, y2)
+                ExtraX = Math.Max(x2, 0) : ExtraY = Math.Max(y2, 0)
             Else
                 Dim x2 As Integer = 2
                 Dim y2 As Integer = 2
@@ -117,19 +125,22 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox5.Text, dd, aa3, x2 + y3, y2 + y3)
                 End Using
+                aa9.Dispose()
+                ExtraX = x2 + Math.Max(Math.Max(x3, y3), 0) : ExtraY = y2 + Math.Max(Math.Max(x3, y3), 0)
 
             End If
 
-            Dim font1 As Font = New Font(aa1, aa2)
+            Dim font1 As Font = New Font(aa1, aa2, aa)
             Dim bmp1 As Bitmap = New Bitmap(580, 580)
             Dim sf1 As StringFormat = New StringFormat()
             Dim width1 As Integer = 580
             Dim g1 As Graphics = Graphics.FromImage(bmp1)
             g1.DrawString(TextBox5.Text, font1, Brushes.Black, 0, 0, sf1)
             Dim size1 As SizeF = g1.MeasureString(TextBox5.Text, font1, width1, sf1)
-            PictureBox11.Width = CInt(size1.Width + 3)
-            PictureBox11.Height = CInt(size1.Height + 3)
+            PictureBox11.Width = CInt(size1.Width + 3 + ExtraX)
+            PictureBox11.Height = CInt(size1.Height + 3 + ExtraY)
             PictureBox11.BringToFront()
+            g1.Dispose() : bmp1.Dispose() : font1.Dispose() : sf1.Dispose() : bb.Dispose() : aa3.Dispose() : aa8.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox11.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try

@@ -248,6 +248,7 @@ Partial Public Class Form1
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -262,6 +263,7 @@ Partial Public Class Form1
                 ' of the shadow.
                 e.Graphics.DrawString(TextBox102.Text, FF, sbB, 0, 0)
                 e.Graphics.DrawString(TextBox102.Text, FF, sb, x, y)
+                ExtraX = Math.Max(x, 0) : ExtraY = Math.Max(y, 0)
             Else
                 ' The base point 2,2 leaves room for an outline up to 2 pixels wide on the left
                 ' and top. With a larger ALL_NumericUpDown3 value, the left and top edge of the
@@ -292,11 +294,12 @@ Partial Public Class Form1
 
                 End Using
                 sbC.Dispose()
+                ExtraX = x + Math.Max(Math.Max(bi, ad), 0) : ExtraY = y + Math.Max(Math.Max(bi, ad), 0)
             End If
 
-            ' The size is measured with the plain style and without the shadow or outline offset.
-            ' Anything those add beyond the 3-pixel margin falls outside the control.
-            Dim ff2 As Font = New Font(FName, FSize)
+            ' The size is measured with the drawn style, and the shadow or outline offset is added
+            ' to the 3-pixel margin, so the drawn text fits inside the control.
+            Dim ff2 As Font = New Font(FName, FSize, FS)
             Dim bmp As Bitmap = New Bitmap(580, 580)
             Dim strFormat As StringFormat = New StringFormat()
 
@@ -305,19 +308,20 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawString(TextBox102.Text, ff2, Brushes.Black, 0, 0, strFormat)
             ' With a layout width of 580, the text wraps to lines no wider than 580. The width
-            ' stays under 583 while the height grows with the line count.
+            ' stays under 583 plus the offset while the height grows with the line count.
             Dim stringSize = g.MeasureString(TextBox102.Text, ff2, maxWidth, strFormat)
             g.Dispose()
             bmp.Dispose()
             ff2.Dispose()
+            strFormat.Dispose()
             FF.Dispose()
             sb.Dispose()
             sbB.Dispose()
 
             ' Changing the size inside Paint makes the control repaint at the new size. Measuring
             ' again gives the same size, so that repaint leaves the size unchanged.
-            PictureBox12.Width = CInt(stringSize.Width + 3)
-            PictureBox12.Height = CInt(stringSize.Height + 3)
+            PictureBox12.Width = CInt(stringSize.Width + 3 + ExtraX)
+            PictureBox12.Height = CInt(stringSize.Height + 3 + ExtraY)
             PictureBox12.BringToFront()
 
         Catch ex As Exception
@@ -337,6 +341,7 @@ Partial Public Class Form1
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -348,6 +353,7 @@ Partial Public Class Form1
 
                 e.Graphics.DrawString(TextBox6.Text, FF, sbB, 0, 0)
                 e.Graphics.DrawString(TextBox6.Text, FF, sb, x, y)
+                ExtraX = Math.Max(x, 0) : ExtraY = Math.Max(y, 0)
             Else
                 Dim x As Integer = 2
                 Dim y As Integer = 2
@@ -368,9 +374,11 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox6.Text, fontToMeasure, sb, x + ad, y + ad)
 
                 End Using
+                sbC.Dispose()
+                ExtraX = x + Math.Max(Math.Max(bi, ad), 0) : ExtraY = y + Math.Max(Math.Max(bi, ad), 0)
             End If
 
-            Dim ff2 As Font = New Font(FName, FSize)
+            Dim ff2 As Font = New Font(FName, FSize, FS)
             Dim bmp As Bitmap = New Bitmap(580, 580)
             Dim strFormat As StringFormat = New StringFormat()
 
@@ -381,9 +389,14 @@ Partial Public Class Form1
             Dim stringSize = g.MeasureString(TextBox6.Text, ff2, maxWidth, strFormat)
             g.Dispose()
             bmp.Dispose()
+            ff2.Dispose()
+            strFormat.Dispose()
+            FF.Dispose()
+            sb.Dispose()
+            sbB.Dispose()
 
-            PictureBox13.Width = CInt(stringSize.Width + 3)
-            PictureBox13.Height = CInt(stringSize.Height + 3)
+            PictureBox13.Width = CInt(stringSize.Width + 3 + ExtraX)
+            PictureBox13.Height = CInt(stringSize.Height + 3 + ExtraY)
             PictureBox13.BringToFront()
 
         Catch ex As Exception
@@ -482,6 +495,7 @@ Partial Public Class Form1
             Dim FF As Font = New Font(FName, FSize, FS)
             Dim sb As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim sbB As SolidBrush = New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
 
 
             If ALL_CheckBox2.Checked = False Then
@@ -493,6 +507,7 @@ Partial Public Class Form1
 
                 e.Graphics.DrawString(TextBox104.Text, FF, sbB, 0, 0)
                 e.Graphics.DrawString(TextBox104.Text, FF, sb, x, y)
+                ExtraX = Math.Max(x, 0) : ExtraY = Math.Max(y, 0)
             Else
                 Dim x As Integer = 2
                 Dim y As Integer = 2
@@ -513,9 +528,11 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox104.Text, fontToMeasure, sb, x + ad, y + ad)
 
                 End Using
+                sbC.Dispose()
+                ExtraX = x + Math.Max(Math.Max(bi, ad), 0) : ExtraY = y + Math.Max(Math.Max(bi, ad), 0)
             End If
 
-            Dim ff2 As Font = New Font(FName, FSize)
+            Dim ff2 As Font = New Font(FName, FSize, FS)
             Dim bmp As Bitmap = New Bitmap(580, 580)
             Dim strFormat As StringFormat = New StringFormat()
 
@@ -526,9 +543,14 @@ Partial Public Class Form1
             Dim stringSize = g.MeasureString(TextBox104.Text, ff2, maxWidth, strFormat)
             g.Dispose()
             bmp.Dispose()
+            ff2.Dispose()
+            strFormat.Dispose()
+            FF.Dispose()
+            sb.Dispose()
+            sbB.Dispose()
 
-            PictureBox14.Width = CInt(stringSize.Width + 3)
-            PictureBox14.Height = CInt(stringSize.Height + 3)
+            PictureBox14.Width = CInt(stringSize.Width + 3 + ExtraX)
+            PictureBox14.Height = CInt(stringSize.Height + 3 + ExtraY)
             PictureBox14.BringToFront()
 
         Catch ex As Exception

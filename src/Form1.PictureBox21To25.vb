@@ -91,16 +91,17 @@ Partial Public Class Form1
             ' Such a colour draws nothing, so a misspelt colour leaves the text invisible.
             Dim f_SolidBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim f_shadowBrush As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then ' TRUE Shadow CheckBox ---------------------------------------------------
                 Dim f_xValue As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim f_yValue As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 ' In drop mode the shadow stays at (0,0) and the text moves by the two offsets.
-                ' The box is only 3 px wider than the measured text, so with an offset of 5 the
-                ' last 2 px of text are clipped. A negative offset clips the text at the left or
-                ' top edge instead.
+                ' The box grows by a positive offset, so the moved text fits. A negative offset
+                ' clips the text at the left or top edge instead.
                 e.Graphics.DrawString(TextBox112.Text, f_Font, f_shadowBrush, 0, 0)
                 e.Graphics.DrawString(TextBox112.Text, f_Font, f_SolidBrush, f_xValue, f_yValue)
+                ExtraX = Math.Max(f_xValue, 0) : ExtraY = Math.Max(f_yValue, 0)
             Else
                 Dim basechanges1 As Integer = 2 '修正描畫點
                 Dim basechanges2 As Integer = 2
@@ -124,24 +125,24 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox112.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                 End Using
                 f_shadowBrush2.Dispose()
+                ExtraX = basechanges1 + Math.Max(Math.Max(count1, count2), 0) : ExtraY = basechanges2 + Math.Max(Math.Max(count1, count2), 0)
             End If
 
             ' ------------------------    重新製作圖片的大小.大小會自動配合文字長度.不然無論TEXT長短, 大小是固定圖片大小. 就算細圖片也空白一大片.
-            Dim f As New Font(f_FontName, f_SizeInPoint)
+            Dim f As New Font(f_FontName, f_SizeInPoint, f_Styles)
             Dim bm As New Bitmap(580, 580)    '大小可以隨文字改變
             Dim stringFormat As New StringFormat
             Dim mw As Integer = 580
             Dim gh As Graphics = Graphics.FromImage(bm)
             gh.DrawString(TextBox112.Text, f, Brushes.Black, 0, 0, stringFormat)
-            ' The box is measured with a regular-style font, so the extra width of bold or italic,
-            ' the shadow offsets and the outline are not included. Only the fixed +3 margin covers
-            ' them. The 580 px width limit wraps longer text onto more lines, which makes the box
-            ' taller.
+            ' The box is measured with the drawn style, and the shadow offsets or the outline are
+            ' added to the fixed +3 margin. The 580 px width limit wraps longer text onto more
+            ' lines, which makes the box taller.
             Dim textSize As SizeF = gh.MeasureString(TextBox112.Text, f, mw, stringFormat)
-            ' The new size comes from the text alone and not from the current width. This means
-            ' repeated paints settle on the same size instead of growing.
-            PictureBox22.Width = CInt(textSize.Width + 3)
-            PictureBox22.Height = CInt(textSize.Height + 3)
+            ' The new size comes from the text and the offsets and not from the current width. This
+            ' means repeated paints settle on the same size instead of growing.
+            PictureBox22.Width = CInt(textSize.Width + 3 + ExtraX)
+            PictureBox22.Height = CInt(textSize.Height + 3 + ExtraY)
             ' This brings the label to the top on every paint so it stays above the other boxes it
             ' may overlap.
             PictureBox22.BringToFront()
@@ -176,12 +177,14 @@ Partial Public Class Form1
             Dim f_Font As New Font(f_FontName, f_SizeInPoint, f_Styles)
             Dim f_SolidBrush As New SolidBrush(ColorFromText(ALL_TextBox3.Text))
             Dim f_shadowBrush As New SolidBrush(ColorFromText(ALL_TextBox8.Text))
+            Dim ExtraX As Integer = 0, ExtraY As Integer = 0
             If ALL_CheckBox2.Checked = False Then ' TRUE Shadow CheckBox ---------------------------------------------------
                 Dim f_xValue As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim f_yValue As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox11.Text, f_Font, f_shadowBrush, 0, 0)
                 e.Graphics.DrawString(TextBox11.Text, f_Font, f_SolidBrush, f_xValue, f_yValue)
+                ExtraX = Math.Max(f_xValue, 0) : ExtraY = Math.Max(f_yValue, 0)
             Else
                 Dim basechanges1 As Integer = 2 '修正描畫點
                 Dim basechanges2 As Integer = 2
@@ -200,18 +203,19 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox11.Text, f_Font2, f_SolidBrush, basechanges1 + count2, basechanges2 + count2)
                 End Using
                 f_shadowBrush2.Dispose()
+                ExtraX = basechanges1 + Math.Max(Math.Max(count1, count2), 0) : ExtraY = basechanges2 + Math.Max(Math.Max(count1, count2), 0)
             End If
 
             ' ------------------------    重新製作圖片的大小.大小會自動配合文字長度.不然無論TEXT長短, 大小是固定圖片大小. 就算細圖片也空白一大片.
-            Dim f As New Font(f_FontName, f_SizeInPoint)
+            Dim f As New Font(f_FontName, f_SizeInPoint, f_Styles)
             Dim bm As New Bitmap(580, 580)    '大小可以隨文字改變
             Dim stringFormat As New StringFormat
             Dim mw As Integer = 580
             Dim gh As Graphics = Graphics.FromImage(bm)
             gh.DrawString(TextBox11.Text, f, Brushes.Black, 0, 0, stringFormat)
             Dim textSize As SizeF = gh.MeasureString(TextBox11.Text, f, mw, stringFormat)
-            PictureBox23.Width = CInt(textSize.Width + 3)
-            PictureBox23.Height = CInt(textSize.Height + 3)
+            PictureBox23.Width = CInt(textSize.Width + 3 + ExtraX)
+            PictureBox23.Height = CInt(textSize.Height + 3 + ExtraY)
             PictureBox23.BringToFront()
             gh.Dispose() : bm.Dispose() : f.Dispose() : stringFormat.Dispose() : f_Font.Dispose() : f_SolidBrush.Dispose() : f_shadowBrush.Dispose()
 

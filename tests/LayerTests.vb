@@ -122,8 +122,8 @@ Public Class LayerTests
     <Fact>
     Public Sub QslNumberLayersDrawTheirTextsInTheAllStyle()
         Ui.Run(Sub()
-                   Dim old = {F1.ALL_TextBox1.Text, F1.ALL_TextBox2.Text, F1.ALL_TextBox3.Text, F1.TextBox122.Text, F1.TextBox123.Text}
-                   Dim was = (F1.Qsl_CheckBox1.Checked, F1.PictureBox30.Location, F1.PictureBox31.Location, F1.ALL_CheckBox2.Checked)
+                   Dim old = {F1.ALL_TextBox1.Text, F1.ALL_TextBox2.Text, F1.ALL_TextBox3.Text, F1.TextBox122.Text, F1.TextBox123.Text, F1.ALL_TextBox4.Text, F1.TextBox112.Text}
+                   Dim was = (F1.Qsl_CheckBox1.Checked, F1.PictureBox30.Location, F1.PictureBox31.Location, F1.ALL_CheckBox2.Checked, F1.ALL_NumericUpDown1.Value)
                    Try
                        F1.ALL_TextBox1.Text = "Arial" : F1.ALL_TextBox2.Text = "20" : F1.ALL_TextBox3.Text = "Red" : F1.ALL_CheckBox2.Checked = False
                        F1.TextBox122.Text = "QSL#" : F1.TextBox123.Text = "1234567"
@@ -142,6 +142,12 @@ Public Class LayerTests
                            Assert.InRange(F1.PictureBox31.Width, CInt(g.MeasureString("1234567", fnt).Width + 3) - 2, CInt(g.MeasureString("1234567", fnt).Width + 3) + 2)
                        End Using
                        Assert.True(F1.PictureBox31.Width > F1.PictureBox30.Width, "the box does not follow its text")
+                       ' Bold text drawn at a drop offset of 5 still fits: the box is measured in bold and grows by the offset.
+                       F1.ALL_TextBox4.Text = "True" : F1.ALL_NumericUpDown1.Value = 5 : F1.TextBox112.Text = "JA1TST 599"
+                       Using bmp As New Bitmap(580, 580), g = Graphics.FromImage(bmp), fnt As New Font("Arial", 20, FontStyle.Bold), sf As New StringFormat
+                           F1.PictureBox22.DrawToBitmap(bmp, New Rectangle(0, 0, 580, 100))
+                           Assert.True(F1.PictureBox22.Width >= CInt(g.MeasureString("JA1TST 599", fnt, 580, sf).Width) + 5, "bold text at a drop offset is clipped")
+                       End Using
                        ' An emptied size box ends the paint quietly, with no message box on each repaint.
                        F1.ALL_TextBox2.Text = ""
                        For Each p In {F1.PictureBox31, F1.PictureBox22}
@@ -151,8 +157,8 @@ Public Class LayerTests
                        Next
                    Finally
                        F1.ALL_TextBox1.Text = old(0) : F1.ALL_TextBox2.Text = old(1) : F1.ALL_TextBox3.Text = old(2)
-                       F1.TextBox122.Text = old(3) : F1.TextBox123.Text = old(4)
-                       F1.Qsl_CheckBox1.Checked = was.Item1 : F1.ALL_CheckBox2.Checked = was.Item4
+                       F1.TextBox122.Text = old(3) : F1.TextBox123.Text = old(4) : F1.ALL_TextBox4.Text = old(5) : F1.TextBox112.Text = old(6)
+                       F1.Qsl_CheckBox1.Checked = was.Item1 : F1.ALL_CheckBox2.Checked = was.Item4 : F1.ALL_NumericUpDown1.Value = was.Item5
                        Ui.Click(F1.Qsl_CheckBox1)
                        F1.PictureBox30.Location = was.Item2 : F1.PictureBox31.Location = was.Item3
                    End Try
