@@ -366,7 +366,7 @@ Partial Public Class Form1
             If res = Windows.Forms.DialogResult.OK Then
                 ALL_TextBox8.BackColor = ColorDialog1.Color         '色彩盤中選的顏色
                 ' A hex name is kept unless it is listed below. Button27 passes this text to
-                ' Color.FromName for the shadow brush.
+                ' ColorFromText for the shadow brush.
                 ALL_TextBox8.Text = ColorDialog1.Color.Name         'Color的名稱
 
                 ' Each If tests the current text, so a name written by one line must never equal a
