@@ -90,7 +90,7 @@ Public Class MailTests
             F1.CheckBox10.Checked = False : F1.CheckBox28.Checked = True : F1.CheckBox29.Checked = False
             Ui.Pump(1100) ' Timer1 has ticked, as before any user's click: it sets the date in the file names
             Ui.Click(F1.Button50)
-            ' The mail and the login go over TLS, started before MAIL FROM.
+            ' The mail goes over TLS, started before MAIL FROM.
             Assert.InRange(Log.IndexOf("SMTP STARTTLS"), 0, Log.FindIndex(Function(x) x.StartsWith("SMTP MAIL FROM")))
             Dim card = Path.Combine(saveDir, F1.TextBox214.Text & ".jpg"), kept = Path.Combine(saveDir, F1.TextBox216.Text & ".jpg")
             Assert.False(File.Exists(card), card) ' the mailed copy goes once sent; the timestamped one stays
